@@ -1,0 +1,6 @@
+''' <summary>
+''' All controls come from the designer; this file adds no handlers.
+''' </summary>
+Public Class frmBarra
+
+End Class
