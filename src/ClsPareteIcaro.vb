@@ -42,11 +42,37 @@ Partial Public Class ClsPareteIcaro
 
     End Sub
 
+    Public Sub New(ByVal cli As it.anit.base.ClsClimaOra)
+        MyBase.New(cli)
+        ReDim ombreOra(8)
+        InitOmbreOra(cli)
+    End Sub
+
+    ''' <summary>
+    ''' Equivalent wall of a ground element: its layers and data, with the ground resistances and
+    ''' capacity that the STARIA3D split reads when Bint is above 1.
+    ''' </summary>
+    Public Sub New(ByVal cli As it.anit.base.ClsClimaOra, ByVal elem As it.anit.base.ClsElemTerra)
+        Me.New(cli)
+        Descr = elem.Descr
+        Orient = elem.Orient
+        For Each mat In elem.materiali
+            materiali.Add(mat.Clone)
+        Next
+        Rse = elem.Rse
+        Rsi = elem.Rsi
+        mRg = elem.Rg
+        mChiG = elem.ChiG
+        mRc = elem.Rc
+        If materiali.Any Then CalcTot() Else U = elem.U
+        Area = elem.Area
+    End Sub
+
     ''' <summary>
     ''' Binv=1 builds the mirrored wall: layer order reversed, inner and outer Rs and Chi swapped,
     ''' and ClassMassa values below 3 become 3 minus the value, so 1 and 2 swap.
     ''' </summary>
-    Public Shadows Function Clone(ByVal Binv As Byte) As ClsPareteIcaro
+    Public Shadows Function Clone(Optional ByVal Binv As Byte = 0) As ClsPareteIcaro
 
         ' The copy takes its climate from ombreOra(1), so ombreOra must already be set up.
         Dim par As New ClsPareteIcaro(ombreOra(1).Clima)
@@ -170,6 +196,15 @@ Partial Public Class ClsPareteIcaro
     ''' Conductance of link Index between adjacent nodes.
     ''' </summary>
     Default Public ReadOnly Property Hpl(ByVal Index As Integer) As Double
+        Get
+            Return mHpl(Index)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Conductance between node Index and node Index + 1, as Hpl.
+    ''' </summary>
+    Public Overloads ReadOnly Property U(ByVal Index As Integer) As Double
         Get
             Return mHpl(Index)
         End Get

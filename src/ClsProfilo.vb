@@ -73,6 +73,11 @@ Public Class ClsProfilo
             Return mValori(Index)
         End Get
     End Property
+    Default ReadOnly Property Item(Index As Integer) As Double
+        Get
+            Return mValori(Index)
+        End Get
+    End Property
     ''' <summary>
     ''' Both tables are created here. An error, such as a table that already exists, is ignored and
     ''' the other statement still runs.
@@ -207,6 +212,12 @@ Public Class ClsProfilo
         ' Rebuilds the hourly vector now that all the rules have been loaded.
         CalcVal()
     End Sub
+    ''' <summary>
+    ''' Element a profile belongs to, as stored in profiliOrari.tipo: 2 is a ventilation flow.
+    ''' </summary>
+    Public Enum byELEMPROFILO As Byte
+        VENTILAZIONE = 2
+    End Enum
 End Class
 ''' <summary>
 ''' One rule: sets Valore on the chosen weekdays, between OraInizio and OraFine, for every day from
@@ -460,4 +471,10 @@ Public Class ClsProfiloOrario
             MessageBox.Show(ex.Message)
         End Try
     End Sub
+    ''' <summary>
+    ''' Kind of rule as stored in profiliOrari.tipo: 2 is a ventilation flow.
+    ''' </summary>
+    Public Enum byTIPOPROFILO As Byte
+        TEMPERATURA = 2
+    End Enum
 End Class

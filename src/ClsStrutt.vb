@@ -42,8 +42,8 @@ Public Class ClsStrutt
     ''' </summary>
     Public ReadOnly Property Ht As Double
         Get
-            Dim Ht As Double = Me.HtPar + Me.HtFin + Me.HtPon
-            Return Ht
+            Dim HtTot As Double = Me.HtPar + Me.HtFin + Me.HtPon
+            Return HtTot
         End Get
     End Property
     ''' <summary>

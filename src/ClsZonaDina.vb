@@ -2513,6 +2513,11 @@ Public Class ClsZonaDina
             Return (mThetaA(Index) + mThetaMr(Index)) / 2
         End Get
     End Property
+    Default Public ReadOnly Property Item(ByVal Index As Integer) As Double
+        Get
+            Return ThetaOp(Index)
+        End Get
+    End Property
     'Temperatura operativa
     Public ReadOnly Property ThetaOp() As Double()
         Get

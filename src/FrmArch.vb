@@ -87,17 +87,17 @@ Public Class FrmArch
     Private Sub BtnAggOpa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAggOpa.Click
 
 
-        FrmNuovaOpa.ShowDialog()
+        FrmModOpa.ShowDialog()
 
         ' An empty description means the dialog gave nothing to add.
-        If FrmNuovaOpa.parete.descr <> "" Then
-            VarParete(1, FrmNuovaOpa.parete.Clone(0))
+        If FrmModOpa.parete.descr <> "" Then
+            VarParete(1, FrmModOpa.parete.Clone(0))
         End If
 
-        ' Disposing the default instance means the next use of FrmNuovaOpa gets a new form, not
+        ' Disposing the default instance means the next use of FrmModOpa gets a new form, not
         ' the old state.
-        FrmNuovaOpa.Close()
-        FrmNuovaOpa.Dispose()
+        FrmModOpa.Close()
+        FrmModOpa.Dispose()
     End Sub
 
     Private Sub GrdOpa_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrdOpa.Resize
@@ -218,9 +218,9 @@ Public Class FrmArch
         Dim indice As Integer
         Dim ris As DialogResult
 
-        ' Reads the result straight from FrmArchTrasp, so this must run before that form is closed
+        ' Reads the result straight from FrmTrasp, so this must run before that form is closed
         ' and disposed by the caller.
-        Dim finestra As ClsFinestra = FrmArchTrasp.finestra.Clone()
+        Dim finestra As ClsFinestra = FrmTrasp.finestra.Clone()
 
         ' verifica che non vi sia una struttura con la stessa descrizione
         For indice = 1 To Prog.edif.finProg.Count
@@ -309,15 +309,15 @@ Public Class FrmArch
     End Sub
 
     Private Sub BtnAggFin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAggFin.Click
-        FrmArchTrasp.ShowDialog()
+        FrmTrasp.ShowDialog()
 
         ' An empty description means the dialog gave nothing to save.
-        If FrmArchTrasp.finestra.descr <> "" Then
+        If FrmTrasp.finestra.descr <> "" Then
             VarFinestra(1)
         End If
 
-        FrmArchTrasp.Close()
-        FrmArchTrasp.Dispose()
+        FrmTrasp.Close()
+        FrmTrasp.Dispose()
     End Sub
 
     Private Sub BtnModFin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModFin.Click
@@ -327,15 +327,15 @@ Public Class FrmArch
         End If
 
         ' Edits a clone. VarFinestra decides whether it replaces the listed element.
-        FrmArchTrasp.finestra = Prog.edif.finProg(indFin - 1).Clone()
-        FrmArchTrasp.ShowDialog()
+        FrmTrasp.finestra = Prog.edif.finProg(indFin - 1).Clone()
+        FrmTrasp.ShowDialog()
 
-        If FrmArchTrasp.finestra.descr <> "" Then
+        If FrmTrasp.finestra.descr <> "" Then
             VarFinestra(2)
         End If
 
-        FrmArchTrasp.Close()
-        FrmArchTrasp.Dispose()
+        FrmTrasp.Close()
+        FrmTrasp.Dispose()
     End Sub
 
     Private Sub BtnDuplTrasp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDuplTrasp.Click
@@ -368,22 +368,22 @@ Public Class FrmArch
     End Sub
 
     Private Sub BtnAggPon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAggPon.Click
-        FrmArchPonti.ShowDialog()
+        FrmPonti.ShowDialog()
 
-        If FrmArchPonti.ponte.descr <> "" Then
+        If FrmPonti.ponte.descr <> "" Then
             VarPonte(1)
         End If
 
-        FrmArchPonti.Close()
-        FrmArchPonti.Dispose()
+        FrmPonti.Close()
+        FrmPonti.Dispose()
     End Sub
 
     Private Sub VarPonte(ByVal bVar As Byte)
         Dim indice As Integer
         Dim ris As DialogResult
 
-        ' Reads the result from FrmArchPonti, which the callers dispose only after this returns.
-        Dim ponte As ClsGiunto = FrmArchPonti.ponte.Clone()
+        ' Reads the result from FrmPonti, which the callers dispose only after this returns.
+        Dim ponte As ClsGiunto = FrmPonti.ponte.Clone()
 
         ' verifica che non vi sia una struttura con la stessa descrizione
         For indice = 1 To Prog.edif.ponProg.Count
@@ -446,15 +446,15 @@ Public Class FrmArch
         End If
 
 
-        FrmArchPonti.ponte = Prog.edif.ponProg(indPon - 1).Clone()
-        FrmArchPonti.ShowDialog()
+        FrmPonti.ponte = Prog.edif.ponProg(indPon - 1).Clone()
+        FrmPonti.ShowDialog()
 
-        If FrmArchPonti.ponte.descr <> "" Then
+        If FrmPonti.ponte.descr <> "" Then
             VarPonte(2)
         End If
 
-        FrmArchPonti.Close()
-        FrmArchPonti.Dispose()
+        FrmPonti.Close()
+        FrmPonti.Dispose()
     End Sub
 
     Private Sub BtnElimPon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnElimPon.Click

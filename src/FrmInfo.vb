@@ -13,7 +13,7 @@ Public Class FrmInfo
         InitializeComponent()
 
         'aggiungere le eventuali istruzioni di inizializzazione successive alla chiamata InitializeComponent()
-        ColForm(Me)
+        AnitForm.ColForm(Me)
     End Sub
 
     Private Sub FrmInfo_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -175,7 +175,7 @@ Public Class FrmMainIcaro
             Case "ndZone"
                 FrmZone.Show()
             Case "ndDisp"
-                FrmElementi.Show()
+                FrmArch.Show()
             Case "ndDispH"
                 e.Node.Expand()
             Case "ndEst"

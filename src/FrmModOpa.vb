@@ -3,7 +3,7 @@ Imports it.anit.base
 
 Public Class FrmModOpa
 
-	Public parete As ClsPareteIcaro = New ClsPareteIcaro(Prog.clima)
+	Public parete As ClsPareteIcaro = New ClsPareteIcaro(Prog.climaOra)
 	Private sFil As String = ""
 	Private bOr As Byte
 	Private Sub TxtDescr_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDescrOpa.TextChanged
@@ -87,14 +87,14 @@ Public Class FrmModOpa
 			MsgBox("Selezionare la struttura da inserire")
 			Exit Sub
 		End If
-		If Buni = 0 And parete.ClassMassa = 0 Then
+		If Prog.edif.Buni = 0 And parete.ClassMassa = 0 Then
 			MsgBox("Selezionare la distribuzione della massa")
 			Exit Sub
 		End If
 		Me.Close()
 	End Sub
 	Private Sub FrmOpache_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
-		Me.PnlMassa.Visible = (Buni = 0)
+		Me.PnlMassa.Visible = (Prog.edif.Buni = 0)
 		' Runs on every activation, including the return from the layer editor, so the controls
 		' always show the current element.
 		Me.Carica()

@@ -20,7 +20,7 @@ Public Class FrmOpache
     ''' parete
     ''' </summary>
     ''' <remarks></remarks>
-    Dim parete As New ClsPareteIcaro(Prog.clima)
+    Dim parete As New ClsPareteIcaro(Prog.climaOra)
 
     Private Sub NuovaPar()
         Dim I As Integer, J As Integer
@@ -38,7 +38,7 @@ Public Class FrmOpache
             .Rows(9).Cells(0).Value = ""
         End With
         txtArea.Text = ""
-        parete = New ClsPareteIcaro(Prog.clima)
+        parete = New ClsPareteIcaro(Prog.climaOra)
 
     End Sub
 

@@ -2,7 +2,7 @@ Imports it.anit.base
 
 Public Class FrmTrasp
 
-    Public finestra As New ClsFinestra(Prog.clima)
+    Public finestra As New ClsFinestra(Prog.climaOra)
     Public indConf As Integer
 
     Private Sub GrdAree_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrdAree.CellClick

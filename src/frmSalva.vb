@@ -19,6 +19,6 @@ Public Class frmSalva
     End Sub
 
     Private Sub FrmSalva_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ColForm(Me)
+        AnitForm.ColForm(Me)
     End Sub
 End Class
