@@ -394,4 +394,13 @@ Public Class ClsEdificio
         End With
         cmd.ExecuteNonQuery()
     End Sub
+    Public Function VerParProg(ByVal par As ClsPareteIcaro, ByVal bAggiorna As Boolean) As Boolean
+        Throw New NotImplementedException()
+    End Function
+    Public Function VerFinProg(ByVal fin As ClsFinestra, ByVal bAggiorna As Boolean, ByVal x As Integer) As Boolean
+        Throw New NotImplementedException()
+    End Function
+    Public Function VerPonProg(ByVal pon As ClsGiunto, ByVal bAggiorna As Boolean) As Boolean
+        Throw New NotImplementedException()
+    End Function
 End Class

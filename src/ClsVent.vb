@@ -124,7 +124,7 @@ Public Class ClsVent
 
     End Sub
 
-    Public Sub Salva(ByVal cnn As OleDbConnection, ByVal IDzo As Integer, ByVal IDimp As Integer)
+    Public Overloads Sub Salva(ByVal cnn As OleDbConnection, ByVal IDzo As Integer, ByVal IDimp As Integer)
 
         Dim cmd As New OleDbCommand("", cnn)
         With cmd

@@ -1,0 +1,4 @@
+Public Class FrmGruppo
+    Inherits Form
+    Public gruppo As ClsGruppo
+End Class

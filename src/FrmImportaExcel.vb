@@ -1,0 +1,4 @@
+Public Class FrmImportaExcel
+    Inherits Form
+    Public sFileEx As String
+End Class

@@ -1,0 +1,4 @@
+Public Class FrmParete
+    Inherits Form
+    Public parete As ClsPareteIcaro
+End Class

@@ -1,0 +1,3 @@
+Public Class FrmProg
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class FrmRadI
+    Inherits Form
+End Class
