@@ -242,9 +242,4 @@ Public Class ClsStrutt
     Public Brisc As Byte
     Public Braffr As Byte
 #End Region
-    Public ReadOnly Property PhiSolOpW(ByVal mese As Integer) As Double
-        Get
-            Throw New NotImplementedException()
-        End Get
-    End Property
 End Class

@@ -12,7 +12,7 @@ Public Class FrmPhiSol
             For m = 1 To 12
                 .Rows(m - 1).Cells(0).Value = stru.PhiSolW(m)
                 ' Grid columns were added as 1,3,2,4, so index 2 is the opaque column.
-                .Rows(m - 1).Cells(2).Value = stru.PhiSolOpW(m)
+                .Rows(m - 1).Cells(2).Value = stru.PhiSolOp(m)
             Next
             .CurrentCell = Nothing
         End With

@@ -109,7 +109,7 @@ Public Class FrmTerreno
             LblHpi.Text = .Hpi.ToString("0.0")
             ' Months 1 to 12 of Qf and ThetaV fill grid rows 0 to 11.
             For i = 1 To 12
-                GrdThetaV.Rows(i - 1).Cells(0).Value = .Qf(i)
+                GrdThetaV.Rows(i - 1).Cells(0).Value = .Phi(i)
                 GrdThetaV.Rows(i - 1).Cells(1).Value = .ThetaV(i)
             Next
             GrdThetaV.CurrentCell = Nothing
