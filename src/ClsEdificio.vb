@@ -94,6 +94,7 @@ Public Class ClsEdificio
                     End If
                     For Each x In el
                         Dim ff = GetType(ClsPareteTermica).GetField("materiali", System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance)
+                        ff.SetValue(x, DirectCast(sender, ClsPareteTermica).materiali.Select(Function(m) m.Clone).ToList)
                         ' Every writable, non-indexed property is copied from the catalog entry.
                         ' Area is skipped so that each zone element keeps its own area.
                         For Each prop In GetType(ClsPareteTermica).GetProperties.Where(Function(p) p.CanWrite AndAlso p.GetIndexParameters().Length = 0 AndAlso Not p.Name.Equals("Area"))
@@ -394,13 +395,18 @@ Public Class ClsEdificio
         End With
         cmd.ExecuteNonQuery()
     End Sub
+    ''' <summary>
+    ''' Whether a zone uses the catalogue wall par (by description). With bAggiorna True the edit
+    ''' has already reached the zones' copies through ParProg's Replace event, which asked the user
+    ''' once; so both calls only report the use. The same holds for VerFinProg and VerPonProg.
+    ''' </summary>
     Public Function VerParProg(ByVal par As ClsPareteIcaro, ByVal bAggiorna As Boolean) As Boolean
-        Throw New NotImplementedException()
+        Return zone.SelectMany(Function(zo) zo.struttEst.pareti.Union(zo.struttInt.SelectMany(Function(stru) stru.pareti)).Union(zo.divInt.pareti)).Any(Function(x) x.Descr.Equals(par.Descr))
     End Function
     Public Function VerFinProg(ByVal fin As ClsFinestra, ByVal bAggiorna As Boolean, ByVal x As Integer) As Boolean
-        Throw New NotImplementedException()
+        Return zone.SelectMany(Function(zo) zo.struttEst.finestre.Union(zo.struttInt.SelectMany(Function(stru) stru.finestre))).Any(Function(f) f.Descr.Equals(fin.Descr))
     End Function
     Public Function VerPonProg(ByVal pon As ClsGiunto, ByVal bAggiorna As Boolean) As Boolean
-        Throw New NotImplementedException()
+        Return zone.SelectMany(Function(zo) zo.struttEst.ponti.Union(zo.struttInt.SelectMany(Function(stru) stru.ponti)).Union(zo.terr.ponti).Union(zo.vesp.ponti)).Any(Function(x) x.Descr.Equals(pon.Descr))
     End Function
 End Class

@@ -118,14 +118,15 @@ Partial Public Class ClsPareteIcaro
             par.AreeOrient(i) = Me.AreeOrient(i)
         Next
         par.Ombre = Ombre.Clone
-        ' Assigning through the properties recomputes capacities (ClassMassa) and node count (Chi)
-        ' on the copy.
+        ' Assigning through the properties recomputes capacities (ClassMassa), node count (Chi)
+        ' and node links (Bint) on the copy.
         par.ClassMassa = Me.ClassMassa
         If Binv = 1 Then
             If Me.ClassMassa < 3 Then par.ClassMassa = 3 - Me.ClassMassa
         End If
 
         par.Chi = Me.Chi
+        par.Bint = Me.Bint
 
         ' Index 0 is not copied.
         For i As Integer = 1 To 8

@@ -39,9 +39,9 @@ Partial Class FrmPonti
         Me.DataGridViewTextBoxColumn5 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.lblPsi = New System.Windows.Forms.Label()
+        Me.lblPsi = New System.Windows.Forms.TextBox()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.lblDescr = New System.Windows.Forms.Label()
+        Me.lblDescr = New System.Windows.Forms.TextBox()
         Me.Label5 = New System.Windows.Forms.Label()
         CType(Me.grdPon, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox1.SuspendLayout()
@@ -174,13 +174,11 @@ Partial Class FrmPonti
         '
         'lblPsi
         '
-        Me.lblPsi.BackColor = System.Drawing.SystemColors.Control
         Me.lblPsi.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblPsi.Location = New System.Drawing.Point(144, 92)
         Me.lblPsi.Name = "lblPsi"
         Me.lblPsi.Size = New System.Drawing.Size(50, 20)
         Me.lblPsi.TabIndex = 3
-        Me.lblPsi.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'Label3
         '
@@ -194,7 +192,6 @@ Partial Class FrmPonti
         '
         'lblDescr
         '
-        Me.lblDescr.BackColor = System.Drawing.SystemColors.Control
         Me.lblDescr.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblDescr.Location = New System.Drawing.Point(13, 48)
         Me.lblDescr.Name = "lblDescr"
@@ -245,9 +242,9 @@ Partial Class FrmPonti
     Friend WithEvents grdPon As Windows.Forms.DataGridView
     Friend WithEvents GroupBox1 As Windows.Forms.GroupBox
     Friend WithEvents Label2 As Windows.Forms.Label
-    Friend WithEvents lblPsi As Windows.Forms.Label
+    Friend WithEvents lblPsi As Windows.Forms.TextBox
     Friend WithEvents Label3 As Windows.Forms.Label
-    Friend WithEvents lblDescr As Windows.Forms.Label
+    Friend WithEvents lblDescr As Windows.Forms.TextBox
     Friend WithEvents Label5 As Windows.Forms.Label
     Friend WithEvents DataGridViewTextBoxColumn3 As Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn5 As Windows.Forms.DataGridViewTextBoxColumn

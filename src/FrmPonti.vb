@@ -2,7 +2,7 @@ Imports it.zenvozo.base
 Public Class FrmPonti
 
 
-    Private Sub TxtPsiP_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub TxtPsiP_KeyPress(sender As Object, e As KeyPressEventArgs) Handles lblPsi.KeyPress
         e.KeyChar = ZenvozoUtil.Reali(e.KeyChar)
     End Sub
 
@@ -23,7 +23,7 @@ Public Class FrmPonti
     Private Sub BtnAnnulla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnnulla.Click
         ' An empty descr tells the caller nothing was chosen; OK tests the same field.
         ponte.descr = ""
-        Me.Hide()
+        Me.Close()
     End Sub
 
 
@@ -45,9 +45,20 @@ Public Class FrmPonti
         End With
         With ponte
             lblDescr.Text = .descr
-            lblPsi.Text = .psi.ToString("0.00")
+            lblPsi.Text = .psi.ToString()
             txtLungh.Text = .LunghTot.ToString
         End With
+    End Sub
+
+    ''' <summary>
+    ''' A bridge of the catalogue is typed here, or taken from the list and changed.
+    ''' </summary>
+    Private Sub LblDescr_TextChanged(sender As Object, e As EventArgs) Handles lblDescr.TextChanged
+        ponte.Descr = lblDescr.Text
+    End Sub
+
+    Private Sub LblPsi_TextChanged(sender As Object, e As EventArgs) Handles lblPsi.TextChanged
+        ponte.Psi = Val(ZenvozoUtil.VirgPunto(lblPsi.Text))
     End Sub
 
     Private Sub TxtLungh_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLungh.TextChanged
@@ -66,10 +77,14 @@ Public Class FrmPonti
             txtLungh.Focus()
             Exit Sub
         End If
-        Me.Hide()
+        Me.Close()
     End Sub
 
-    Private Sub GrdPon_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles grdPon.RowEnter
+    ''' <summary>
+    ''' A click on a listed bridge takes it (a row merely entered would replace the one modified).
+    ''' </summary>
+    Private Sub GrdPon_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles grdPon.CellClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim headRow As Integer = CInt(grdPon.Rows(e.RowIndex).HeaderCell.Value)
         ' CInt of an empty header gives 0; such a row maps to no bridge and is skipped.
         If headRow = 0 Then Exit Sub
@@ -77,7 +92,7 @@ Public Class FrmPonti
         ponte = Prog.edif.ponProg(headRow - 1).Clone
         With ponte
             lblDescr.Text = .descr
-            lblPsi.Text = .psi.ToString("0.00")
+            lblPsi.Text = .psi.ToString()
             ' The length is read again from the text box because ponte has just been replaced, so
             ' a length typed before picking stays with the new bridge.
             .LunghTot = Val(ZenvozoUtil.VirgPunto(txtLungh.Text))

@@ -78,14 +78,14 @@ Partial Class FrmTrasp
         Me.Label27 = New System.Windows.Forms.Label()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.lblArea = New System.Windows.Forms.Label()
+        Me.lblArea = New System.Windows.Forms.TextBox()
         Me.Label8 = New System.Windows.Forms.Label()
-        Me.lblG = New System.Windows.Forms.Label()
+        Me.lblG = New System.Windows.Forms.TextBox()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.lblU = New System.Windows.Forms.Label()
+        Me.lblU = New System.Windows.Forms.TextBox()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.lblDescr = New System.Windows.Forms.Label()
+        Me.lblDescr = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.btnAnnulla = New System.Windows.Forms.Button()
         Me.btnOK = New System.Windows.Forms.Button()
@@ -459,13 +459,11 @@ Partial Class FrmTrasp
         '
         'lblArea
         '
-        Me.lblArea.BackColor = System.Drawing.SystemColors.Control
         Me.lblArea.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblArea.Location = New System.Drawing.Point(144, 97)
         Me.lblArea.Name = "lblArea"
         Me.lblArea.Size = New System.Drawing.Size(50, 20)
         Me.lblArea.TabIndex = 8
-        Me.lblArea.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'Label8
         '
@@ -478,13 +476,11 @@ Partial Class FrmTrasp
         '
         'lblG
         '
-        Me.lblG.BackColor = System.Drawing.SystemColors.Control
         Me.lblG.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblG.Location = New System.Drawing.Point(144, 167)
         Me.lblG.Name = "lblG"
         Me.lblG.Size = New System.Drawing.Size(50, 20)
         Me.lblG.TabIndex = 6
-        Me.lblG.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'Label6
         '
@@ -507,13 +503,11 @@ Partial Class FrmTrasp
         '
         'lblU
         '
-        Me.lblU.BackColor = System.Drawing.SystemColors.Control
         Me.lblU.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblU.Location = New System.Drawing.Point(144, 132)
         Me.lblU.Name = "lblU"
         Me.lblU.Size = New System.Drawing.Size(50, 20)
         Me.lblU.TabIndex = 3
-        Me.lblU.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'Label3
         '
@@ -526,7 +520,6 @@ Partial Class FrmTrasp
         '
         'lblDescr
         '
-        Me.lblDescr.BackColor = System.Drawing.SystemColors.Control
         Me.lblDescr.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblDescr.Location = New System.Drawing.Point(13, 48)
         Me.lblDescr.Name = "lblDescr"
@@ -674,14 +667,14 @@ Partial Class FrmTrasp
     Friend WithEvents btnOK As System.Windows.Forms.Button
     Friend WithEvents grdFin As System.Windows.Forms.DataGridView
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents lblU As System.Windows.Forms.Label
+    Friend WithEvents lblU As System.Windows.Forms.TextBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents lblDescr As System.Windows.Forms.Label
+    Friend WithEvents lblDescr As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents lblArea As System.Windows.Forms.Label
+    Friend WithEvents lblArea As System.Windows.Forms.TextBox
     Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents lblG As System.Windows.Forms.Label
+    Friend WithEvents lblG As System.Windows.Forms.TextBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents descr As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -3,7 +3,10 @@ Imports it.anit.base
 Public Class FrmTrasp
 
     Public finestra As New ClsFinestra(Prog.climaOra)
-    Public indConf As Integer
+    ''' <summary>
+    ''' -1 a window of the catalogue (FrmArch): its data and size, with no counts or shading.
+    ''' </summary>
+    Public indConf As Integer = -1
 
     Private Sub GrdAree_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrdAree.CellClick
         'richiesta angolo di ombreggiatura
@@ -17,23 +20,7 @@ Public Class FrmTrasp
         If e.ColumnIndex = 2 Then
             ' Shading needs the window's width and height. If either is zero they are asked for
             ' first, and the click is abandoned if they are still zero afterwards.
-            If finestra.Lw * finestra.Hw = 0 Then
-                With FrmAreaFin
-                    .Area = finestra.Area
-                    .Lw = finestra.Lw
-                    .Hw = finestra.Hw
-                    .ShowDialog()
-                    If .Lw * .Hw = 0 Then Exit Sub
-
-                    ' U is saved before Lw and Hw are assigned and restored afterwards, so it
-                    ' keeps the value it had before the new dimensions were set.
-                    Dim dummyNum = finestra.U
-                    finestra.Lw = .Lw
-                    finestra.Hw = .Hw
-                    finestra.U = dummyNum
-                    .Close()
-                End With
-            End If
+            If finestra.Lw * finestra.Hw = 0 AndAlso Not ChiediDim() Then Exit Sub
             ' The dialog edits a clone, and the window's shading for this orientation is replaced
             ' only when the dialog leaves om set.
             FrmOmbre.om = finestra.ombreOra(index).Clone
@@ -46,6 +33,28 @@ Public Class FrmTrasp
             FrmOmbre.Dispose()
         End If
     End Sub
+
+    ''' <summary>
+    ''' Width and height of the window of the given area, asked in FrmAreaFin; False if still zero.
+    ''' </summary>
+    Private Function ChiediDim() As Boolean
+        With FrmAreaFin
+            .Area = finestra.Area
+            .Lw = finestra.Lw
+            .Hw = finestra.Hw
+            .ShowDialog()
+            If .Lw * .Hw = 0 Then Return False
+
+            ' U is saved before Lw and Hw are assigned and restored afterwards, so it
+            ' keeps the value it had before the new dimensions were set.
+            Dim dummyNum = finestra.U
+            finestra.Lw = .Lw
+            finestra.Hw = .Hw
+            finestra.U = dummyNum
+            .Close()
+        End With
+        Return True
+    End Function
 
     Private Sub GrdAree_CellEndEdit(ByVal sender As System.Object,
                                     ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) _
@@ -159,10 +168,9 @@ Public Class FrmTrasp
         Dim Fin = finestra
 
         lblDescr.Text = Fin.descr
-        lblU.Text = Fin.Ucorr.ToString("0.000")
-        ' The displayed solar factor is Ggln times Fshut, for example 0.60 × 0.80 = 0.480.
-        lblG.Text = (Fin.trasp.Ggln * Fin.scherm.Fshut).ToString("0.000")
-        lblArea.Text = Fin.Area.ToString("0.00")
+        lblU.Text = Fin.U.ToString()
+        lblG.Text = Fin.trasp.Ggln.ToString()
+        lblArea.Text = Fin.Area.ToString()
 
         Fin = Nothing
     End Sub
@@ -197,7 +205,7 @@ Public Class FrmTrasp
         ' An empty descr is the state BtnOK rejects as no selection, so cancelling leaves the
         ' window marked as not chosen.
         finestra.descr = ""
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
@@ -206,12 +214,14 @@ Public Class FrmTrasp
             Exit Sub
         End If
 
-        If finestra.AreaTot = 0 Then
+        If indConf >= 0 AndAlso finestra.AreaTot = 0 Then
             MsgBox("Inserire il numero di serramenti suddivisi per orientamento")
+            Exit Sub
+        ElseIf indConf < 0 AndAlso finestra.Lw * finestra.Hw = 0 AndAlso Not ChiediDim() Then
             Exit Sub
         End If
 
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub MnuItemCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -223,7 +233,7 @@ Public Class FrmTrasp
         PnlNr.Visible = False
         If indConf = 0 Then
             GrpAree.Visible = True
-        Else
+        ElseIf indConf > 0 Then
             PnlNr.Visible = True
         End If
 
@@ -235,7 +245,7 @@ Public Class FrmTrasp
             For Each fin As ClsFinestra In Prog.edif.finProg
                 .Add()
                 j += 1
-                ' The header holds the 1-based position in finProg. RowEnter converts it back and
+                ' The header holds the 1-based position in finProg. CellClick converts it back and
                 ' subtracts 1.
                 .Item(.Count - 1).HeaderCell.Value = j.ToString
                 .Item(.Count - 1).Cells(0).Value = fin.descr
@@ -248,7 +258,12 @@ Public Class FrmTrasp
         CaricaFin()
     End Sub
 
-    Private Sub GrdFin_RowEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdFin.RowEnter
+    ''' <summary>
+    ''' A click on a listed window takes it as the one edited (a row merely entered, as on showing
+    ''' the form, would replace the window being modified).
+    ''' </summary>
+    Private Sub GrdFin_RowEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdFin.CellClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim index As Integer = grdFin.Rows(e.RowIndex).HeaderCell.Value
         If index = 0 Then Exit Sub
 
@@ -273,6 +288,24 @@ Public Class FrmTrasp
             lblAreaTot.Text = (finestra.Nr(0)*finestra.Area).ToString
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' The catalogue window's data, typed or taken from the list and changed.
+    ''' </summary>
+    Private Sub LblDescr_TextChanged(sender As Object, e As EventArgs) Handles lblDescr.TextChanged
+        finestra.Descr = lblDescr.Text
+    End Sub
+
+    Private Sub LblNum_TextChanged(sender As Object, e As EventArgs) Handles lblU.TextChanged, lblG.TextChanged, lblArea.TextChanged
+        Dim x As Double = Val(AnitUtil.VirgPunto(CType(sender, TextBox).Text))
+        If sender Is lblU Then finestra.U = x
+        If sender Is lblG Then finestra.Trasp.Ggln = x
+        If sender Is lblArea Then finestra.Area = x
+    End Sub
+
+    Private Sub LblNum_KeyPress(sender As Object, e As KeyPressEventArgs) Handles lblU.KeyPress, lblG.KeyPress, lblArea.KeyPress
+        e.KeyChar = AnitUtil.Reali(e.KeyChar)
     End Sub
 
     Private Sub TxtNr_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtNr.TextChanged

@@ -1,0 +1,24 @@
+-- Empty project: the template every project file is saved from (a copy of PROG\progIcaro.mdb).
+
+-- The building: one row.
+CREATE TABLE edificio (descr TEXT, bMisInt INTEGER, Buni INTEGER, BfWuni INTEGER);
+INSERT INTO edificio VALUES ('', 0, 1, 0);
+
+-- Opaque elements: the catalogue walls (ID 0, IDpar 1..n) and their layers, outer first.
+CREATE TABLE pareti (ID INTEGER, IDpar INTEGER, descr TEXT, orient INTEGER, bInt INTEGER, rse DOUBLE, rsi DOUBLE,
+  U DOUBLE, chi DOUBLE, spess DOUBLE, chiInt DOUBLE, chiEst DOUBLE, yie DOUBLE, massaSup DOUBLE, massaSupInt DOUBLE,
+  bChius INTEGER, tipoDato INTEGER, indCol INTEGER, alpha DOUBLE, eps DOUBLE, classMassa TINYINT DEFAULT 0);
+CREATE TABLE paretiMat (ID INTEGER, IDpar INTEGER, nr INTEGER, descr TEXT, spess DOUBLE, lambda DOUBLE, rho DOUBLE, c DOUBLE);
+-- Walls placed in the zones (IDprog: the catalogue wall) and their areas and shading angles per orientation 0..8.
+CREATE TABLE parProg (IDzona INTEGER, IDstrutt INTEGER, IDpar INTEGER, IDprog INTEGER, bDivInt INTEGER);
+CREATE TABLE parOrient (IDpar INTEGER, orient INTEGER, area DOUBLE, angOstrEst DOUBLE, angAggOrizz DOUBLE, angAggVert DOUBLE);
+
+-- Windows: the catalogue, the placed ones, and their counts and shading angles per orientation.
+CREATE TABLE finestre (ID INTEGER, descr TEXT, Lw DOUBLE, Hw DOUBLE, area DOUBLE, U DOUBLE, Ushut DOUBLE, Ff DOUBLE,
+  ggln DOUBLE, fshut DOUBLE);
+CREATE TABLE finProg (IDfin INTEGER, IDprog INTEGER, IDzona INTEGER, IDstrutt INTEGER);
+CREATE TABLE finOrient (IDfin INTEGER, orient INTEGER, nr INTEGER, angOstrEst DOUBLE, angAggOrizz DOUBLE, angAggVert DOUBLE);
+
+-- Thermal bridges: the catalogue and the placed ones with their length.
+CREATE TABLE ponti (ID INTEGER, descr TEXT, psi DOUBLE);
+CREATE TABLE ponProg (IDpon INTEGER, IDprog INTEGER, IDzona INTEGER, IDstrutt INTEGER, lungh DOUBLE);
