@@ -83,7 +83,7 @@ Public Class FrmPonti
     ''' <summary>
     ''' A click on a listed bridge takes it (a row merely entered would replace the one modified).
     ''' </summary>
-    Private Sub GrdPon_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles grdPon.CellClick
+    Private Sub GrdPon_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grdPon.CellClick
         If e.RowIndex < 0 Then Exit Sub
         Dim headRow As Integer = CInt(grdPon.Rows(e.RowIndex).HeaderCell.Value)
         ' CInt of an empty header gives 0; such a row maps to no bridge and is skipped.

@@ -262,7 +262,7 @@ Public Class FrmTrasp
     ''' A click on a listed window takes it as the one edited (a row merely entered, as on showing
     ''' the form, would replace the window being modified).
     ''' </summary>
-    Private Sub GrdFin_RowEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdFin.CellClick
+    Private Sub GrdFin_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdFin.CellClick
         If e.RowIndex < 0 Then Exit Sub
         Dim index As Integer = grdFin.Rows(e.RowIndex).HeaderCell.Value
         If index = 0 Then Exit Sub
