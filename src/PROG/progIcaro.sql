@@ -22,3 +22,12 @@ CREATE TABLE finOrient (IDfin INTEGER, orient INTEGER, nr INTEGER, angOstrEst DO
 -- Thermal bridges: the catalogue and the placed ones with their length.
 CREATE TABLE ponti (ID INTEGER, descr TEXT, psi DOUBLE);
 CREATE TABLE ponProg (IDpon INTEGER, IDprog INTEGER, IDzona INTEGER, IDstrutt INTEGER, lungh DOUBLE);
+
+-- Ground and crawl space of each zone (ID): one row per element (tipoPar 1 floor, 2 wall, 3 suspended floor).
+CREATE TABLE terra (ID INTEGER, IDterr INTEGER, Bvesp INTEGER, tipo INTEGER, tipoPar INTEGER, descr TEXT, spess DOUBLE,
+  chi DOUBLE, U DOUBLE, area DOUBLE, lungh DOUBLE, tipoTerr INTEGER, lambda DOUBLE, V DOUBLE, eps DOUBLE, rho DOUBLE, cp DOUBLE);
+
+-- Overhangs, fins and obstructions of the placed walls (tipo 1) and windows (tipo 0) per orientation 0..8.
+CREATE TABLE ombre (tipo INTEGER, ID INTEGER, orient INTEGER, Gamma DOUBLE, Lw DOUBLE, Hw DOUBLE, Bovh INTEGER, Dovh DOUBLE,
+  Lovh DOUBLE, BfinR INTEGER, DfinR DOUBLE, LfinR DOUBLE, BfinL INTEGER, DfinL DOUBLE, LfinL DOUBLE, Bobst INTEGER,
+  Lobst DOUBLE, Hobst DOUBLE, H0 DOUBLE);

@@ -50,6 +50,7 @@ Namespace Global.it.anit.base
         Private mOmbre As New ClsOmbre
         Public Sub New(ByVal clima As ClsClimaOra)
             mClima = clima
+            mOmbre.Clima = clima
             For i As Integer = 0 To 8
                 OmbreOra(i) = New ClsOmbreOra(clima)
             Next

@@ -373,6 +373,7 @@ Namespace Global.it.anit.base
             TSTRUTT = 1
         End Enum
         Public Sub New(ByVal clima As ClsClimaOra)
+            Ombre.Clima = clima
         End Sub
         Public tipoDato As Byte
         Public bChius As Byte
