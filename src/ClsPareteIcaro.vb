@@ -139,8 +139,8 @@ Partial Public Class ClsPareteIcaro
 
     ''' <summary>
     ''' Returns a copy holding about half the heat capacity. Whole layers are stripped from the
-    ''' front while Chi stays at or above half, then a slice of the source layer at the removed
-    ''' count minus one is put back, sized to the missing capacity.
+    ''' front while Chi stays at or above half, then a slice of the last layer removed is put
+    ''' back, sized to the missing capacity.
     ''' </summary>
     Public Shadows Function CloneDiv(ByVal Binv As Byte) As ClsPareteIcaro
 
@@ -164,7 +164,7 @@ Partial Public Class ClsPareteIcaro
         im -= 1
         If im >= 0 Then
             Dim ss As Double = ok - par.Chi
-            Dim mat As it.anit.base.ClsMateriale = materiali(im).Clone
+            Dim mat As it.anit.base.ClsMateriale = materiali(If(Binv = 1, materiali.Count - 1 - im, im)).Clone
             ' Thickness that gives capacity ss: ss=50, Rho=2000 and C=1000 give
             ' 1000*50/(2000*1000)=0.025.
             mat.Spess = 1000 * ss / (mat.Rho * mat.C)

@@ -31,7 +31,7 @@ Public Class ClsTerraDina
   End Sub
   ''' <summary>
   ''' Terra is assigned last because its setter copies Chi and Res onto the cloned Pavimento and
-  ''' Muri(0). Derived values stay empty until CalcLs runs.
+  ''' Muri(0); CalcLs then gives the derived values.
   ''' </summary>
   Public Function Clone() As ClsTerraDina
     Dim t As New ClsTerraDina(mBvesp)
@@ -42,7 +42,10 @@ Public Class ClsTerraDina
     t.TipoScherm = TipoScherm
     t.Fw = Fw
     t.Eps = Eps
+    t.Vvent = Vvent
+    t.ponti = ponti.Select(Function(p) p.Clone).ToList
     t.Terra = Terra.Clone()
+    t.CalcLs()
     Return t
   End Function
   Private Sub DefPavTerra()

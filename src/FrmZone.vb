@@ -53,11 +53,11 @@ Public Class FrmZone
     Public Sub Aggiungi(ByVal zo As ClsZonaDina)
 
         Prog.edif.zone.Add(zo)
-        ' The new zone is already in the list, so the loop visits it too. Example: with 2 zones
-        ' already present, each old zone gains one ClsStrutt and the new one gains 4.
+        ' Every zone holds one ClsStrutt toward each zone: each old zone gains one, and the new
+        ' one (or a duplicate, which keeps the copied ones) is filled up to the count of zones.
         For Each z As ClsZonaDina In Prog.edif.zone
-            zo.struttInt.Add(New ClsStrutt)
-            z.struttInt.Add(New ClsStrutt)
+            If zo.struttInt.Count < Prog.edif.zone.Count Then zo.struttInt.Add(New ClsStrutt)
+            If z IsNot zo Then z.struttInt.Add(New ClsStrutt)
         Next
 
         ' Tree nodes under ndZoneH follow the order of Prog.edif.zone, so the new zone is last in
@@ -93,6 +93,9 @@ Public Class FrmZone
                 Else
                     If MessageBox.Show(String.Format("Eliminare la zona '{0}'?", Prog.edif.zone(iz).Descr), "Elimina", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.No Then Exit Sub
                     Prog.edif.zone.RemoveAt(iz)
+                    For Each z In Prog.edif.zone
+                        z.struttInt.RemoveAt(iz)
+                    Next
                     ' The zone is already gone from the list, but its tree node is still at index
                     ' iz.
                     Dim udNodo = FrmMainIcaro.TrvProg.Nodes(0).Nodes("ndInvolucro").Nodes("ndZoneH").Nodes.OfType(Of TreeNode).ElementAt(iz)

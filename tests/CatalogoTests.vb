@@ -73,7 +73,7 @@ Public Class CatalogoTests
     ''' Outer 0.10 m of mineral wool (λ 0.04, ρ 40, c 1030), inner 0.20 m of concrete (λ 2.3,
     ''' ρ 2300, c 1000), vertical.
     ''' </summary>
-    Private Shared Function Muro(ByVal descr As String) As ClsPareteIcaro
+    Friend Shared Function Muro(ByVal descr As String) As ClsPareteIcaro
         Dim par As New ClsPareteIcaro(Prog.climaOra) With {.Descr = descr, .Orient = 1}
         par.materiali.Add(New ClsMateriale With {.Descr = "Lana minerale", .Spess = 0.1, .Lambda = 0.04, .Rho = 40, .C = 1030})
         par.materiali.Add(New ClsMateriale With {.Descr = "Calcestruzzo", .Spess = 0.2, .Lambda = 2.3, .Rho = 2300, .C = 1000})

@@ -81,8 +81,11 @@ Namespace Global.it.anit.base
 
     Public NotInheritable Class AnitStringhe
         Public Shared mSdestUso() As String = ZenvozoStringhe.mSdestUso
+        ''' <summary>
+        ''' Name of use i (1-based); none for a zone whose use is not chosen yet (0).
+        ''' </summary>
         Public Shared Function SdestUso(ByVal i As Byte) As String
-            Return mSdestUso(i - 1)
+            Return If(i > 0, mSdestUso(i - 1), Nothing)
         End Function
         Public Shared Function periodiRiscaldamento(ByVal Zc As String) As (Ini As Date, Fin As Date)
             Return ZenvozoStringhe.periodiRiscaldamento(Zc)

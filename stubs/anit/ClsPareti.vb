@@ -298,17 +298,17 @@ Namespace Global.it.anit.base
         End Function
         ''' <summary>
         ''' EN ISO 6946 from the layers: R = Rsi + Σ s/λ + Rse, U = 1/R; also thickness and Chi. The
-        ''' layers' own resistance (surface to surface) stays in mRes. Without layers U and Chi are
-        ''' kept, and mRes follows from U.
+        ''' layers' own resistance (surface to surface) stays in mRes. Without layers U is kept, and
+        ''' mRes follows from U; Chi, the layers' sum, is then 0 (CloneDiv strips layers to halve it).
         ''' </summary>
         Public Overridable Sub CalcU()
+            Chi = materiali.Sum(Function(m) m.Chi)
             If Not materiali.Any Then
                 mRes = If(mU > 0, 1 / mU - Rsi - Rse, 0)
                 Exit Sub
             End If
             mRes = materiali.Sum(Function(m) m.Res)
             Spess = materiali.Sum(Function(m) m.Spess)
-            Chi = materiali.Sum(Function(m) m.Chi)
             U = 1 / (Rsi + mRes + Rse)
         End Sub
         ''' <summary>

@@ -129,7 +129,8 @@ Namespace Global.it.anit.base
             End Set
         End Property
         ''' <summary>
-        ''' Wind shielding of the crawl space: 0 exposed, 1 average, 2 sheltered.
+        ''' Wind shielding of the crawl space: 0 sheltered, 1 average, 2 exposed; sets its wind
+        ''' shielding factor fw 0.02, 0.05, 0.10 (EN ISO 13370).
         ''' </summary>
         Public Property TipoScherm As Integer
             Get
@@ -137,6 +138,7 @@ Namespace Global.it.anit.base
             End Get
             Set(value As Integer)
                 mTipoScherm = value
+                Fw = {0.02, 0.05, 0.1}(value)
             End Set
         End Property
         Public Property Fw As Double
@@ -145,6 +147,7 @@ Namespace Global.it.anit.base
             End Get
             Set(value As Double)
                 mFw = value
+                CalcHV()
             End Set
         End Property
         ''' <summary>
