@@ -305,8 +305,7 @@ Public Class FrmFlussoVent
 
         If result.ChartElementType = ChartElementType.DataPoint Then
             Dim dp As DataPoint = result.Series.Points(result.PointIndex)
-            ' The X value is an hour index, which OraToData turns back into a date and time.
-            Dim tsp As DateTime = OraToData(CInt(dp.XValue))
+            Dim tsp As DateTime = Date.FromOADate(dp.XValue)
             Dim portata As Double = dp.YValues(0)
             tooltipText = String.Format("Giorno: {0}{1}Valore: {2} m³/ora", tsp.ToString("dd/MM HH:mm"), vbCrLf, portata.ToString("0.0"))
 

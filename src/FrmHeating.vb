@@ -399,8 +399,7 @@ Public Class FrmHeating
         If result.ChartElementType = ChartElementType.DataPoint Then
             Dim series As Series = result.Series
             Dim point As DataPoint = series.Points(result.PointIndex)
-            ' The X value is an hour index, turned into a date by OraToData.
-            Dim x = ZenvozoUtil.OraToData(CInt(point.XValue)).ToString("dd/MM HH:mm")
+            Dim x = Date.FromOADate(point.XValue).ToString("dd/MM HH:mm")
             Dim y = point.YValues(0)
             ' The unit comes from the Y axis title with brackets removed, e.g. "[W]" becomes "W".
             Dim unit = chart.ChartAreas(0).AxisY.Title.Replace("[", "").Replace("]", "")

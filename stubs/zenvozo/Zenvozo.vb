@@ -101,16 +101,18 @@ Namespace Global.it.zenvozo.base
             "E.7 Scuole", "E.8 Attività industriali e artigianali"}
 
         ''' <summary>
-        ''' Heating season of climatic zone Zc by DPR 412/93 (zone F: the whole year).
+        ''' Heating season of climatic zone Zc by DPR 412/93 (zone F: the whole year). A season
+        ''' over the year end starts in the year before, as the date pickers (from 2014) and the
+        ''' charts take it.
         ''' </summary>
         Public Function periodiRiscaldamento(ByVal Zc As String) As (Ini As Date, Fin As Date)
             Dim a As Integer = ZenvozoUtil.annoRif
             Select Case Zc
-                Case "A" : Return (New Date(a, 12, 1), New Date(a, 3, 15))
-                Case "B" : Return (New Date(a, 12, 1), New Date(a, 3, 31))
-                Case "C" : Return (New Date(a, 11, 15), New Date(a, 3, 31))
-                Case "D" : Return (New Date(a, 11, 1), New Date(a, 4, 15))
-                Case "E" : Return (New Date(a, 10, 15), New Date(a, 4, 15))
+                Case "A" : Return (New Date(a - 1, 12, 1), New Date(a, 3, 15))
+                Case "B" : Return (New Date(a - 1, 12, 1), New Date(a, 3, 31))
+                Case "C" : Return (New Date(a - 1, 11, 15), New Date(a, 3, 31))
+                Case "D" : Return (New Date(a - 1, 11, 1), New Date(a, 4, 15))
+                Case "E" : Return (New Date(a - 1, 10, 15), New Date(a, 4, 15))
                 Case Else : Return (New Date(a, 1, 1), New Date(a, 12, 31))
             End Select
         End Function
@@ -214,29 +216,35 @@ Namespace Global.it.zenvozo.base
         End Sub
 
         ''' <summary>
-        ''' Axes for the days dtIni to dtFin and the values yMin to yMax, in unita.
+        ''' Date axis for the days dtIni to dtFin (dtIni may be in the year before, for a period over
+        ''' the year end), value axis from yMin to yMax (in either order) titled [unita].
         ''' </summary>
         Public Sub DisegnaArea(ByVal chr As Chart, ByVal dtIni As Date, ByVal dtFin As Date, ByVal yMin As Double, ByVal yMax As Double, ByVal unita As String)
             If chr.ChartAreas.Count = 0 Then chr.ChartAreas.Add(New ChartArea)
-            If yMax <= yMin Then yMax = yMin + 1
+            If dtFin < dtIni Then dtFin = dtIni
             With chr.ChartAreas(0)
-                .AxisX.Minimum = OraToData(DataToOra(dtIni) - 23).ToOADate
-                .AxisX.Maximum = OraToData(DataToOra(dtFin) + 1).ToOADate
+                .AxisX.Minimum = dtIni.Date.ToOADate
+                .AxisX.Maximum = dtFin.Date.AddDays(1).ToOADate
                 .AxisX.LabelStyle.Format = "dd/MM"
-                .AxisY.Minimum = Math.Floor(yMin)
-                .AxisY.Maximum = Math.Ceiling(yMax)
-                .AxisY.Title = unita
+                .AxisY.Minimum = Math.Floor(Math.Min(yMin, yMax))
+                .AxisY.Maximum = Math.Max(Math.Ceiling(Math.Max(yMin, yMax)), .AxisY.Minimum + 1)
+                .AxisY.Title = "[" & unita & "]"
             End With
         End Sub
 
         ''' <summary>
-        ''' The hours of the days dtIni to dtFin of valori, times fattore, as the series' points.
+        ''' The hours of the days dtIni to dtFin of valori, times fattore, as the series' points at
+        ''' the start of each hour; a day of the year before takes the same day's hours.
         ''' </summary>
         Public Sub DisegnaVett(ByVal serie As Series, ByVal dtIni As Date, ByVal dtFin As Date, ByVal valori() As Double, ByVal fattore As Double)
             serie.Points.Clear()
-            For i As Integer = DataToOra(dtIni) - 23 To DataToOra(dtFin)
-                serie.Points.AddXY(OraToData(i), valori(i) * fattore)
-            Next
+            Dim d As Date = dtIni.Date
+            While d <= dtFin
+                For h As Integer = 1 To 24
+                    serie.Points.AddXY(d.AddHours(h - 1), valori(DataToOra(d) - 24 + h) * fattore)
+                Next
+                d = d.AddDays(1)
+            End While
         End Sub
 
     End Module
