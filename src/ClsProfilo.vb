@@ -195,6 +195,7 @@ Public Class ClsProfilo
         dr = comSQL.ExecuteReader()
         dr.Read()
         Descr = dr("descr").ToString()
+        mTipo = CByte(dr("tipo"))
         ' The property setter already runs CalcVal here with the old rules. The rules are loaded
         ' below, then CalcVal runs again.
         ValDef = CDbl(dr("valDef"))

@@ -351,7 +351,7 @@ Public Class FrmCooling
 
         'Attivazione del form di gestione degli archivi
         If FrmArchProfili.ShowDialog = DialogResult.OK Then
-            Dim profile = FrmArchProfili.profilo
+            If tipoArch = 3 Then zona.ThetaSetC = FrmArchProfili.profilo Else zona.PhiPnC = FrmArchProfili.profilo
             'Dobbiamo caricare solo il tab
             carica.Invoke()
             controlloVisual.Invoke()

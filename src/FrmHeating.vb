@@ -332,7 +332,7 @@ Public Class FrmHeating
         FrmArchProfili.CboTipo.SelectedIndex = -1
         FrmArchProfili.CboTipo.SelectedIndex = tipo
         If FrmArchProfili.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Dim profilo = FrmArchProfili.profilo
+            If tipo = 3 Then zona.ThetaSetH = FrmArchProfili.profilo Else zona.PhiPnH = FrmArchProfili.profilo
             caric.Invoke
             visual.Invoke
         End If
