@@ -87,6 +87,10 @@ Public Class ProfiliTests
                        Dim punti = f.ChrThetaSet.Series("serieH").Points
                        Assert.Equal(8760, punti.Count)
                        Assert.Equal(18.0, punti.First(Function(p) Date.FromOADate(p.XValue) = #3/2/2015 10:00:00 AM#).YValues(0))
+                       ' The heating season of zone E, over the year end.
+                       Prog.climaOra.Zc = "E"
+                       f.rbtRisc.Checked = True
+                       Assert.Equal(183 * 24, punti.Count)
                    End Sub)
     End Sub
 

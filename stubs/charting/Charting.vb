@@ -583,8 +583,9 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
                     For i As Integer = 0 To s.Points.Count - 1
                         Dim p = s.Points(i)
                         If Double.IsNaN(p.YValues(0)) Then Continue For
-                        Dim r = If(s.ChartType = SeriesChartType.Line OrElse s.ChartType = SeriesChartType.Point, RettPunto(a, s, p), RettColonna(a, s, p, colonne, somme))
-                        Dim d = If(r.Contains(x, y), 0, Math.Sqrt((r.X + r.Width / 2 - x) ^ 2 + (r.Y + r.Height / 2 - y) ^ 2))
+                        Dim bPunto = s.ChartType = SeriesChartType.Line OrElse s.ChartType = SeriesChartType.Point
+                        Dim r = If(bPunto, RettPunto(a, s, p), RettColonna(a, s, p, colonne, somme))
+                        Dim d = If(Not bPunto AndAlso r.Contains(x, y), 0, Math.Sqrt((r.X + r.Width / 2 - x) ^ 2 + (r.Y + r.Height / 2 - y) ^ 2))
                         If d < dMin Then
                             dMin = d
                             migliore = New HitTestResult With {.ChartElementType = ChartElementType.DataPoint, .Series = s, .PointIndex = i}
