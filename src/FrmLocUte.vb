@@ -5,7 +5,6 @@ Public Class FrmLocUte
     Private cnn As OleDbConnection
     Public Sub New()
 
-        cnn = New OleDbConnection(Prog.climaOra.ConnStrUte)
         ' Chiamata richiesta da Progettazione Windows Form.
         InitializeComponent()
         AnitForm.ColForm(Me, My.Resources.icaro, applCol)
@@ -14,7 +13,8 @@ Public Class FrmLocUte
     End Sub
     Private Sub FrmLocUte_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' The connection stays open from Load until Closed, and both Carica and the delete handler
-        ' rely on that.
+        ' rely on that. It is made anew on every opening, as Closed disposes it.
+        cnn = New OleDbConnection(Prog.climaOra.ConnStrUte)
         cnn.Open()
         Carica()
     End Sub

@@ -1,0 +1,198 @@
+Imports System.Reflection
+Imports Microsoft.Office.Interop
+
+Public Class ClimaTests
+
+    Private Shared Function Clima(ByVal main As FrmMainIcaro) As FrmClima
+        main.TrvProg.SelectedNode = main.TrvProg.Nodes(0).Nodes("ndClima")
+        Return Forms.FrmClima
+    End Function
+
+    Private Shared Sub Scegli(ByVal cbo As ComboBox, ByVal testo As String)
+        cbo.SelectedItem = cbo.Items.Cast(Of Object).First(Function(o) o.ToString.StartsWith(testo))
+    End Sub
+
+    ''' <summary>
+    ''' A key typed in a box, as the coordinates are taken on KeyUp.
+    ''' </summary>
+    Private Shared Sub Digita(ByVal txt As TextBox, ByVal testo As String)
+        txt.Text = testo
+        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(txt, {New KeyEventArgs(Keys.D0)})
+    End Sub
+
+    <Fact>
+    Sub LaSceltaDelLuogoCambiaIDatiClimatici()
+        SuFinestre(Sub()
+                       Dim f = Clima(Principale())
+                       Scegli(f.cboProv, "BL")
+                       Assert.Equal({"3043", "F", "365"}, {f.lblGG.Text, f.lblZona.Text, f.lblDrisc.Text})
+                       Assert.Equal((-1.0).ToString("0.0"), f.grdIrr.Rows(0).Cells(0).Value)
+                       ' Cortina, 841 m above Belluno: 1 °C colder every 178 m.
+                       Scegli(f.cboComune, "Cortina")
+                       Assert.Equal({"4433", "1224"}, {f.lblGG.Text, f.txtAlt.Text})
+                       Assert.Equal((-1 - 841 / 178).ToString("0.0"), f.grdIrr.Rows(0).Cells(0).Value)
+                       f.txtAlt.Text = "2000"
+                       Assert.Equal((-1 - 1617 / 178).ToString("0.0"), f.grdIrr.Rows(0).Cells(0).Value)
+                       f.rbtGGnorma.Checked = True
+                       Assert.True(CDbl(f.lblGG.Text) > 6000)
+
+                       ' Milano, then Bergamo's data at Milano's altitude.
+                       Scegli(f.cboProv, "MI")
+                       Assert.Equal({"E", "183", "122"}, {f.lblZona.Text, f.lblDrisc.Text, f.txtAlt.Text})
+                       Dim gg = f.lblGG.Text
+                       Scegli(f.cboProv2, "BG")
+                       Assert.Equal((2.5 + 127 / 178).ToString("0.0"), f.grdIrr.Rows(0).Cells(0).Value)
+                       Assert.NotEqual(gg, f.lblGG.Text)
+                       f.rbtGGdpr.Checked = True
+                       Assert.Equal("2404", f.lblGG.Text)
+
+                       ' Further south a south wall gets more sun in June, less in December.
+                       Dim sudGiu = Prog.climaOra.Irr(6, 1), sudDic = Prog.climaOra.Irr(12, 1)
+                       Digita(f.txtLatGr, "38")
+                       Assert.True(Prog.climaOra.Irr(6, 1) < sudGiu AndAlso Prog.climaOra.Irr(12, 1) < sudDic)
+                       ' One hour more of time zone puts the sun's highest hour one hour later.
+                       Dim noon = Function() Enumerable.Range(171 * 24 + 1, 24).OrderBy(Function(t) -Prog.climaOra.RadDirHora(t)).First
+                       Dim prima = noon()
+                       f.CboFuso.SelectedItem = "+2"
+                       Assert.Equal(prima + 1, noon())
+                   End Sub)
+    End Sub
+
+    <Fact(Skip:="Mono's System.Windows.Forms.DataVisualization throws NotImplementedException on adding a chart's area, legend or series")>
+    Sub IlClimaOrarioSiVede()
+        SuFinestre(Sub()
+                       Dim f = Clima(Principale())
+                       Scegli(f.cboProv, "PA")
+                       f.BtnRad.PerformClick()
+                       Dim serie = Forms.FrmRadI.ChrTe.Series("serieTeOra")
+                       Assert.Equal(8760, serie.Points.Count)
+                       Assert.Equal(Prog.climaOra.TeMax, serie.Points.Max(Function(p) p.YValues(0)), 6)
+                       Assert.True(Forms.FrmRadI.ChrRad.Series("serieRad").Points.Max(Function(p) p.YValues(0)) > 500)
+                   End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A workbook in the import layout: temperature half the hour of the day, beam 500 W/m² at
+    ''' noon, diffuse 100 W/m² from 8 to 16.
+    ''' </summary>
+    Private Shared Function Cartella() As String
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath, "Prova clima.xlsx")
+        Dim v(8760, 2) As Object
+        v(0, 0) = "Te" : v(0, 1) = "Dir" : v(0, 2) = "Diff"
+        For ora = 1 To 8760
+            Dim h = (ora - 1) Mod 24
+            v(ora, 0) = h / 2 : v(ora, 1) = If(h = 12, 500, 0) : v(ora, 2) = If(h >= 8 AndAlso h <= 16, 100, 0)
+        Next
+        Dim wb = New Excel.Application().Workbooks.Add
+        wb.Worksheets(1).Range("A1").Resize(8761, 3).Value = v
+        wb.SaveAs(file)
+        Return file
+    End Function
+
+    <Fact>
+    Sub UnaCartellaDiventaUnaLocalitaUtente()
+        Dim file = Cartella()
+        SuFinestre(Sub()
+                       Dim f = Clima(Principale())
+                       ' The file dialog: its name box and its Open button.
+                       AllaProssimaFinestra(Of Form)(Sub(dlg)
+                                                         AllaProssimaFinestra(Of FrmImportaExcel)(Sub(imp)
+                                                                                                      Assert.Equal("Prova clima", imp.TxtNome.Text)
+                                                                                                      imp.TxtNome.Text = "Località di prova"
+                                                                                                      imp.BtnOK.PerformClick()
+                                                                                                  End Sub)
+                                                         Dim tutti As Func(Of Control, IEnumerable(Of Control)) = Nothing
+                                                         tutti = Function(c) c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(tutti(x)))
+                                                         tutti(dlg).OfType(Of ComboBox).First(Function(c) c.Text = "").Text = file
+                                                         tutti(dlg).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+                                                     End Sub)
+                       f.RbtClimaUte.Checked = True
+                       f.BtnExcel.PerformClick()
+                       Scegli(f.CboLoc, "Località di prova")
+                       Assert.Equal(1, Prog.climaOra.Bute)
+                       Assert.Equal(6.5, Prog.climaOra.TeOra(14))
+                       Assert.Equal(5.75.ToString("0.0"), f.grdIrr.Rows(0).Cells(0).Value)
+                       ' January: 31 days of 500 + 9 × 100 Wh/m².
+                       Assert.Equal(1.4, Prog.climaOra.Irr(1, 0), 6)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Sub SiEliminaUnaLocalitaUtenteAncheAllaSecondaApertura()
+        SuFinestre(Sub()
+                       Dim f = Clima(Principale())
+                       Using cnn As New SQLite.SQLiteConnection(Prog.climaOra.ConnStrUte)
+                           cnn.Open()
+                           Call New SQLite.SQLiteCommand("INSERT INTO localita (nome) VALUES ('Da eliminare')", cnn).ExecuteNonQuery()
+                       End Using
+                       f.RbtClimaUte.Checked = True
+                       AllaProssimaFinestra(Of FrmLocUte)(Sub(d) d.Close())
+                       f.BtnDbUte.PerformClick()
+                       Dim rimaste As List(Of String) = Nothing
+                       AllaProssimaFinestra(Of FrmLocUte)(Sub(d)
+                                                              AllaProssimaFinestra(Of Form)(Sub(msg) msg.DialogResult = DialogResult.Yes)
+                                                              Dim riga = d.GrdLoc.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = "Da eliminare").Index
+                                                              GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d.GrdLoc, {New DataGridViewCellEventArgs(1, riga)})
+                                                              rimaste = d.GrdLoc.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToList
+                                                              d.Close()
+                                                          End Sub)
+                       f.BtnDbUte.PerformClick()
+                       Assert.DoesNotContain("Da eliminare", rimaste)
+                       Assert.DoesNotContain("Da eliminare", f.CboLoc.Items.Cast(Of Object).Select(Function(o) o.ToString))
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Sub GradiGiornoPerFonte()
+        SuFinestre(Sub()
+                       Prog.climaOra.Sigla = "MI"
+                       Assert.Equal(2404, Prog.climaOra.GG)
+                       ' UNI 10349: 15 October to 15 April (zone E) of 20 °C less Milano's monthly means.
+                       Prog.climaOra.IndGG = 1
+                       Dim atteso = 31 * 18.3 + 28 * 15.8 + 31 * 10.8 + 15 * 6 + 17 * 6 + 30 * 12.1 + 31 * 16.9
+                       Assert.Equal(atteso, Prog.climaOra.GG, 6)
+                       Assert.Equal({"E", "183"}, {Prog.climaOra.Zc, Prog.climaOra.Drisc.ToString})
+                   End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Milano (45°28' N, 9°11' E, UTC+1), 21 June (day 172), by EN ISO 52010-1 worked by hand:
+    ''' declination 23.441°, equation of time 1.852 min; at 12:30 the solar time is 12:04.9, so the
+    ''' sun stands 67.952° high, 2.984° west of south; at 8:30 38.104° high, 85.627° east.
+    ''' </summary>
+    <Fact>
+    Sub SoleEIrradianzaSuSudEOrizzontale()
+        SuFinestre(Sub()
+                       Dim c = Prog.climaOra
+                       c.Sigla = "MI"
+                       Dim s = c.PosSole(172, 12)
+                       Assert.Equal(67.952, s(0) * 180 / Math.PI, 3)
+                       Assert.Equal(2.984, s(1) * 180 / Math.PI, 3)
+                       s = c.PosSole(172, 8)
+                       Assert.Equal(38.104, s(0) * 180 / Math.PI, 3)
+                       Assert.Equal(-85.627, s(1) * 180 / Math.PI, 3)
+                       ' Hour 12:00-13:00 of 21 June: horizontal = beam + diffuse; south wall = beam
+                       ' times cos(incidence) / sin(altitude) + half the diffuse + half the ground's 0.2.
+                       Dim t = 171 * 24 + 13, dir = c.RadDirHora(t), diff = c.RadDiffHora(t)
+                       s = c.PosSole(172, 12)
+                       Assert.Equal(dir + diff, c.RadOraOrient(t, 0), 6)
+                       Assert.Equal(dir * Math.Cos(s(0)) * Math.Cos(s(1)) / Math.Sin(s(0)) + diff / 2 + 0.2 * (dir + diff) / 2, c.RadOraOrient(t, 1), 6)
+                       ' The hours of June give back the month's 5.9 kWh/m² a day on the horizontal.
+                       Assert.Equal(30 * 5900, c.RadOraOrient(0).Skip(151 * 24 + 1).Take(30 * 24).Sum, 6)
+                       Assert.Equal(Math.PI / 2 - s(0), c.AngSole(s(0), s(1), 0, 0), 9)
+                   End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' EN 16798-1, alpha 0.8: on 3 February Milano's running mean is 0.36 of February's 4.2 °C and
+    ''' 0.64 of January's 1.7 °C.
+    ''' </summary>
+    <Fact>
+    Sub MediaMobileDellaTemperaturaEsterna()
+        SuFinestre(Sub()
+                       Prog.climaOra.Sigla = "MI"
+                       Assert.Equal(0.36 * 4.2 + 0.64 * 1.7, Prog.climaOra.TeRm(33 * 24 + 12), 2)
+                   End Sub)
+    End Sub
+
+End Class
