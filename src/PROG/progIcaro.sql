@@ -31,3 +31,7 @@ CREATE TABLE terra (ID INTEGER, IDterr INTEGER, Bvesp INTEGER, tipo INTEGER, tip
 CREATE TABLE ombre (tipo INTEGER, ID INTEGER, orient INTEGER, Gamma DOUBLE, Lw DOUBLE, Hw DOUBLE, Bovh INTEGER, Dovh DOUBLE,
   Lovh DOUBLE, BfinR INTEGER, DfinR DOUBLE, LfinR DOUBLE, BfinL INTEGER, DfinL DOUBLE, LfinL DOUBLE, Bobst INTEGER,
   Lobst DOUBLE, Hobst DOUBLE, H0 DOUBLE);
+
+-- Climate choice of the project (ClsClimaOra.Salva writes one row, Apri reads it).
+CREATE TABLE clima (Bute INTEGER, sigla TEXT, siglaRif TEXT, IDcomune INTEGER, IDloc INTEGER, alt DOUBLE,
+  latGr DOUBLE, latMin INTEGER, longGr DOUBLE, longMin INTEGER, fuso INTEGER, indGG INTEGER);
