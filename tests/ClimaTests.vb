@@ -58,7 +58,7 @@ Public Class ClimaTests
                    End Sub)
     End Sub
 
-    <Fact(Skip:="Mono's System.Windows.Forms.DataVisualization throws NotImplementedException on adding a chart's area, legend or series")>
+    <Fact>
     Sub IlClimaOrarioSiVede()
         SuFinestre(Sub()
                        Dim f = Clima(Principale())

@@ -87,8 +87,8 @@ Public Class ProfiliTests
                        Dim punti = f.ChrThetaSet.Series("serieH").Points
                        Assert.Equal(8760, punti.Count)
                        Assert.Equal(18.0, punti.First(Function(p) Date.FromOADate(p.XValue) = #3/2/2015 10:00:00 AM#).YValues(0))
-                       ' The heating season of zone E, over the year end.
-                       Prog.climaOra.Zc = "E"
+                       ' The heating season of zone E (Milano), over the year end.
+                       Prog.climaOra.Sigla = "MI"
                        f.rbtRisc.Checked = True
                        Assert.Equal(183 * 24, punti.Count)
                    End Sub)
@@ -173,7 +173,7 @@ Public Class ProfiliTests
     Sub FlussiDaEsternoDaAltraZonaEPretrattati()
         SuFinestre(Sub()
                        Dim f = Schermata(Function() Forms.FrmVent, "Giorno", "Notte")
-                       Prog.climaOra.RhoA = 1.2
+                       Prog.climaOra.Sigla = "MI"
                        For Each prov In {0, 1, 2}
                            Dialogo(Of FrmFlussoVent)(Sub(v)
                                                                       Scrivi(v.TxtDescr, "Flusso " & prov)
@@ -193,8 +193,8 @@ Public Class ProfiliTests
                        Assert.Equal({"Temperatura esterna", "Zona Notte", "16°C"}, f.GrdVent.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)))
                        ' Monday 5 January, noon: 180 m³/h; Tuesday: 90 m³/h; as W/K.
                        Dim lun = AnitUtil.DataToOra(#1/5/2015#) - 12
-                       Assert.Equal(0.05 * 1006 * 1.2, ve(0)(lun), 6)
-                       Assert.Equal(0.025 * 1006 * 1.2, ve(0)(lun + 24), 6)
+                       Assert.Equal(0.05 * 1006 * Prog.climaOra.RhoA, ve(0)(lun), 6)
+                       Assert.Equal(0.025 * 1006 * Prog.climaOra.RhoA, ve(0)(lun + 24), 6)
                    End Sub)
     End Sub
 

@@ -516,7 +516,8 @@ Namespace Global.it.anit.base
         End Function
         Private Shared Function InPeriodo(ByVal g As Integer, ByVal zc As String) As Boolean
             Dim p = ZenvozoStringhe.periodiRiscaldamento(zc), d As Date = New Date(ZenvozoUtil.annoRif, 1, 1).AddDays(g - 1)
-            Return If(p.Ini <= p.Fin, d >= p.Ini AndAlso d <= p.Fin, d >= p.Ini OrElse d <= p.Fin)
+            Dim ini As New Date(ZenvozoUtil.annoRif, p.Ini.Month, p.Ini.Day)
+            Return If(ini <= p.Fin, d >= ini AndAlso d <= p.Fin, d >= ini OrElse d <= p.Fin)
         End Function
 
         Protected Overrides Sub Calcola()

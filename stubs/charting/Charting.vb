@@ -434,7 +434,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
                     Using b As New SolidBrush(voci(i).Colore)
                         g.FillRectangle(b, x + 4, y + 4, 16, Font.Height - 6)
                     End Using
-                    TextRenderer.DrawText(g, voci(i).Testo, Font, New Point(x + 24, y + 1), ForeColor)
+                    TextRenderer.DrawText(g, voci(i).Testo, Font, New Drawing.Point(x + 24, y + 1), ForeColor)
                     If lg.Docking = Docking.Top OrElse lg.Docking = Docking.Bottom Then x += larghe(i) Else y += Font.Height + 4
                 Next
             Next
@@ -468,16 +468,16 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
                     If Not ax.LabelStyle.Enabled Then Continue For
                     Dim sz = TextRenderer.MeasureText(t.Testo, Font)
                     If bX Then
-                        TextRenderer.DrawText(g, t.Testo, Font, New Point(CInt(p - sz.Width / 2), pr.Bottom + 3), ForeColor)
+                        TextRenderer.DrawText(g, t.Testo, Font, New Drawing.Point(CInt(p - sz.Width / 2), pr.Bottom + 3), ForeColor)
                     Else
-                        TextRenderer.DrawText(g, t.Testo, Font, New Point(pr.Left - sz.Width - 3, CInt(p - sz.Height / 2)), ForeColor)
+                        TextRenderer.DrawText(g, t.Testo, Font, New Drawing.Point(pr.Left - sz.Width - 3, CInt(p - sz.Height / 2)), ForeColor)
                     End If
                 Next
                 If ax.Title <> "" Then
                     Dim sz = TextRenderer.MeasureText(ax.Title, Font)
                     If bX Then
                         Dim x = If(ax.TitleAlignment = StringAlignment.Far, pr.Right - sz.Width, If(ax.TitleAlignment = StringAlignment.Near, pr.Left, pr.Left + (pr.Width - sz.Width) \ 2))
-                        TextRenderer.DrawText(g, ax.Title, Font, New Point(x, pr.Bottom + Font.Height + 8), ForeColor)
+                        TextRenderer.DrawText(g, ax.Title, Font, New Drawing.Point(x, pr.Bottom + Font.Height + 8), ForeColor)
                     Else
                         Dim st = g.Save()
                         g.TranslateTransform(pr.Left - 68, pr.Top + (pr.Height + sz.Width) / 2.0F)
@@ -519,7 +519,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
                 End Select
                 For Each p In s.Points.Where(Function(q) q.Label <> "" OrElse s.IsValueShownAsLabel)
                     TextRenderer.DrawText(g, If(p.Label <> "", p.Label, p.YValues(0).ToString), Font,
-                                          New Point(CInt(a.AxisX.ValueToPixelPosition(p.XValue)), CInt(a.AxisY.ValueToPixelPosition(p.YValues(0))) - Font.Height), p.LabelForeColor)
+                                          New Drawing.Point(CInt(a.AxisX.ValueToPixelPosition(p.XValue)), CInt(a.AxisY.ValueToPixelPosition(p.YValues(0))) - Font.Height), p.LabelForeColor)
                 Next
             Next
             g.Clip = clip
