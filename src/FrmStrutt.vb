@@ -149,6 +149,8 @@ Public Class FrmStrutt
                         ' Classes 1 and 2 swap on the mirror side, since 3 - 1 = 2. Other values
                         ' keep what the clone copied.
                         If strutt.pareti(ind).ClassMassa < 3 Then struttSim.pareti(ind).ClassMassa = 3 - strutt.pareti(ind).ClassMassa
+                        ' A floor is a ceiling on the other side, as on Add.
+                        If strutt.pareti(ind).Orient <= 0 Then struttSim.pareti(ind).Orient = -1 - strutt.pareti(ind).Orient
                     End If
                     ScriviRigaPar(strutt.pareti(ind), e.RowIndex)
                     Aggiorna()
@@ -156,7 +158,7 @@ Public Class FrmStrutt
                 Case (15)                                       ' Duplica
                     strutt.pareti.Add(strutt.pareti(ind).Clone(0))
                     ' Both lists grow by one, so their indices stay aligned.
-                    If indConf > 0 Then struttSim.pareti.Add(struttSim.pareti(ind).Clone(1))
+                    If indConf > 0 Then struttSim.pareti.Add(struttSim.pareti(ind).Clone(0))
                     GrdOpa.Rows.Add()
                     ScriviRigaPar(strutt.pareti.Last, GrdOpa.Rows.Count - 1)
                     Aggiorna()
@@ -189,7 +191,7 @@ Public Class FrmStrutt
             strutt.pareti.Add(nuovaParete)
             If indConf > 0 Then
                 Dim nuovaParSim As ClsPareteIcaro = nuovaParete.Clone(1)
-                If nuovaParete.ClassMassa <= 3 Then
+                If nuovaParete.ClassMassa < 3 Then
                     nuovaParSim.ClassMassa = 3 - nuovaParete.ClassMassa                  ' 2021.12
                 End If
                 If nuovaParete.Orient <= 0 Then

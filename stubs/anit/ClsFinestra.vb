@@ -52,7 +52,7 @@ Namespace Global.it.anit.base
             mClima = clima
             mOmbre.Clima = clima
             For i As Integer = 0 To 8
-                OmbreOra(i) = New ClsOmbreOra(clima)
+                OmbreOra(i) = New ClsOmbreOra(clima) With {.Beta = If(i = 0, 0, Math.PI / 2), .Gamma = ClsOmbreOra.GammaOrient(i)}
             Next
         End Sub
         ''' <summary>

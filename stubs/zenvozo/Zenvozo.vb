@@ -178,16 +178,18 @@ Namespace Global.it.zenvozo.base
         End Sub
 
         ''' <summary>
-        ''' A cell's value made a number (decimal comma allowed) and brought into vMin..vMax; a
-        ''' bound is ignored when vMax is not above vMin. Tipo 1 rounds to an integer. A value that
-        ''' is not a number becomes 0.
+        ''' A cell's value made a number (decimal comma allowed) and brought between the two bounds,
+        ''' given in either order (callers pass 0, 90 and 1E9, 0); a bound of -1 stands for none
+        ''' above (-1, 0: zero or more). Tipo 1 rounds to an integer. A value that is not a number
+        ''' becomes 0.
         ''' </summary>
         Public Sub ValCella(ByRef valore As Object, ByVal tipo As Integer, ByVal vMin As Double, ByVal vMax As Double)
             Dim v As Double
             If Not Double.TryParse(VirgPunto(CStr(If(valore, ""))), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, v) Then v = 0
             If tipo = 1 Then v = Math.Round(v)
-            If vMax > vMin Then v = Math.Max(vMin, Math.Min(vMax, v))
-            valore = v
+            Dim lo As Double = Math.Min(vMin, vMax), hi As Double = Math.Max(vMin, vMax)
+            If lo < 0 Then lo = hi : hi = Double.MaxValue
+            valore = Math.Max(lo, Math.Min(hi, v))
         End Sub
 
         ''' <summary>
