@@ -105,7 +105,7 @@ Public Class FrmCalcEdif
         If e.RowIndex >= 0 AndAlso e.ColumnIndex = 0 Then
             Dim indice As Integer = CInt(GrdGruppi.Rows(e.RowIndex).HeaderCell.Value) - 1
             If MessageBox.Show($"Eliminare il raggruppamento '{Prog.edif.gruppi(indice).Descr}'?", "Elimina", MessageBoxButtons.YesNo) = DialogResult.Yes Then
-                Prog.edif.gruppi.RemoveAt(e.RowIndex)
+                Prog.edif.gruppi.RemoveAt(indice)
                 ' A full reload makes the row positions match the list positions again.
                 CaricaGruppi()
             End If
