@@ -74,10 +74,10 @@ Public Class FrmOra
         AnitGraf.AddSerie(ChrTemp, "serieTai", Color.Black, 1, ChartDashStyle.Solid, True)
         AnitGraf.AddSerie(ChrTemp, "serieTmr", Color.Black, 1, ChartDashStyle.Dot, True)
         AnitGraf.AddSerie(ChrTemp, "serieTsup", Color.Black, 1, ChartDashStyle.Dash, True)
-        ChrTemp.Series.Item("serieTop").LegendText = "Temperatura dell'aria esterna"
-        ChrTemp.Series.Item("serieTai").LegendText = "Temperatura operante"
-        ChrTemp.Series.Item("serieTmr").LegendText = "Temperatura dell'aria interna"
-        ChrTemp.Series.Item("serieTsup").LegendText = "Temperatura media radiante"
+        ChrTemp.Series.Item("serieTop").LegendText = "Temperatura operante"
+        ChrTemp.Series.Item("serieTai").LegendText = "Temperatura dell'aria interna"
+        ChrTemp.Series.Item("serieTmr").LegendText = "Temperatura media radiante"
+        ChrTemp.Series.Item("serieTsup").LegendText = "Temperatura superficiale interna"
 
         ChrPhi.Legends.Clear()
         ChrPhi.Legends.Add(New Legend With {.Docking = Docking.Top, .LegendStyle = LegendStyle.Row})
@@ -179,6 +179,10 @@ Public Class FrmOra
             For Each par As ClsPareteIcaro In str.pareti
                 ndSup.Nodes.Add(New TreeNode With {.Text = $"{par.Descr} - verso {ModIcaro.Prog.edif.zone(i - 1).Descr}", .Tag = "Tsup"})
             Next
+        Next
+
+        For Each par As ClsPareteIcaro In zo.divInt.pareti
+            ndSup.Nodes.Add(New TreeNode With {.Text = $"{par.Descr} - divisorio interno", .Tag = "Tsup"})
         Next
 
         'Verso terreno

@@ -16,15 +16,22 @@ Public Class CalcoloTests
     End Sub
 
     ''' <summary>
-    ''' Answers the next message box with the given button and hands back its caption.
+    ''' Answers the next message boxes, one after the other, with the given buttons; the list
+    ''' handed back fills with their captions.
     ''' </summary>
-    Private Shared Function Rispondi(ByVal risposta As DialogResult) As Func(Of String)
-        Dim titolo As String = Nothing
-        AllaProssimaFinestra(Of Form)(Sub(f)
-                                          titolo = f.Text
-                                          f.DialogResult = risposta
-                                      End Sub)
-        Return Function() titolo
+    Private Shared Function Rispondi(ParamArray risposte() As DialogResult) As List(Of String)
+        Dim titoli As New List(Of String)
+        Dim prossima As Action(Of Integer) = Nothing
+        prossima = Sub(n)
+                       If n = risposte.Length Then Exit Sub
+                       AllaProssimaFinestra(Of Form)(Sub(f)
+                                                         titoli.Add(f.Text)
+                                                         prossima(n + 1)
+                                                         f.DialogResult = risposte(n)
+                                                     End Sub)
+                   End Sub
+        prossima(0)
+        Return titoli
     End Function
 
     ''' <summary>
@@ -99,7 +106,7 @@ Public Class CalcoloTests
                        Dim main = Progetto("Giorno")
                        Dim titolo = Rispondi(DialogResult.Yes)
                        Dim f = Apri(Of FrmCalc)(main, "ndCalc")
-                       Assert.Equal("Calcola", titolo())
+                       Assert.Equal({"Calcola"}, titolo)
                        Dim zo = Prog.edif.zone(0)
                        Dim riga = Function(r As Integer) Enumerable.Range(0, 5).Select(Function(k) CDbl(f.GrdRis.Rows(r).Cells(k).Value)).ToArray
                        ' Heating: the largest hourly power [kW], the energy [kWh] as the sum of the
@@ -154,8 +161,119 @@ Public Class CalcoloTests
                        f.GrdGruppi.Sort(f.GrdGruppi.Columns(1), ComponentModel.ListSortDirection.Ascending)
                        Dim titolo = Rispondi(DialogResult.Yes)
                        Evento(f.GrdGruppi, "OnCellClick", New DataGridViewCellEventArgs(0, 0))
-                       Assert.Equal("Elimina", titolo())
+                       Assert.Equal({"Elimina"}, titolo)
                        Assert.Equal("Tutte", Prog.edif.gruppi.Single.Descr)
+                   End Sub)
+    End Sub
+
+    Private Shared Function Valori(ByVal s As DataVisualization.Charting.Series) As IEnumerable(Of Double)
+        Return s.Points.Select(Function(p) p.YValues(0))
+    End Function
+
+    <Fact>
+    Sub AndamentiOrari()
+        SuFinestre(Sub()
+                       Dim main = Progetto("Giorno")
+                       Dim zo = Prog.edif.zone(0)
+                       ' A partition of 10 m² inside the zone, as FrmDiv adds it.
+                       Dim div = Parete("Tramezzo", 1)
+                       div.Area = 10
+                       zo.divInt.pareti.Add(div.CloneDiv(0))
+                       Prog.edif.Calcola(0, 8760)
+                       Dim f = Apri(Of FrmOra)(main, "ndOra")
+                       ' Each of the zone's curves is drawn in the style the legend names it by.
+                       Dim zona = f.TrvRisTemp.Nodes(1)
+                       For Each nodo As TreeNode In zona.Nodes
+                           nodo.Checked = True
+                           Dim s = f.ChrTemp.Series.Skip(4).First
+                           Dim chiave = f.ChrTemp.Series.Take(4).Single(Function(k) k.BorderDashStyle = s.BorderDashStyle AndAlso k.BorderWidth = s.BorderWidth)
+                           Assert.Equal(nodo.Text, chiave.LegendText)
+                           nodo.Checked = False
+                       Next
+                       zona.Nodes(0).Checked = True
+                       Assert.Equal(zo.ThetaOp.Skip(1), Valori(f.ChrTemp.Series("serieTop0")))
+                       ' One node per inner surface, in the order of the zone's surfaces: walls to
+                       ' the south and north, the partition, the windows.
+                       Dim sup = zona.Nodes(3).Nodes
+                       Assert.Equal(zo.Nsup, sup.Count)
+                       sup(3).Checked = True
+                       Assert.Equal(zo.ThetaSupI(3).Skip(1), Valori(f.ChrTemp.Series("serieTsup03")))
+                       Assert.StartsWith("Finestra", sup(3).Text)
+                       ' Loads: the power delivered; radiation: on the south.
+                       f.TrvRisPhi.Nodes(0).Nodes(5).Checked = True
+                       Assert.Equal(zo.PhiDel.Skip(1), Valori(f.ChrPhi.Series("seriePhipn0")))
+                       f.TrvRisRad.Nodes(0).Nodes(1).Checked = True
+                       Assert.Equal(Prog.climaOra.RadOraOrient(1).Skip(1).Take(8760), Valori(f.ChrRad.Series("serieRadTot1")))
+                   End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' FrmOra's export tab: its question answered Yes, the file dialog given the file and its type
+    ''' (0 workbook, 1 text) and saved, then the message boxes that follow answered in turn.
+    ''' </summary>
+    Private Shared Function Esporta(ByVal f As FrmOra, ByVal file As String, ByVal tipo As Integer, ParamArray risposte() As DialogResult) As List(Of String)
+        Dim titoli As List(Of String) = Nothing
+        AllaProssimaFinestra(Of Form)(Sub(m)
+                                          AllaProssimaFinestra(Of Form)(Sub(dlg)
+                                                                            titoli = Rispondi(risposte)
+                                                                            Dim tutti As Func(Of Control, IEnumerable(Of Control)) = Nothing
+                                                                            tutti = Function(c) c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(tutti(x)))
+                                                                            tutti(dlg).OfType(Of ComboBox).First(Function(c) c.Text = "File Excel").SelectedIndex = tipo
+                                                                            tutti(dlg).OfType(Of ComboBox).First(Function(c) c.Text = "").Text = file
+                                                                            tutti(dlg).OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+                                                                        End Sub)
+                                          m.DialogResult = DialogResult.Yes
+                                      End Sub)
+        f.TabOra.SelectedIndex = 3
+        f.TabOra.SelectedIndex = 0
+        Return titoli
+    End Function
+
+    <Fact>
+    Sub SiEsportanoIRisultatiOrari()
+        SuFinestre(Sub()
+                       Dim main = Calcolato("Giorno")
+                       Dim zo = Prog.edif.zone(0)
+                       Dim f = Apri(Of FrmOra)(main, "ndOra")
+                       ' The outdoor temperature, the zone's operative temperature and power, on the
+                       ' first two days.
+                       f.TrvRisTemp.Nodes(0).Nodes(0).Checked = True
+                       f.TrvRisTemp.Nodes(1).Nodes(0).Checked = True
+                       f.TrvRisPhi.Nodes(0).Nodes(5).Checked = True
+                       For Each dtp In {f.DtpFinTemp, f.DtpFinPhi, f.DtpFinRad}
+                           dtp.Value = #1/2/2015#
+                       Next
+                       Dim dir = IO.Path.Combine(IO.Path.GetTempPath, "esporta")
+                       IO.Directory.CreateDirectory(dir)
+                       Dim xlsx = IO.Path.Combine(dir, "orari.xlsx"), txt = IO.Path.Combine(dir, "orari.txt")
+                       IO.File.Delete(xlsx)
+                       Dim titoli = Esporta(f, xlsx, 0)
+                       Dim wb As Excel.Workbook = New Excel.Application().Workbooks.Open(xlsx)
+                       Assert.Equal({"Dati climatici", "Zona 1"}, {wb.Worksheets(1).Name, wb.Worksheets(2).Name})
+                       Dim clima As Object(,) = wb.Worksheets(1).Range("A1").Resize(50, 4).Value
+                       Assert.Equal({"Mese", "Giorno", "Ora", "Temperatura [°C]"}, {clima(1, 1), clima(1, 2), clima(1, 3), clima(1, 4)})
+                       Assert.Equal({1.0, 2.0, 24.0}, {clima(49, 1), clima(49, 2), clima(49, 3)})
+                       Assert.Equal(Prog.climaOra.TeOra(48), clima(49, 4), 12)
+                       Assert.Null(clima(50, 1))
+                       Dim zona As Object(,) = wb.Worksheets(2).Range("I2").Resize(1, 3).Value
+                       Assert.Equal(zo.PhiDel(1), zona(1, 1), 10)
+                       Assert.Equal(zo.ThetaOp(1), zona(1, 2), 12)
+                       Assert.Null(zona(1, 3))
+                       wb.Close()
+                       ' Text: an existing file kept when the overwrite is refused, replaced when
+                       ' it is accepted.
+                       IO.File.WriteAllText(txt, "")
+                       titoli = Esporta(f, txt, 1, DialogResult.Yes, DialogResult.No)
+                       Assert.Equal("", IO.File.ReadAllText(txt))
+                       ' The file is then handed to the shell, which has nothing to open it with here
+                       ' and says so.
+                       titoli = Esporta(f, txt, 1, DialogResult.Yes, DialogResult.Yes, DialogResult.OK)
+                       Assert.Equal({"Save", "Esporta"}, titoli.Take(2))
+                       Dim righe = IO.File.ReadAllLines(txt)
+                       Assert.Equal({"", "DATI CLIMATICI", "", "DATI GIORNO"}, {righe(0), righe(1), righe(51), righe(52)})
+                       Assert.Equal(102, righe.Length)
+                       Assert.StartsWith($"1; 1; 1; {Prog.climaOra.TeOra(1)}; ; ", righe(3))
+                       Assert.StartsWith($"1; 2; 24; ; ; ; ; ; {zo.PhiDel(48)}; {zo.ThetaOp(48)}; ; ; ", righe(101))
                    End Sub)
     End Sub
 
