@@ -360,20 +360,18 @@ Public Class ClsZonaDina
                     PhiH(indice) += PhiDel(indice)
                     If PhiPnH.ValDef > 0 Then
                         ' Example: nrDiv = 10, delivered 5000 W, nominal 10000 W. The yearly class
-                        ' is Fix(9 * 0.5) = 4 and the monthly class is Fix(3 * 0.5) = 1. Full
-                        ' power is clamped to the last class, 9 and 3.
-                        Dim k As Integer = Min(Fix((nrDiv - 1) * PhiH(indice) / PhiPnH.ValDef), nrDiv - 1)
-                        Dim k1 As Integer = Min(Fix(3 * PhiH(indice) / PhiPnH.ValDef), 3)
+                        ' is Fix(10 * 0.5) = 5 (50 to 60%) and the monthly class is Fix(4 * 0.5)
+                        ' = 2 (50 to 75%). Full power is clamped to the last class, 9 and 3.
+                        Dim k As Integer = Min(Fix(nrDiv * PhiH(indice) / PhiPnH.ValDef), nrDiv - 1)
+                        Dim k1 As Integer = Min(Fix(4 * PhiH(indice) / PhiPnH.ValDef), 3)
                         mOreFreqPhiH(k) += 1
                         mOrexMeseFreqPhiH(dt.Month - 1, k1) += 1
                     End If
-                Else
-                    ' Hours with zero delivered power take this branch. With a negative cooling
-                    ' nominal power they are counted in cooling class 0.
+                ElseIf PhiDel(indice) < 0 Then
                     PhiC(indice) += PhiDel(indice)
                     If PhiPnC.ValDef < 0 Then
-                        Dim k As Integer = Min(Fix((nrDiv - 1) * PhiC(indice) / PhiPnC.ValDef), nrDiv - 1)
-                        Dim k1 As Integer = Min(Fix(3 * PhiC(indice) / PhiPnC.ValDef), 3)
+                        Dim k As Integer = Min(Fix(nrDiv * PhiC(indice) / PhiPnC.ValDef), nrDiv - 1)
+                        Dim k1 As Integer = Min(Fix(4 * PhiC(indice) / PhiPnC.ValDef), 3)
                         mOreFreqPhiC(k) += 1
                         mOrexMeseFreqPhiC(dt.Month - 1, k1) += 1
                     End If

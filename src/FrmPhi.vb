@@ -172,8 +172,8 @@ Public Class FrmPhi
     Private Sub VisualizzaOrexMeseFreqPhi()
         If DtpIni.Value <= DtpFin.Value AndAlso CboZona.SelectedIndex >= 0 Then
             Dim zona As ClsZonaDina = Prog.edif.zone(CboZona.SelectedIndex)
-            Dim OrematxH As Double = Enumerable.Range(0, 11).Select(Function(i) Enumerable.Range(0, 3).Sum(Function(j) zona.OrexMeseFreqPhiC(i, j))).Max
-            Dim OrematxC As Double = Enumerable.Range(0, 11).Select(Function(i) Enumerable.Range(0, 3).Sum(Function(j) zona.OrexMeseFreqPhiH(i, j))).Max
+            Dim OrematxH As Double = Enumerable.Range(0, 12).Select(Function(i) Enumerable.Range(0, 4).Sum(Function(j) zona.OrexMeseFreqPhiC(i, j))).Max
+            Dim OrematxC As Double = Enumerable.Range(0, 12).Select(Function(i) Enumerable.Range(0, 4).Sum(Function(j) zona.OrexMeseFreqPhiH(i, j))).Max
             DisegnaAreaOrexMeseFreqPhi(ChrOrexMeseFreqPhi, DtpIni.Value, DtpFin.Value, CInt(OrematxH), CInt(OrematxC))
             DisegnaOrexMeseFreqPhi(ChrOrexMeseFreqPhi, DtpIni.Value, DtpFin.Value, zona.OrexMeseFreqPhiH, zona.OrexMeseFreqPhiC)
         End If

@@ -499,7 +499,7 @@ Module ModGraf
 
         'Punto & Raggio d'Azione 
         Dim x1 = .Minimum
-        Dim x2 = .Interval
+        Dim x2 = .Maximum
         lineSerie.Points.AddXY(x1, m * x1 + b)
         lineSerie.Points.AddXY(x2, m * x2 + b)
 

@@ -277,4 +277,127 @@ Public Class CalcoloTests
                    End Sub)
     End Sub
 
+    <Fact>
+    Sub MappeAnnuali()
+        SuFinestre(Sub()
+                       Dim main = Calcolato("Giorno")
+                       Dim zo = Prog.edif.zone(0)
+                       Dim f = Apri(Of FrmMappa)(main, "ndMappa")
+                       f.CboZona.SelectedIndex = 0
+                       f.CboDato.SelectedIndex = 6
+                       ' The operative temperature, one cell an hour, from purple at its lowest to
+                       ' red at its highest, with a legend of 25 steps.
+                       Dim punti = f.ChrMappa.Series(0).Points
+                       Assert.Equal(zo.ThetaOp.Skip(1), punti.Select(Function(p) CDbl(p.Tag)))
+                       Assert.Equal({20.0.ToString("0.0"), 26.0.ToString("0.0")}, {f.TxtMin.Text, f.TxtMax.Text})
+                       Dim colore = Function(v As Double) punti.First(Function(p) CDbl(p.Tag) = v).Color
+                       Assert.Equal({Color.FromArgb(127, 0, 127), Color.FromArgb(255, 0, 0)}, {colore(zo.TopMin), colore(zo.TopMax)})
+                       Assert.Equal(25, f.ChrMappa.Legends(0).CustomItems.Count)
+                       ' The climate: the irradiance on the south.
+                       f.CboZona.SelectedIndex = 1
+                       f.CboClima.SelectedIndex = 2
+                       Assert.Equal(Prog.climaOra.RadOraOrient(1).Skip(1).Take(8760), f.ChrMappa.Series(0).Points.Select(Function(p) CDbl(p.Tag)))
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Sub ComfortAdattivo()
+        SuFinestre(Sub()
+                       ' The zone without plant, as the adaptive model is meant for.
+                       Dim main = Progetto("Giorno")
+                       Dim zo = Prog.edif.zone(0)
+                       zo.PhiPnH.ValDef = 0
+                       zo.PhiPnC.ValDef = 0
+                       Prog.edif.Calcola(0, 8760)
+                       Dim f = Apri(Of FrmComfort)(main, "ndComfort")
+                       f.CboCat.SelectedIndex = 1
+                       f.GrdComfort.Rows(0).Cells(0).Value = True
+                       ' Category II: from 4 K below to 3 K above 0.33·θrm + 18.8.
+                       Dim te = Prog.climaOra.TeRm, top = zo.ThetaOp
+                       Dim freddo = Enumerable.Range(1, 8760).Where(Function(i) top(i) < 0.33 * te(i) + 18.8 - 4)
+                       Dim caldo = Enumerable.Range(1, 8760).Where(Function(i) top(i) > 0.33 * te(i) + 18.8 + 3)
+                       Dim quota = Function(n As Integer) $"{n}/8760 ({(100 * n / 8760).ToString("0.0")}%)"
+                       Dim riga = f.GrdComfort.Rows(0).Cells
+                       Assert.Equal({quota(8760 - freddo.Count - caldo.Count), quota(freddo.Count), quota(caldo.Count)}, {riga(2).Value, riga(3).Value, riga(5).Value})
+                       Assert.Equal(freddo.Average(Function(i) 0.33 * te(i) + 14.8 - top(i)), riga(4).Value, 9)
+                       Assert.Equal(caldo.Average(Function(i) top(i) - 0.33 * te(i) - 21.8), riga(6).Value, 9)
+                       Assert.True(freddo.Count > 100 AndAlso caldo.Count > 100)
+                       Assert.Equal(freddo.Average(Function(i) 0.33 * te(i) + 14.8 - top(i)), riga(4).Value, 9)
+                       Assert.Equal(caldo.Average(Function(i) top(i) - 0.33 * te(i) - 21.8), riga(6).Value, 9)
+                       Assert.True(freddo.Count > 100 AndAlso caldo.Count > 100)
+                       ' The chart: the comfort line with its band, and a point for each hour.
+                       Assert.Equal({22.1, 25.1, 18.1}, {"serieTeOra", "serieTeOraP", "serieTeOraM"}.Select(Function(s) Math.Round(f.ChrComfort.Series(s).Points(1).YValues(0), 6)))
+                       Dim p0 = f.ChrComfort.Series(3).Points(0)
+                       Assert.Equal({te(1), top(1)}, {p0.XValue, p0.YValues(0)})
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Sub FirmaEnergetica()
+        SuFinestre(Sub()
+                       Dim main = Calcolato("Giorno")
+                       Dim f = Apri(Of FrmFirma)(main, "ndFirma")
+                       f.TrvZone.Nodes(0).Checked = True
+                       ' The hours in use, and their least-squares line across the whole axis.
+                       Dim punti = f.ChrFirma.Series(2).Points
+                       Dim x = punti.Select(Function(p) p.XValue).ToArray, y = punti.Select(Function(p) p.YValues(0)).ToArray
+                       Dim m = Enumerable.Range(0, x.Length).Sum(Function(i) (x(i) - x.Average) * (y(i) - y.Average)) / x.Sum(Function(v) (v - x.Average) ^ 2)
+                       Dim retta = f.ChrFirma.Series(3).Points
+                       Dim asse = f.ChrFirma.ChartAreas(0).AxisX
+                       Assert.Equal({asse.Minimum, asse.Maximum}, retta.Select(Function(p) p.XValue))
+                       Assert.Equal(y.Average + m * (asse.Maximum - x.Average), retta(1).YValues(0), 6)
+                       Assert.True(m < 0)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Sub AnalisiDellePotenze()
+        SuFinestre(Sub()
+                       ' A plant of 500 W for heating and 1 kW for cooling, so that it runs at
+                       ' every share of its power.
+                       Dim main = Progetto("Giorno")
+                       Dim zo = Prog.edif.zone(0)
+                       zo.PhiPnH.ValDef = 500
+                       zo.PhiPnC.ValDef = -1000
+                       Prog.edif.Calcola(0, 8760)
+                       Dim f = Apri(Of FrmPhi)(main, "ndPhi")
+                       f.CboZona.SelectedIndex = 0
+                       ' Hours in each band of 5% of the power: the heating ones, the cooling ones.
+                       Dim banda = Function(pn As Double, n As Integer) Enumerable.Range(0, n).Select(Function(k) Ore(zo.PhiDel, Function(p) p / pn > 0).Count(Function(p) Math.Min(Fix(n * p / pn), n - 1) = k))
+                       Dim colonne = Function(s As String) Valori(f.ChrOreFreqPhi.Series(s)).Select(Function(v) CInt(v))
+                       Assert.Equal(banda(500, 20), colonne("serieH"))
+                       Assert.Equal(banda(-1000, 20), colonne("serieC"))
+                       ' Each month's hours in the four quarters of the power, heating up and cooling
+                       ' down; the axis holds the tallest column.
+                       Dim mese = Function(s As String) Valori(f.ChrOrexMeseFreqPhi.Series(s))
+                       Dim quarti = {"0_25", "25_50", "50_75", "75_100"}
+                       Assert.Equal(banda(500, 4), quarti.Select(Function(q) CInt(mese(q & "_H").Sum)))
+                       Dim asse = f.ChrOrexMeseFreqPhi.ChartAreas(0).AxisY
+                       Assert.InRange(Enumerable.Range(0, 12).Max(Function(i) quarti.Sum(Function(q) mese(q & "_H")(i))), 1, asse.Maximum)
+                       Assert.InRange(Enumerable.Range(0, 12).Min(Function(i) quarti.Sum(Function(q) mese(q & "_C")(i))), asse.Minimum, -1)
+                       ' Each hour's power as a share of the largest.
+                       Assert.Equal(zo.PhiDel.Skip(1).Select(Function(p) p / 500 * 100), Valori(f.ChrPercPhi.Series(0)))
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Sub FabbisognoMensile()
+        SuFinestre(Sub()
+                       Dim main = Calcolato("Giorno")
+                       Dim zo = Prog.edif.zone(0)
+                       Dim f = Apri(Of FrmQmese)(main, "ndQmese")
+                       f.TrvZone.Nodes(0).Checked = True
+                       ' The energy delivered month by month adds up to the year's [kWh].
+                       Assert.Equal(zo.QHnd / 1000, Valori(f.ChrQmeseH.Series("serieQdel")).Sum, 6)
+                       Assert.Equal(-zo.QCnd / 1000, Valori(f.ChrQmeseC.Series("serieQdel")).Sum, 6)
+                       ' Each month the flows stacked in a column add up to the need.
+                       For Each grafico In {f.ChrQmeseH, f.ChrQmeseC}
+                           Dim pila = {"serieQtr", "serieQtrNeg", "serieQve", "serieQveNeg", "serieQsolW", "serieQint"}
+                           For i = 0 To 11
+                               Assert.Equal(grafico.Series("serieQnd").Points(i).YValues(0), pila.Sum(Function(s) grafico.Series(s).Points(i).YValues(0)), 6)
+                           Next
+                       Next
+                   End Sub)
+    End Sub
+
 End Class
