@@ -1246,13 +1246,21 @@ Public Class ClsZonaDina
             For i = 0 To 8
                 If f1.Nr(i) > 0 Then
                     PhiNd(nDati) = (hce + hre) * Prog.climaOra.TeOra(indT)
-                    If f1.Nr(0) > 0 Then
+                    If i = 0 Then
                         PhiNd(nDati) -= mPhiSky
                     Else
                         PhiNd(nDati) -= (mPhiSky / 2)
                     End If
                     nDati += 2
                 End If
+            Next
+        Next
+        ' The outer pane of a window toward an adjacent space sees that space's temperature.
+        For Each stru As ClsStrutt In struttInt
+            Dim Ts As Double = TzonaConf(stru, indT, PhiHCld)
+            For Each f1 In stru.finestre
+                PhiNd(nDati) = (hce + hre) * Ts
+                nDati += 2
             Next
         Next
 

@@ -59,13 +59,21 @@ Public Class CalcoloTests
     End Function
 
     ''' <summary>
+    ''' The main window, with Milan's climate.
+    ''' </summary>
+    Private Shared Function Milano() As FrmMainIcaro
+        Dim main = Principale()
+        Prog.climaOra.Sigla = "MI"
+        Return main
+    End Function
+
+    ''' <summary>
     ''' Milan's climate and the zones named, each of 50 m²: walls of 20 m² to the south and to the
     ''' north, two windows of 1.2 × 1.25 m to the south, 300 W of internal gains, 0.0125 m³/s of
     ''' outdoor air; a dwelling (20 °C for heating, 26 °C for cooling) with 5 kW of each.
     ''' </summary>
     Private Shared Function Progetto(ParamArray nomi() As String) As FrmMainIcaro
-        Dim main = Principale()
-        Prog.climaOra.Sigla = "MI"
+        Dim main = Milano()
         Zone(nomi)
         For Each zo In Prog.edif.zone
             zo.AreaN = 50
@@ -397,6 +405,137 @@ Public Class CalcoloTests
                                Assert.Equal(grafico.Series("serieQnd").Points(i).YValues(0), pila.Sum(Function(s) grafico.Series(s).Points(i).YValues(0)), 6)
                            Next
                        Next
+                   End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A zone of 50 m² whose envelope is a floor of 50 m² over open air (neither sky nor
+    ''' sun reach it; its absorptance is 0) and 0.02 m³/s of outdoor air; no gains, no windows.
+    ''' The floor's layers and outer film give G·A = 50 / (0.1/0.04 + 0.2/2.3 + 1/24.14) = 19.02
+    ''' W/K, the air Hv = 0.02 · 1006 · ρ.
+    ''' </summary>
+    Private Shared Function SuPilotis(ByVal nome As String) As ClsZonaDina
+        Zone(nome)
+        Dim zo = Prog.edif.zone.Last
+        zo.AreaN = 50
+        zo.DestUso = 1
+        Dim pav = Parete("Solaio", -1)
+        pav.Area = 50
+        pav.SupEst.Alpha = 0
+        zo.struttEst.pareti.Add(pav)
+        zo.Ventilazione.Add(New ClsVent With {.ValDef = 0.02})
+        Return zo
+    End Function
+
+    Private Shared ReadOnly GA As Double = 50 / (0.1 / 0.04 + 0.2 / 2.3 + 1 / 24.14)
+
+    Private Shared Function Hv() As Double
+        Return 0.02 * 1006 * Prog.climaOra.RhoA
+    End Function
+
+    ''' <summary>
+    ''' Holds a SuPilotis zone at 40 °C all year, its plant giving the air the share of its power
+    ''' that the air loses, Hv / (Hv + G·A): air and floor then stay together, and the power needed
+    ''' is (Hv + G·A) · (40 °C - θe).
+    ''' </summary>
+    Private Shared Sub A40Gradi(ByVal zo As ClsZonaDina)
+        zo.ThetaSetH.ValDef = 40
+        zo.ThetaSetC.ValDef = 60
+        zo.PhiPnH.ValDef = 1000000
+        zo.FcH = Hv() / (Hv() + GA)
+    End Sub
+
+    ''' <summary>
+    ''' The mean outdoor temperature of the hours from ora on.
+    ''' </summary>
+    Private Shared Function Te(ByVal ora As Integer) As Double
+        Return Prog.climaOra.TeOra.Skip(ora).Take(8761 - ora).Average
+    End Function
+
+    <Fact>
+    Sub UnaZonaSenzaApportiSiBilanciaConLEsterno()
+        SuFinestre(Sub()
+                       Milano()
+                       Dim zo = SuPilotis("Zona")
+                       ' Without plant, over the year the zone is as warm as the air outside.
+                       Prog.edif.InitCalc(1, 0)
+                       zo.Calcola(0, 8760)
+                       Assert.Equal(Te(1), zo.ThetaOp.Skip(1).Average, 0.01)
+                       Assert.All(zo.PhiDel, Sub(p) Assert.Equal(0, p))
+                       ' Held at 40 °C, as in a steady state.
+                       A40Gradi(zo)
+                       Prog.edif.InitCalc(1, 0)
+                       zo.Calcola(0, 8760)
+                       Assert.Equal((Hv() + GA) * (40 - Te(1)), zo.PhiDel.Skip(1).Average, 6)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Sub DueZoneAccoppiate()
+        SuFinestre(Sub()
+                       ' A zone held at 40 °C and, behind 20 m² of its wall, one with no plant and
+                       ' no other envelope than 0.02 m³/s of outdoor air.
+                       Milano()
+                       Dim a = SuPilotis("A")
+                       A40Gradi(a)
+                       Zone("B")
+                       Dim b = Prog.edif.zone(1)
+                       b.AreaN = 50
+                       b.Ventilazione.Add(New ClsVent With {.ValDef = 0.02})
+                       Dim par = Parete("Parete", 1)
+                       par.Area = 20
+                       a.struttInt(1).pareti.Add(par)
+                       b.struttInt(0).pareti.Add(par.Clone(1))
+                       Prog.edif.Calcola(0, 8760)
+                       ' The heat from 40 °C to the air outside crosses in turn the wall with the
+                       ' films on its far side (hci 2.5 + hri 5.13), the convection on B's side and
+                       ' B's air change; B's operative temperature is the mean of its air and of its
+                       ' only surface. The building calculation starts on 1 January from its first
+                       ' guess: January is left out.
+                       Dim q = (40 - Te(745)) / ((0.1 / 0.04 + 0.2 / 2.3 + 1 / 7.63) / 20 + 1 / (2.5 * 20) + 1 / Hv())
+                       Dim aria = Te(745) + q / Hv()
+                       Assert.Equal(aria + q / (2.5 * 20) / 2, b.ThetaOp.Skip(745).Average, 0.01)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Sub IlCieloVistoDaUnVetroDipendeDallaSuaGiacitura()
+        SuFinestre(Sub()
+                       ' The same panes, one horizontal and one to the south, as one window type
+                       ' in a zone and as two in another: the same results.
+                       Progetto("A", "B")
+                       Dim fin = Prog.edif.zone(0).struttEst.finestre(0)
+                       fin.Nr(0) = 1
+                       fin.Nr(1) = 1
+                       Dim fin2 = Prog.edif.zone(1).struttEst.finestre(0)
+                       fin2.Nr(1) = 1
+                       Dim orizz = fin2.Clone
+                       orizz.Nr(0) = 1
+                       orizz.Nr(1) = 0
+                       Prog.edif.zone(1).struttEst.finestre.Insert(0, orizz)
+                       Prog.edif.Calcola(0, 8760)
+                       Assert.Equal(Prog.edif.zone(1).ThetaOp.Skip(1).Select(Function(t) Math.Round(t, 9)), Prog.edif.zone(0).ThetaOp.Skip(1).Select(Function(t) Math.Round(t, 9)))
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Sub UnVetroTraDueZoneUgualmenteCaldeNonDisperde()
+        SuFinestre(Sub()
+                       ' Two zones held at 40 °C and a window of 1.5 m² from the first to the
+                       ' second: the second needs what a zone alone needs, the first only the
+                       ' little more that the glass takes of the plant's radiant share and passes
+                       ' on.
+                       Milano()
+                       Dim zone = {SuPilotis("A"), SuPilotis("B")}
+                       A40Gradi(zone(0))
+                       A40Gradi(zone(1))
+                       Dim fin As New ClsFinestra(Prog.climaOra) With {.Descr = "Finestra", .U = 1.8, .Lw = 1.2, .Hw = 1.25}
+                       fin.Nr(0) = 1
+                       zone(0).struttInt(1).finestre.Add(fin)
+                       Prog.edif.Calcola(0, 8760)
+                       Dim phi = zone.Select(Function(zo) zo.PhiDel.Skip(745).Average).ToArray
+                       Assert.Equal((Hv() + GA) * (40 - Te(745)), phi(1), 1)
+                       Assert.InRange(phi(0), phi(1), phi(1) * 1.005)
                    End Sub)
     End Sub
 
