@@ -174,6 +174,15 @@ Public Class CalcoloTests
                    End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Paints the control as the screen does.
+    ''' </summary>
+    Private Shared Sub Disegna(ByVal ctl As Control)
+        Using bmp As New Bitmap(ctl.Width, ctl.Height), g = Graphics.FromImage(bmp)
+            Evento(ctl, "OnPaint", New PaintEventArgs(g, ctl.ClientRectangle))
+        End Using
+    End Sub
+
     Private Shared Function Valori(ByVal s As DataVisualization.Charting.Series) As IEnumerable(Of Double)
         Return s.Points.Select(Function(p) p.YValues(0))
     End Function
@@ -337,6 +346,7 @@ Public Class CalcoloTests
                        Assert.Equal({22.1, 25.1, 18.1}, {"serieTeOra", "serieTeOraP", "serieTeOraM"}.Select(Function(s) Math.Round(f.ChrComfort.Series(s).Points(1).YValues(0), 6)))
                        Dim p0 = f.ChrComfort.Series(3).Points(0)
                        Assert.Equal({te(1), top(1)}, {p0.XValue, p0.YValues(0)})
+                       Disegna(f.ChrComfort)
                    End Sub)
     End Sub
 
@@ -355,6 +365,7 @@ Public Class CalcoloTests
                        Assert.Equal({asse.Minimum, asse.Maximum}, retta.Select(Function(p) p.XValue))
                        Assert.Equal(y.Average + m * (asse.Maximum - x.Average), retta(1).YValues(0), 6)
                        Assert.True(m < 0)
+                       Disegna(f.ChrFirma)
                    End Sub)
     End Sub
 

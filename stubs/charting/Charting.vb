@@ -400,7 +400,9 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         End Function
 
         Private Function Etichetta(ByVal a As ChartArea, ByVal ax As Axis, ByVal v As Double) As String
-            Dim bDate = ax Is a.AxisX AndAlso SerieArea(a).Any(Function(s) s.XValueType = ChartValueType.DateTime)
+            ' A numeric label format ("0") keeps the axis numeric, as the energy signature's
+            ' temperatures are, whatever the series were made for.
+            Dim bDate = ax Is a.AxisX AndAlso Not ax.LabelStyle.Format.StartsWith("0") AndAlso SerieArea(a).Any(Function(s) s.XValueType = ChartValueType.DateTime)
             If bDate Then Return Date.FromOADate(v).ToString(If(ax.LabelStyle.Format = "", "dd/MM", ax.LabelStyle.Format))
             Return v.ToString(ax.LabelStyle.Format)
         End Function
