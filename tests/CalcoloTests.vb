@@ -148,10 +148,15 @@ Public Class CalcoloTests
                        Evento(f.GrdZone, "OnCellEndEdit", New DataGridViewCellEventArgs(6, 1))
                        Assert.Equal({3.5, 0.0}, {f.GrdZone.Rows(1).Cells(1).Value, f.GrdZone.Rows(1).Cells(6).Value})
                        Assert.Equal({3500.0, 0.0}, {zone(1).PhiPnH.ValDef, zone(1).PhiPnC.ValDef})
-                       ' Two groups: both zones, then the night zone alone.
+                       ' Two groups: both zones, then the night zone alone; a group of no zone is
+                       ' refused.
                        f.TabControl1.SelectedIndex = 1
+                       Dim rifiuti As Integer
                        For Each g In {({0, 1}, "Tutte"), ({1}, "Notte")}
                            AllaProssimaFinestra(Of FrmGruppo)(Sub(d)
+                                                                  Dim messaggi = Rispondi(DialogResult.OK)
+                                                                  d.BtnOK.PerformClick()
+                                                                  rifiuti += messaggi.Count
                                                                   d.TxtDescr.Text = g.Item2
                                                                   For Each i In g.Item1
                                                                       d.LstZone.SetItemChecked(i, True)
@@ -160,6 +165,7 @@ Public Class CalcoloTests
                                                               End Sub)
                            f.BtnGruppi.PerformClick()
                        Next
+                       Assert.Equal(2, rifiuti)
                        Assert.Equal({1, 2}, Prog.edif.gruppi(0).zone)
                        Dim tutte = f.GrdGruppi.Rows(0).Cells.Cast(Of DataGridViewCell).Skip(1).Select(Function(x) x.Value).ToArray
                        Assert.Equal({"Tutte", 8.5, (zone(0).PhiHndMax + zone(1).PhiHndMax) / 1000, (zone(0).QHnd + zone(1).QHnd) / 1000,
@@ -264,7 +270,7 @@ Public Class CalcoloTests
                        IO.Directory.CreateDirectory(dir)
                        Dim xlsx = IO.Path.Combine(dir, "orari.xlsx"), txt = IO.Path.Combine(dir, "orari.txt")
                        IO.File.Delete(xlsx)
-                       Dim titoli = Esporta(f, xlsx, 0)
+                       Esporta(f, xlsx, 0)
                        Dim wb As Excel.Workbook = New Excel.Application().Workbooks.Open(xlsx)
                        Assert.Equal({"Dati climatici", "Zona 1"}, {wb.Worksheets(1).Name, wb.Worksheets(2).Name})
                        Dim clima As Object(,) = wb.Worksheets(1).Range("A1").Resize(50, 4).Value
@@ -280,11 +286,11 @@ Public Class CalcoloTests
                        ' Text: an existing file kept when the overwrite is refused, replaced when
                        ' it is accepted.
                        IO.File.WriteAllText(txt, "")
-                       titoli = Esporta(f, txt, 1, DialogResult.Yes, DialogResult.No)
+                       Esporta(f, txt, 1, DialogResult.Yes, DialogResult.No)
                        Assert.Equal("", IO.File.ReadAllText(txt))
                        ' The file is then handed to the shell, which has nothing to open it with here
                        ' and says so.
-                       titoli = Esporta(f, txt, 1, DialogResult.Yes, DialogResult.Yes, DialogResult.OK)
+                       Dim titoli = Esporta(f, txt, 1, DialogResult.Yes, DialogResult.Yes, DialogResult.OK)
                        Assert.Equal({"Save", "Esporta"}, titoli.Take(2))
                        Dim righe = IO.File.ReadAllLines(txt)
                        Assert.Equal({"", "DATI CLIMATICI", "", "DATI GIORNO"}, {righe(0), righe(1), righe(51), righe(52)})
@@ -336,9 +342,6 @@ Public Class CalcoloTests
                        Dim quota = Function(n As Integer) $"{n}/8760 ({(100 * n / 8760).ToString("0.0")}%)"
                        Dim riga = f.GrdComfort.Rows(0).Cells
                        Assert.Equal({quota(8760 - freddo.Count - caldo.Count), quota(freddo.Count), quota(caldo.Count)}, {riga(2).Value, riga(3).Value, riga(5).Value})
-                       Assert.Equal(freddo.Average(Function(i) 0.33 * te(i) + 14.8 - top(i)), riga(4).Value, 9)
-                       Assert.Equal(caldo.Average(Function(i) top(i) - 0.33 * te(i) - 21.8), riga(6).Value, 9)
-                       Assert.True(freddo.Count > 100 AndAlso caldo.Count > 100)
                        Assert.Equal(freddo.Average(Function(i) 0.33 * te(i) + 14.8 - top(i)), riga(4).Value, 9)
                        Assert.Equal(caldo.Average(Function(i) top(i) - 0.33 * te(i) - 21.8), riga(6).Value, 9)
                        Assert.True(freddo.Count > 100 AndAlso caldo.Count > 100)
