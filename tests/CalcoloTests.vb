@@ -413,10 +413,12 @@ Public Class CalcoloTests
                        Assert.Equal(zo.QHnd / 1000, Valori(f.ChrQmeseH.Series("serieQdel")).Sum, 6)
                        Assert.Equal(-zo.QCnd / 1000, Valori(f.ChrQmeseC.Series("serieQdel")).Sum, 6)
                        ' Each month the flows stacked in a column add up to the need.
+                       Dim pila = {"serieQtr", "serieQtrNeg", "serieQve", "serieQveNeg", "serieQsolW", "serieQint"}
                        For Each grafico In {f.ChrQmeseH, f.ChrQmeseC}
-                           Dim pila = {"serieQtr", "serieQtrNeg", "serieQve", "serieQveNeg", "serieQsolW", "serieQint"}
-                           For i = 0 To 11
-                               Assert.Equal(grafico.Series("serieQnd").Points(i).YValues(0), pila.Sum(Function(s) grafico.Series(s).Points(i).YValues(0)), 6)
+                           Dim serie = grafico.Series
+                           For m = 0 To 11
+                               Dim i = m
+                               Assert.Equal(serie("serieQnd").Points(i).YValues(0), pila.Sum(Function(s) serie(s).Points(i).YValues(0)), 6)
                            Next
                        Next
                    End Sub)
