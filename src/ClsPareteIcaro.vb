@@ -66,6 +66,7 @@ Partial Public Class ClsPareteIcaro
         mRc = elem.Rc
         If materiali.Any Then CalcTot() Else U = elem.U
         Area = elem.Area
+        Bint = 2
     End Sub
 
     ''' <summary>

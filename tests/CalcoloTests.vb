@@ -132,6 +132,21 @@ Public Class CalcoloTests
     End Sub
 
     <Fact>
+    Sub UnaZonaSulTerrenoDisperdeAncheVersoIlTerreno()
+        SuFinestre(Sub()
+                       Calcolato("Giorno")
+                       Dim zo = Prog.edif.zone(0)
+                       Dim senza = zo.QHnd
+                       zo.terr.Pavimento.FromPar(Parete("Pavimento", 0))
+                       zo.terr.Pavimento.Area = 50
+                       zo.terr.P = 30
+                       zo.terr.CalcLs()
+                       Prog.edif.Calcola(0, 8760)
+                       Assert.True(zo.QHnd > senza)
+                   End Sub)
+    End Sub
+
+    <Fact>
     Sub SiCalcolaLEdificioConIRaggruppamenti()
         SuFinestre(Sub()
                        Dim main = Progetto("Giorno", "Notte")
