@@ -216,13 +216,7 @@ Namespace Global.it.anit.base
         ''' The record of element ID (tipo 1 walls, 0 windows) at orientation orient, if saved.
         ''' </summary>
         Public Sub Apri(ByVal cnn As OleDbConnection, ByVal tipo As Byte, ByVal ID As Integer, ByVal orient As Integer)
-            Dim cmd As New OleDbCommand("SELECT * FROM ombre WHERE tipo=? AND ID=? AND orient=?", cnn)
-            cmd.Parameters.AddWithValue("@tipo", tipo)
-            cmd.Parameters.AddWithValue("@ID", ID)
-            cmd.Parameters.AddWithValue("@orient", orient)
-            Using dr = cmd.ExecuteReader
-                Leggi(dr)
-            End Using
+            Apri(cnn.cn, tipo, ID, orient)
         End Sub
 
         Public Sub Apri(ByVal cnn As SQLiteConnection, ByVal tipo As Byte, ByVal ID As Integer, ByVal orient As Integer)
@@ -231,15 +225,11 @@ Namespace Global.it.anit.base
             cmd.Parameters.AddWithValue("@ID", ID)
             cmd.Parameters.AddWithValue("@orient", orient)
             Using dr = cmd.ExecuteReader
-                Leggi(dr)
+                If Not dr.Read Then Exit Sub
+                For Each c In Campi
+                    CallByName(Me, c, CallType.Let, dr(c))
+                Next
             End Using
-        End Sub
-
-        Private Sub Leggi(ByVal dr As IDataReader)
-            If Not dr.Read Then Exit Sub
-            For Each c In Campi
-                CallByName(Me, c, CallType.Let, dr(c))
-            Next
         End Sub
 
         Public Sub Salva(ByVal cnn As OleDbConnection, ByVal tipo As Byte, ByVal ID As Integer, ByVal orient As Integer)

@@ -299,13 +299,7 @@ Namespace Global.it.anit.base
         End Sub
 
         Public Overloads Sub Apri(ByVal cnn As OleDbConnection, ByVal ID As Integer, ByVal tipo As Byte)
-            Dim cmd As New OleDbCommand("SELECT * FROM terra WHERE ID=? AND IDterr=? AND Bvesp=? ORDER BY tipoPar", cnn)
-            cmd.Parameters.AddWithValue("@ID", ID)
-            cmd.Parameters.AddWithValue("@IDterr", tipo)
-            cmd.Parameters.AddWithValue("@Bvesp", mBvesp)
-            Using dr = cmd.ExecuteReader
-                Leggi(dr)
-            End Using
+            Apri(cnn.cn, ID, tipo)
         End Sub
 
         Public Overloads Sub Apri(ByVal cnn As SQLiteConnection, ByVal ID As Integer, ByVal tipo As Byte)
@@ -313,35 +307,29 @@ Namespace Global.it.anit.base
             cmd.Parameters.AddWithValue("@ID", ID)
             cmd.Parameters.AddWithValue("@IDterr", tipo)
             cmd.Parameters.AddWithValue("@Bvesp", mBvesp)
+            ' The rows Salva wrote; the element's layers come from its wall in pareti (FromPar).
             Using dr = cmd.ExecuteReader
-                Leggi(dr)
+                While dr.Read
+                    Dim el As ClsElemTerra = {Pavimento, Muri(0), PavSosp}(CInt(dr("tipoPar")) - 1)
+                    el.Area = dr("area")
+                    Select Case CInt(dr("tipoPar"))
+                        Case 1
+                            Muri(0).P = dr("lungh")
+                            mTipoTerr = dr("tipoTerr")
+                            mTerra.Lambda = dr("lambda")
+                            mTerra.Rho = dr("rho")
+                            mTerra.C = dr("cp")
+                        Case 2
+                            Muri(0).Z = dr("lungh")
+                        Case 3
+                            Muri(0).H = dr("lungh")
+                            mTipoScherm = dr("tipoTerr")
+                            mFw = dr("lambda")
+                            mVvent = dr("V")
+                            mEps = dr("eps")
+                    End Select
+                End While
             End Using
-        End Sub
-
-        ''' <summary>
-        ''' The rows Salva wrote; the element's layers come from its wall in pareti (FromPar).
-        ''' </summary>
-        Private Sub Leggi(ByVal dr As IDataReader)
-            While dr.Read
-                Dim el As ClsElemTerra = {Pavimento, Muri(0), PavSosp}(CInt(dr("tipoPar")) - 1)
-                el.Area = dr("area")
-                Select Case CInt(dr("tipoPar"))
-                    Case 1
-                        Muri(0).P = dr("lungh")
-                        mTipoTerr = dr("tipoTerr")
-                        mTerra.Lambda = dr("lambda")
-                        mTerra.Rho = dr("rho")
-                        mTerra.C = dr("cp")
-                    Case 2
-                        Muri(0).Z = dr("lungh")
-                    Case 3
-                        Muri(0).H = dr("lungh")
-                        mTipoScherm = dr("tipoTerr")
-                        mFw = dr("lambda")
-                        mVvent = dr("V")
-                        mEps = dr("eps")
-                End Select
-            End While
             CalcLs()
         End Sub
     End Class
