@@ -183,6 +183,21 @@ Public Class ClsGruppo
         End If
     End Sub
 
+    Public Sub Apri(cnn As SQLite.SQLiteConnection, ID As Integer)
+        Dim cmd As New SQLite.SQLiteCommand("SELECT * FROM gruppi WHERE IDgr=@IDgr", cnn)
+        cmd.Parameters.AddWithValue("@IDgr", ID)
+        Using rsGruppo = cmd.ExecuteReader
+            If Not rsGruppo.Read() Then Exit Sub
+            Descr = rsGruppo("descr").ToString
+        End Using
+        cmd.CommandText = "SELECT * FROM gruppiZone WHERE IDgr=@IDgr"
+        Using rsGruppo = cmd.ExecuteReader
+            Do While rsGruppo.Read
+                Me.zone.Add(CInt(rsGruppo("IDzo")))
+            Loop
+        End Using
+    End Sub
+
     Public Sub Salva(cnn As OleDbConnection, IDgr As Integer)
         Dim cmd As New OleDbCommand("", cnn)
         cmd.CommandText = "INSERT INTO gruppi (IDgr, descr) VALUES (@IDgr, @descr)"

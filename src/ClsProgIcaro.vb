@@ -9,6 +9,11 @@ Public Class ClsProgIcaro
     Inherits ClsProg
     Public climaOra As New ClsClimaOra
     Public edif As New ClsEdificio
+    ''' <summary>
+    ''' The main window of the thread that starts Salva or Apri. Their steps run on a worker, where
+    ''' the default instance would be another, hidden window, so the bar is reached through this.
+    ''' </summary>
+    Private fMain As FrmMainIcaro
     Private Sub SalvaZone(cnn As OleDb.OleDbConnection)
         Dim iZh As Integer
         For Each zona As ClsZonaDina In edif.zone
@@ -18,7 +23,7 @@ Public Class ClsProgIcaro
                 ' ProgressBar.Value throws once it would pass Maximum (1000), and this runs inside
                 ' the worker started by Salva. The tick is best effort, so a failure must not stop
                 ' the save.
-                Icaro.FrmMainIcaro.prgSalva.Value += 1
+                fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
             Catch
                 'Niente da fare
             End Try
@@ -28,7 +33,7 @@ Public Class ClsProgIcaro
         For Each gr As ClsGruppo In edif.gruppi
             gr.Salva(cnn, edif.gruppi.IndexOf(gr) + 1)
             Try
-                Icaro.FrmMainIcaro.prgSalva.Value += 1
+                fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
             Catch
                 'Niente da fare
             End Try
@@ -36,12 +41,14 @@ Public Class ClsProgIcaro
     End Sub
     Private Sub SalvaPareti(cnn As OleDb.OleDbConnection)
         Dim iZh, iStrutt, iPar, iProg As Integer
+        ' The library wall a ground element was made from, by description, as for the walls below.
+        Dim IDprog = Function(p As ClsPareteIcaro) edif.ParProg.ToList.FindIndex(Function(x) x.Descr.Equals(p.Descr)) + 1
         For Each par As ClsPareteIcaro In edif.ParProg
             ' Library walls are written first with IDs 1..n in list order. On load, placements
             ' find them again at IDprog - 1.
             par.Salva(cnn, "pareti", "paretiMat", 0, edif.ParProg.IndexOf(par) + 1)
             Try
-                Icaro.FrmMainIcaro.prgSalva.Value += 1
+                fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
             Catch
                 'Niente da fare
             End Try
@@ -58,7 +65,7 @@ Public Class ClsProgIcaro
                 iProg = edif.ParProg.ToList.FindIndex(Function(p) p.Descr.Equals(parete.Descr)) + 1
                 parete.Salva(cnn, iZh, 0, iPar, iProg)
                 Try
-                    Icaro.FrmMainIcaro.prgSalva.Value += 1
+                    fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                 Catch
                     'Niente da fare
                 End Try
@@ -74,7 +81,7 @@ Public Class ClsProgIcaro
                     iProg = edif.ParProg.ToList.FindIndex(Function(p) p.Descr.Equals(parete.Descr)) + 1
                     parete.Salva(cnn, iZh, iStrutt, iPar, iProg)
                     Try
-                        Icaro.FrmMainIcaro.prgSalva.Value += 1
+                        fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                     Catch
                         'Niente da fare
                     End Try
@@ -95,7 +102,7 @@ Public Class ClsProgIcaro
                     iProg = edif.ParProg.ToList.FindIndex(Function(p) p.Descr.Equals(parete.Descr)) + 1
                     parete.Salva(cnn, iZh, iStrutt, iPar, iProg)
                     Try
-                        Icaro.FrmMainIcaro.prgSalva.Value += 1
+                        fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                     Catch
                         'Niente da fare
                     End Try
@@ -108,9 +115,9 @@ Public Class ClsProgIcaro
                 ' A floor with zero area or zero U is not written and gets no number.
                 If ParPav.Area * ParPav.U > 0 Then
                     iPar += 1
-                    ParPav.Salva(cnn, iZh, -1, iPar, iProg)
+                    ParPav.Salva(cnn, iZh, -1, iPar, IDprog(ParPav))
                     Try
-                        Icaro.FrmMainIcaro.prgSalva.Value += 1
+                        fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                     Catch
                         'Niente da fare
                     End Try
@@ -119,9 +126,9 @@ Public Class ClsProgIcaro
                 ' The wall is not written when either the perimeter P or its U is zero.
                 If zona.terr.P * ParMuro.U > 0 Then
                     iPar += 1
-                    ParMuro.Salva(cnn, iZh, -2, iPar, iProg)
+                    ParMuro.Salva(cnn, iZh, -2, iPar, IDprog(ParMuro))
                     Try
-                        Icaro.FrmMainIcaro.prgSalva.Value += 1
+                        fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                     Catch
                         'Niente da fare
                     End Try
@@ -132,9 +139,9 @@ Public Class ClsProgIcaro
                 Dim ParPav As New ClsPareteIcaro(climaOra, zona.vesp.Pavimento)
                 If ParPav.Area * ParPav.U > 0 Then
                     iPar += 1
-                    ParPav.Salva(cnn, iZh, -3, iPar, iProg)
+                    ParPav.Salva(cnn, iZh, -3, iPar, IDprog(ParPav))
                     Try
-                        Icaro.FrmMainIcaro.prgSalva.Value += 1
+                        fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                     Catch
                         'Niente da fare
                     End Try
@@ -142,18 +149,19 @@ Public Class ClsProgIcaro
                 Dim ParMuro As New ClsPareteIcaro(climaOra, zona.vesp.Muri(0))
                 If ParMuro.U * zona.vesp.P > 0 Then
                     iPar += 1
-                    ParMuro.Salva(cnn, iZh, -4, iPar, iProg)
+                    ParMuro.Salva(cnn, iZh, -4, iPar, IDprog(ParMuro))
                     Try
-                        Icaro.FrmMainIcaro.prgSalva.Value += 1
+                        fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                     Catch
                         'Niente da fare
                     End Try
                 End If
                 If zona.vesp.PavSosp.U > 0 Then
                     iPar += 1
-                    ParPav.Salva(cnn, iZh, -5, iPar, iProg)
+                    Dim ParSosp As New ClsPareteIcaro(climaOra, zona.vesp.PavSosp)
+                    ParSosp.Salva(cnn, iZh, -5, iPar, IDprog(ParSosp))
                     Try
-                        Icaro.FrmMainIcaro.prgSalva.Value += 1
+                        fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                     Catch
                         'Niente da fare
                     End Try
@@ -168,7 +176,7 @@ Public Class ClsProgIcaro
             fin.Salva(cnn, edif.FinProg.IndexOf(fin) + 1)
 
             Try
-                Icaro.FrmMainIcaro.prgSalva.Value += 1
+                fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
             Catch
                 'Niente da fare
             End Try
@@ -182,7 +190,7 @@ Public Class ClsProgIcaro
                 fin.Salva(cnn, iZh, 0, iFin, iProg)
 
                 Try
-                    Icaro.FrmMainIcaro.prgSalva.Value += 1
+                    fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                 Catch
                     'Niente da fare
                 End Try
@@ -194,7 +202,7 @@ Public Class ClsProgIcaro
                     iProg = edif.FinProg.ToList.FindIndex(Function(f) f.Descr.Equals(fin.Descr)) + 1
                     fin.Salva(cnn, iZh, iStrutt, iFin, iProg)
                     Try
-                        Icaro.FrmMainIcaro.prgSalva.Value += 1
+                        fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                     Catch
                         'Niente da fare
                     End Try
@@ -208,7 +216,7 @@ Public Class ClsProgIcaro
         For Each pon As ClsGiunto In edif.PonProg
             pon.Salva(cnn, edif.PonProg.IndexOf(pon) + 1, 0, "ponti")
             Try
-                Icaro.FrmMainIcaro.prgSalva.Value += 1
+                fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
             Catch
                 'Niente da fare
             End Try
@@ -220,7 +228,7 @@ Public Class ClsProgIcaro
                 iProg = edif.PonProg.ToList.FindIndex(Function(p) p.Descr.Equals(pon.Descr)) + 1
                 pon.Salva(cnn, iZh, 0, iPon, iProg)
                 Try
-                    Icaro.FrmMainIcaro.prgSalva.Value += 1
+                    fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                 Catch
                     'Niente da fare
                 End Try
@@ -232,7 +240,7 @@ Public Class ClsProgIcaro
                     iProg = edif.PonProg.ToList.FindIndex(Function(p) p.Descr.Equals(pon.Descr)) + 1
                     pon.Salva(cnn, iZh, iStrutt, iPon, iProg)
                     Try
-                        Icaro.FrmMainIcaro.prgSalva.Value += 1
+                        fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                     Catch
                         'Niente da fare
                     End Try
@@ -245,7 +253,7 @@ Public Class ClsProgIcaro
                 iProg = edif.PonProg.ToList.FindIndex(Function(p) p.Descr.Equals(pon.Descr)) + 1
                 pon.Salva(cnn, iZh, -1, iPon, iProg)
                 Try
-                    Icaro.FrmMainIcaro.prgSalva.Value += 1
+                    fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                 Catch
                     'Niente da fare
                 End Try
@@ -255,7 +263,7 @@ Public Class ClsProgIcaro
                 iProg = edif.PonProg.ToList.FindIndex(Function(p) p.Descr.Equals(pon.Descr)) + 1
                 pon.Salva(cnn, iZh, -2, iPon, iProg)
                 Try
-                    Icaro.FrmMainIcaro.prgSalva.Value += 1
+                    fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                 Catch
                     'Niente da fare
                 End Try
@@ -268,13 +276,13 @@ Public Class ClsProgIcaro
             iZh = edif.zone.IndexOf(zona) + 1
             zona.terr.Salva(cnn, iZh, 1)
             Try
-                Icaro.FrmMainIcaro.prgSalva.Value += 1
+                fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
             Catch
                 'Niente da fare
             End Try
             zona.vesp.Salva(cnn, iZh, 2)
             Try
-                Icaro.FrmMainIcaro.prgSalva.Value += 1
+                fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
             Catch
                 'Niente da fare
             End Try
@@ -304,7 +312,7 @@ Public Class ClsProgIcaro
                 z.Apri(rec, bLeto, iZh)
                 edif.zone.Add(z)
 
-                Icaro.FrmMainIcaro.prgSalva.Value += 1
+                fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
 
             Loop
             rec.Close()
@@ -345,7 +353,7 @@ Public Class ClsProgIcaro
 
     End Function
     ''' <summary>
-    ''' Same as the OleDb overload, except that groups are not read here.
+    ''' Same as the OleDb overload.
     ''' </summary>
     Private Function ApriZone(cnn As SQLite.SQLiteConnection, bLeto As Boolean) As Integer
         Dim cmd As New SQLite.SQLiteCommand("SELECT * FROM zoneHU ORDER BY ID", cnn)
@@ -361,7 +369,7 @@ Public Class ClsProgIcaro
                 z.Apri(rec, bLeto, iZh)
                 edif.zone.Add(z)
 
-                Icaro.FrmMainIcaro.prgSalva.Value += 1
+                fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
 
             Loop
             rec.Close()
@@ -373,6 +381,22 @@ Public Class ClsProgIcaro
 
             Next
         Next
+        ' Project files saved through the OleDb stand-in are SQLite files and come this way, so
+        ' their groups are read here too.
+        Try
+            If bLeto = False Then
+                cmd.CommandText = "SELECT * FROM gruppi ORDER BY IDgr"
+                rec = cmd.ExecuteReader
+                Do While rec.Read
+                    Dim gr As New ClsGruppo
+                    gr.Apri(cnn, CInt(rec("IDgr")))
+                    edif.gruppi.Add(gr)
+                Loop
+                rec.Close()
+            End If
+        Catch
+            'Niente da fare
+        End Try
         Return iZh
 
 
@@ -394,7 +418,7 @@ Public Class ClsProgIcaro
                 End If
 
                 Try
-                    Icaro.FrmMainIcaro.prgSalva.Value += 1
+                    fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                 Catch
                     'Niente da fare
                 End Try
@@ -416,8 +440,9 @@ Public Class ClsProgIcaro
                 Try
                     ' IDprog is 1-based. A 0 written for a wall with no library match, or any
                     ' other out-of-range value, throws here, and the wall is then read from pareti
-                    ' using its own IDpar.
-                    par = edif.ParProg(CInt(rec("IDprog")) - 1).Clone(0)
+                    ' using its own IDpar. A later zone's wall toward an earlier one is the mirror
+                    ' that FrmStrutt made of the earlier zone's wall.
+                    par = edif.ParProg(CInt(rec("IDprog")) - 1).Clone(If(nZh = 0 AndAlso 0 < rec("IDstrutt") AndAlso rec("IDstrutt") < rec("IDzona"), 1, 0))
                 Catch
                     par = New ClsPareteIcaro(climaOra)
                     par.Apri(cnn, "pareti", "paretiMat", 0, iPar, "")
@@ -430,7 +455,7 @@ Public Class ClsProgIcaro
                     par.bDivInt = 0
                 End Try
                 Try
-                    Icaro.FrmMainIcaro.prgSalva.Value += 1
+                    fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                 Catch
                     'Niente da fare
                 End Try
@@ -487,13 +512,10 @@ Public Class ClsProgIcaro
                 If iStrutt >= 0 And iStrutt < edif.zone.Count + 1 - nZh Then
                     s.pareti.Add(par)
                     If nZh > 0 And iStrutt > 0 Then
-                        ' The same wall instance is also put in the neighbour's slot that points
-                        ' back to this zone, so both zones list one shared object.
+                        ' The neighbour's slot that points back to this zone gets the mirrored
+                        ' wall (layers reversed, ClassMassa 1 and 2 swapped).
                         p = edif.zone(nZh + iStrutt - 1).struttInt(CInt(rec("IDzona")) - 1)
-                        If par.ClassMassa < 3 Then
-                            par.Clone(1).ClassMassa = 3 - par.ClassMassa
-                        End If
-                        p.pareti.Add(par)
+                        p.pareti.Add(par.Clone(1))
                     End If
                 End If
             Loop
@@ -517,7 +539,7 @@ Public Class ClsProgIcaro
                 End If
 
                 Try
-                    Icaro.FrmMainIcaro.prgSalva.Value += 1
+                    fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                 Catch
                     'Niente da fare
                 End Try
@@ -535,7 +557,7 @@ Public Class ClsProgIcaro
             Do While rec.Read
                 iPar = rec("IDpar")
                 Try
-                    par = edif.ParProg(CInt(rec("IDprog")) - 1).Clone(0)
+                    par = edif.ParProg(CInt(rec("IDprog")) - 1).Clone(If(nZh = 0 AndAlso 0 < rec("IDstrutt") AndAlso rec("IDstrutt") < rec("IDzona"), 1, 0))
                 Catch
                     par = New ClsPareteIcaro(climaOra)
                     par.Apri(cnn, "pareti", "paretiMat", 0, CInt(rec("IDpar")), "")
@@ -546,7 +568,7 @@ Public Class ClsProgIcaro
                     par.bDivInt = 0
                 End Try
                 Try
-                    Icaro.FrmMainIcaro.prgSalva.Value += 1
+                    fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                 Catch
                     'Niente da fare
                 End Try
@@ -589,10 +611,7 @@ Public Class ClsProgIcaro
                     s.pareti.Add(par)
                     If nZh > 0 And iStrutt > 0 Then
                         p = edif.zone(nZh + iStrutt - 1).struttInt(CInt(rec("IDzona")) - 1)
-                        If par.ClassMassa < 3 Then
-                            par.Clone(1).ClassMassa = 3 - par.ClassMassa
-                        End If
-                        p.pareti.Add(par)
+                        p.pareti.Add(par.Clone(1))
                     End If
                 End If
             Loop
@@ -626,7 +645,7 @@ Public Class ClsProgIcaro
 
                 End If
                 Try
-                    Icaro.FrmMainIcaro.prgSalva.Value += 1
+                    fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                 Catch
                     'Niente da fare
                 End Try
@@ -655,7 +674,7 @@ Public Class ClsProgIcaro
                 End Try
 
                 Try
-                    Icaro.FrmMainIcaro.prgSalva.Value += 1
+                    fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                 Catch
                     'Niente da fare
                 End Try
@@ -716,7 +735,7 @@ Public Class ClsProgIcaro
 
                 End If
                 Try
-                    Icaro.FrmMainIcaro.prgSalva.Value += 1
+                    fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                 Catch
                     'Niente da fare
                 End Try
@@ -742,7 +761,7 @@ Public Class ClsProgIcaro
                 End Try
 
                 Try
-                    Icaro.FrmMainIcaro.prgSalva.Value += 1
+                    fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                 Catch
                     'Niente da fare
                 End Try
@@ -803,7 +822,7 @@ Public Class ClsProgIcaro
                 edif.PonProg.Add(pon)
 
                 Try
-                    Icaro.FrmMainIcaro.prgSalva.Value += 1
+                    fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                 Catch
                     'Niente da fare
                 End Try
@@ -841,7 +860,7 @@ Public Class ClsProgIcaro
                 pon.LunghTot = 0
             End Try
             Try
-                Icaro.FrmMainIcaro.prgSalva.Value += 1
+                fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
             Catch
                 'Niente da fare
             End Try
@@ -900,7 +919,7 @@ Public Class ClsProgIcaro
                 edif.PonProg.Add(pon)
 
                 Try
-                    Icaro.FrmMainIcaro.prgSalva.Value += 1
+                    fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
                 Catch
                     'Niente da fare
                 End Try
@@ -934,7 +953,7 @@ Public Class ClsProgIcaro
                 pon.LunghTot = 0
             End Try
             Try
-                Icaro.FrmMainIcaro.prgSalva.Value += 1
+                fMain.Invoke(Sub() fMain.prgSalva.Value += 1)
             Catch
                 'Niente da fare
             End Try
@@ -1280,7 +1299,7 @@ Public Class ClsProgIcaro
         ' Apri la connessione
         conn.Open()
 
-        Dim fMain = Icaro.FrmMainIcaro
+        fMain = Icaro.FrmMainIcaro
 
         Try
             ' Aggiorna la UI per prepararsi al salvataggio
@@ -1349,7 +1368,7 @@ Public Class ClsProgIcaro
         ' Apri la connessione
         Await conn.OpenAsync()
 
-        Dim fMain = Icaro.FrmMainIcaro
+        fMain = Icaro.FrmMainIcaro
 
         Try
             ' Aggiorna la UI per prepararsi alla lettura
@@ -1423,7 +1442,7 @@ Public Class ClsProgIcaro
         ' Apri la connessione
         Await conn.OpenAsync()
 
-        Dim fMain = Icaro.FrmMainIcaro
+        fMain = Icaro.FrmMainIcaro
 
         Try
             ' Aggiorna la UI per prepararsi alla lettura

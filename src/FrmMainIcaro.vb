@@ -38,13 +38,13 @@ Public Class FrmMainIcaro
 
     End Sub
 
-    Private Sub NewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewMenuItem.Click
+    Private Async Sub NewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewMenuItem.Click
         ' The prompt appears only when the project has zones. Cancel aborts, Yes saves, No
         ' discards.
         If Prog.edif IsNot Nothing AndAlso Prog.edif.zone.Any Then
             Dim ris As DialogResult = MessageBox.Show("Salvare il progetto corrente?", "Salva", MessageBoxButtons.YesNoCancel)
             If ris = Windows.Forms.DialogResult.Cancel Then Exit Sub
-            If ris = Windows.Forms.DialogResult.Yes Then Call SalvaProgIcaro()
+            If ris = Windows.Forms.DialogResult.Yes Then Await SalvaProgIcaro()
         End If
 
         ' The path is cleared, so the new project has no file name yet.
@@ -296,7 +296,7 @@ Public Class FrmMainIcaro
         If Prog.edif IsNot Nothing AndAlso Prog.edif.zone.Any Then
             ris = MessageBox.Show("Salvare il progetto corrente?", "Salva", MessageBoxButtons.YesNoCancel)
             If ris = Windows.Forms.DialogResult.Cancel Then Exit Sub
-            If ris = Windows.Forms.DialogResult.Yes Then Call SalvaProgIcaro()
+            If ris = Windows.Forms.DialogResult.Yes Then Await SalvaProgIcaro()
         End If
         Dim sFD As New OpenFileDialog
         ' Tag holds "True" for the LETO item and "False" for the ICARO item; both items share this

@@ -18,7 +18,7 @@ Module modIO
 
     End Sub
 
-    Public Async Sub SalvaProgIcaro()
+    Public Async Function SalvaProgIcaro() As Task
 
         If String.IsNullOrEmpty(sFile) Then
 
@@ -29,7 +29,7 @@ Module modIO
             sFile = s2.FileName
 
             ' An empty name means the dialog was cancelled, and nothing is saved.
-            If String.IsNullOrEmpty(sFile) Then Exit Sub
+            If String.IsNullOrEmpty(sFile) Then Exit Function
 
         End If
 
@@ -54,7 +54,7 @@ Module modIO
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Salva", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Application.UseWaitCursor = False
-            Exit Sub
+            Exit Function
         End Try
 
 
@@ -85,7 +85,7 @@ Module modIO
 
         FrmMainIcaro.Text = "ICARO 1 - " & sFile
 
-    End Sub
+    End Function
 
     Public Async Function ApriProgIcaro(bLeto As Boolean) As Task
 

@@ -21,6 +21,8 @@ Module Comune
         Dim t As New Thread(Sub()
                                 Try
                                     SyncLock GetType(Comune)
+                                        WindowsFormsSynchronizationContext.AutoInstall = False
+                                        SynchronizationContext.SetSynchronizationContext(New Contesto)
                                         FrmSplash.Prepara()
                                         Prog = New ClsProgIcaro
                                         azione()
@@ -38,6 +40,24 @@ Module Comune
         t.Join()
         If errore IsNot Nothing Then Throw New Exception(errore.ToString, errore)
     End Sub
+
+    ''' <summary>
+    ''' Awaits resume on the thread that made it, as on the program's own thread; Mono's
+    ''' WindowsFormsSynchronizationContext would send them all to the first test's thread.
+    ''' </summary>
+    Private Class Contesto
+        Inherits SynchronizationContext
+        Private ReadOnly c As New Control
+        Public Sub New()
+            c.CreateControl()
+        End Sub
+        Public Overrides Sub Post(ByVal d As SendOrPostCallback, ByVal stato As Object)
+            c.BeginInvoke(d, stato)
+        End Sub
+        Public Overrides Function CreateCopy() As SynchronizationContext
+            Return Me
+        End Function
+    End Class
 
     ''' <summary>
     ''' Calls risposta on the next modal window that opens (a dialog or a message box) and lets

@@ -31,3 +31,22 @@ CREATE TABLE terra (ID INTEGER, IDterr INTEGER, Bvesp INTEGER, tipo INTEGER, tip
 CREATE TABLE ombre (tipo INTEGER, ID INTEGER, orient INTEGER, Gamma DOUBLE, Lw DOUBLE, Hw DOUBLE, Bovh INTEGER, Dovh DOUBLE,
   Lovh DOUBLE, BfinR INTEGER, DfinR DOUBLE, LfinR DOUBLE, BfinL INTEGER, DfinL DOUBLE, LfinL DOUBLE, Bobst INTEGER,
   Lobst DOUBLE, Hobst DOUBLE, H0 DOUBLE);
+
+-- The project's registry data (ClsAnagr): one row.
+CREATE TABLE anagrafica (committente TEXT, progettista TEXT, indirizzo TEXT, note TEXT);
+
+-- Thermal zones (ID 1..n in list order), their plants, and the groups of zones.
+CREATE TABLE zoneHU (ID INTEGER, descr TEXT, destUso INTEGER, areaN DOUBLE, volN DOUBLE, thetaSetH DOUBLE, thetaSetC DOUBLE,
+  PhiIntDef DOUBLE, bTipoAmbH INTEGER, bTipoAmbC INTEGER);
+CREATE TABLE impianti (IDzona INTEGER, PhiHpn DOUBLE, PhiCpn DOUBLE, tipoEmissH INTEGER, tipoEmissC INTEGER, fcH DOUBLE, fcC DOUBLE);
+CREATE TABLE gruppi (IDgr INTEGER, descr TEXT);
+CREATE TABLE gruppiZone (IDgr INTEGER, IDzo INTEGER);
+
+-- Hourly rules of the zones' profiles (tipo 1 gains, 2 ventilation, 3/4 set-points, 5/6 powers) and
+-- the ventilation of each zone (IDimp 1..n); the rules' other columns are set after their INSERT.
+CREATE TABLE profiliOrari (IDzo INTEGER DEFAULT 0, IDimp INTEGER DEFAULT 0, ID INTEGER DEFAULT 0, tipo TINYINT DEFAULT 0, descr TEXT,
+  annoInizio INTEGER DEFAULT 2015, meseInizio INTEGER DEFAULT 1, giornoInizio INTEGER DEFAULT 1, oraInizio TINYINT DEFAULT 0,
+  annoFine INTEGER DEFAULT 2015, meseFine INTEGER DEFAULT 12, giornoFine INTEGER DEFAULT 31, oraFine TINYINT DEFAULT 24,
+  bGiornoSett0 TINYINT DEFAULT 1, bGiornoSett1 TINYINT DEFAULT 1, bGiornoSett2 TINYINT DEFAULT 1, bGiornoSett3 TINYINT DEFAULT 1,
+  bGiornoSett4 TINYINT DEFAULT 1, bGiornoSett5 TINYINT DEFAULT 1, bGiornoSett6 TINYINT DEFAULT 1, valore DOUBLE DEFAULT 0);
+CREATE TABLE vent (IDzo INTEGER, IDimp INTEGER, descr TEXT, qVeDef DOUBLE, tipoTheta INTEGER, theta DOUBLE);
