@@ -55,7 +55,7 @@ Public Class ProgettoTests
     End Function
 
     ''' <summary>
-    ''' Two zones A and B: walls of two layers outside, toward each other (mirrored in B) and as
+    ''' Milano's climate at 300 m. Two zones A and B: walls of two layers outside, toward each other (mirrored in B) and as
     ''' a pair of dividers, a floor on the ground made from another wall, windows, bridges,
     ''' set-point, gains and power profiles, a ventilation with its rule, plants and a group, all
     ''' built as the program's screens build them.
@@ -64,6 +64,8 @@ Public Class ProgettoTests
         Zone("A", "B")
         Dim regola = Function(v As Double) New ClsProfiloOrario With {.descr = "Inverno", .DataInizio = New Date(2015, 1, 10), .DataFine = New Date(2015, 3, 20),
                                                                    .OraInizio = 8, .OraFine = 18, .BgiornoSett = {0, 1, 1, 1, 1, 1, 0}, .Valore = v}
+        Prog.climaOra.Sigla = "MI"
+        Prog.climaOra.Alt = 300
         With Prog.edif
             .descr = "Palazzina"
             For Each d In {"Muro", "Solaio"}
@@ -136,6 +138,7 @@ Public Class ProgettoTests
         Dim profilo = Function(pr As ClsProfilo) $"{pr.ValDef} {pr.Profili.Count} {pr.Valori.Sum:0.000}"
         With p.edif
             r.Add($"{.descr} {p.Anagr.Committente} {p.Anagr.Progettista} {p.Anagr.Indirizzo} {p.Anagr.Note}")
+            r.Add($"{p.climaOra.Sigla} {p.climaOra.SiglaRif} {p.climaOra.IDcomune} {p.climaOra.Alt} {p.climaOra.GG} {p.climaOra.TeOra.Sum:0.0}")
             muri("catalogo", .ParProg)
             r.AddRange(.FinProg.Select(Function(f) $"{f.Descr} {f.U} {f.Area}"))
             r.AddRange(.PonProg.Select(Function(x) $"{x.Descr} {x.Psi}"))
