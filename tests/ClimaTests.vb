@@ -94,20 +94,17 @@ Public Class ClimaTests
         Dim file = Cartella()
         SuFinestre(Sub()
                        Dim f = Clima(Principale())
-                       ' The file dialog: its name box and its Open button.
-                       AllaProssimaFinestra(Of Form)(Sub(dlg)
-                                                         AllaProssimaFinestra(Of FrmImportaExcel)(Sub(imp)
-                                                                                                      Assert.Equal("Prova clima", imp.TxtNome.Text)
-                                                                                                      imp.TxtNome.Text = "Località di prova"
-                                                                                                      imp.BtnOK.PerformClick()
-                                                                                                  End Sub)
-                                                         Dim tutti As Func(Of Control, IEnumerable(Of Control)) = Nothing
-                                                         tutti = Function(c) c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(tutti(x)))
-                                                         tutti(dlg).OfType(Of ComboBox).First(Function(c) c.Text = "").Text = file
-                                                         tutti(dlg).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
-                                                     End Sub)
                        f.RbtClimaUte.Checked = True
-                       f.BtnExcel.PerformClick()
+                       ' Mono's file dialog opens on a folder that may not exist and stops there on a
+                       ' message of its own, so the test goes on as BtnExcel does after the dialog.
+                       AllaProssimaFinestra(Of FrmImportaExcel)(Sub(imp)
+                                                                    Assert.Equal("Prova clima", imp.TxtNome.Text)
+                                                                    imp.TxtNome.Text = "Località di prova"
+                                                                    imp.BtnOK.PerformClick()
+                                                                End Sub)
+                       Forms.FrmImportaExcel.sFileEx = file
+                       Forms.FrmImportaExcel.ShowDialog()
+                       GetType(FrmClima).GetMethod("CaricaLocalita", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
                        Scegli(f.CboLoc, "Località di prova")
                        Assert.Equal(1, Prog.climaOra.Bute)
                        Assert.Equal(6.5, Prog.climaOra.TeOra(14))
