@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Microsoft.Office.Interop
 
 ''' <summary>
@@ -6,14 +5,6 @@ Imports Microsoft.Office.Interop
 ''' its results, opened from the main window's tree.
 ''' </summary>
 Public Class CalcoloTests
-
-    ''' <summary>
-    ''' Raises a protected event method of a control (OnActivated, OnCellEndEdit...) as the user's
-    ''' action does; here no window manager activates the windows.
-    ''' </summary>
-    Private Shared Sub Evento(ByVal ctl As Control, ByVal metodo As String, ByVal e As EventArgs)
-        ctl.GetType.GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType}, Nothing).Invoke(ctl, {e})
-    End Sub
 
     ''' <summary>
     ''' Answers the next message boxes, one after the other, with the given buttons; the list

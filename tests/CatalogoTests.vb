@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The catalogue of envelope elements (FrmArch): walls and their layers, windows, thermal
 ''' bridges, their use in the zones, and the import from another project file.
@@ -26,7 +24,7 @@ Public Class CatalogoTests
     End Sub
 
     Private Shared Sub Clicca(ByVal grd As DataGridView, ByVal riga As Integer)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grd, {New DataGridViewCellEventArgs(0, riga)})
+        Evento(grd, "OnCellClick", New DataGridViewCellEventArgs(0, riga))
     End Sub
 
     ''' <summary>

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Microsoft.Office.Interop
 
 Public Class ClimaTests
@@ -17,7 +16,7 @@ Public Class ClimaTests
     ''' </summary>
     Private Shared Sub Digita(ByVal txt As TextBox, ByVal testo As String)
         txt.Text = testo
-        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(txt, {New KeyEventArgs(Keys.D0)})
+        Evento(txt, "OnKeyUp", New KeyEventArgs(Keys.D0))
     End Sub
 
     <Fact>
@@ -129,7 +128,7 @@ Public Class ClimaTests
                        AllaProssimaFinestra(Of FrmLocUte)(Sub(d)
                                                               AllaProssimaFinestra(Of Form)(Sub(msg) msg.DialogResult = DialogResult.Yes)
                                                               Dim riga = d.GrdLoc.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = "Da eliminare").Index
-                                                              GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d.GrdLoc, {New DataGridViewCellEventArgs(1, riga)})
+                                                              Evento(d.GrdLoc, "OnCellClick", New DataGridViewCellEventArgs(1, riga))
                                                               rimaste = d.GrdLoc.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToList
                                                               d.Close()
                                                           End Sub)

@@ -1,5 +1,3 @@
-Imports System.Threading
-
 ''' <summary>
 ''' What every test starts from: the library prepared as the splash prepares it, a new project,
 ''' and the windows run on one STA thread of their own.
@@ -58,6 +56,21 @@ Module Comune
             Return Me
         End Function
     End Class
+
+    ''' <summary>
+    ''' Raises a protected event method of a control (OnActivated, OnKeyUp, OnCellClick...) as the
+    ''' user's action does; here no window manager activates the windows.
+    ''' </summary>
+    Public Sub Evento(ByVal ctl As Control, ByVal metodo As String, ByVal e As EventArgs)
+        ctl.GetType.GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType}, Nothing).Invoke(ctl, {e})
+    End Sub
+
+    ''' <summary>
+    ''' The text of a message box (Mono's own form for it).
+    ''' </summary>
+    Public Function TestoMsg(ByVal f As Form) As String
+        Return f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(f)
+    End Function
 
     ''' <summary>
     ''' Calls risposta on the next modal window that opens (a dialog or a message box) and lets

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The zones and each zone's envelope: FrmZone, FrmStrutt toward the outside and toward another
 ''' zone with their dialogs, FrmDiv and FrmTerreno, opened from the main window's tree.
@@ -16,7 +14,7 @@ Public Class InvolucroTests
     End Sub
 
     Private Shared Sub Clicca(ByVal grd As DataGridView, ByVal col As Integer, ByVal riga As Integer)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grd, {New DataGridViewCellEventArgs(col, riga)})
+        Evento(grd, "OnCellClick", New DataGridViewCellEventArgs(col, riga))
     End Sub
 
     ''' <summary>
@@ -24,7 +22,7 @@ Public Class InvolucroTests
     ''' </summary>
     Private Shared Sub Rispondi(ByVal risposta As DialogResult, Optional ByVal testo As List(Of String) = Nothing)
         AllaProssimaFinestra(Of Form)(Sub(f)
-                                          testo?.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                                          testo?.Add(TestoMsg(f))
                                           f.DialogResult = risposta
                                       End Sub)
     End Sub
@@ -57,7 +55,7 @@ Public Class InvolucroTests
     ''' Raises Activated on a dialog, which Mono under Xvfb does not do when it opens one.
     ''' </summary>
     Private Shared Sub Attiva(ByVal f As Form)
-        GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
+        Evento(f, "OnActivated", EventArgs.Empty)
     End Sub
 
     ''' <summary>
@@ -176,7 +174,7 @@ Public Class InvolucroTests
     ''' </summary>
     Private Shared Sub Cella(ByVal grd As DataGridView, ByVal col As Integer, ByVal riga As Integer, ByVal valore As String)
         grd.Rows(riga).Cells(col).Value = valore
-        GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grd, {New DataGridViewCellEventArgs(col, riga)})
+        Evento(grd, "OnCellEndEdit", New DataGridViewCellEventArgs(col, riga))
     End Sub
 
     ''' <summary>

@@ -1,18 +1,8 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Heating, cooling, internal gains, ventilation, their hourly rules and the archive of profiles,
 ''' through the zone's screens as the tree opens them.
 ''' </summary>
 Public Class ProfiliTests
-
-    ''' <summary>
-    ''' Raises a protected event method of a control (OnKeyUp, OnCellClick...) as the user's key or
-    ''' click does.
-    ''' </summary>
-    Private Shared Sub Evento(ByVal ctl As Control, ByVal metodo As String, ByVal e As EventArgs)
-        ctl.GetType.GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType}, Nothing).Invoke(ctl, {e})
-    End Sub
 
     ''' <summary>
     ''' Answers the next dialog of type T once it is activated, as on a desktop (here no window

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' New, Save, Save as and Open of a project file, as the main window's menu runs them once its
 ''' file dialogs have given a name (under Xvfb they return Cancel at once), and "Dati del progetto".
@@ -9,18 +7,11 @@ Public Class ProgettoTests
     Private Shared Sub Attendi(ByVal fatto As Func(Of Boolean))
         Dim t0 = Now
         Do Until fatto()
-            If (Now - t0).TotalSeconds > 20 Then Throw New TimeoutException(String.Join("|", Application.OpenForms.Cast(Of Form).Select(Function(x) x.GetType.Name & ":" & x.Text & ":" & If(x.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(x), ""))))
+            If (Now - t0).TotalSeconds > 20 Then Throw New TimeoutException(String.Join("|", Application.OpenForms.Cast(Of Form).Select(Function(x) x.GetType.Name & ":" & x.Text & ":" & TestoMsg(x))))
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         Loop
     End Sub
-
-    ''' <summary>
-    ''' The text of a message box (Mono's own form for it).
-    ''' </summary>
-    Private Shared Function Testo(ByVal f As Form) As String
-        Return f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-    End Function
 
     ''' <summary>
     ''' Saves as the menu does once the dialog has named file; gives the message shown at the end.
@@ -29,7 +20,7 @@ Public Class ProgettoTests
         Dim msg As String = Nothing
         sFile = file
         AllaProssimaFinestra(Of Form)(Sub(f)
-                                          msg = Testo(f)
+                                          msg = TestoMsg(f)
                                           f.Close()
                                       End Sub)
         Dim t = SalvaProgIcaro()
@@ -235,9 +226,9 @@ Public Class ProgettoTests
                        sFile = f
                        Dim msg As New List(Of String)
                        AllaProssimaFinestra(Of Form)(Sub(m)
-                                                         msg.Add(Testo(m))
+                                                         msg.Add(TestoMsg(m))
                                                          AllaProssimaFinestra(Of Form)(Sub(m2)
-                                                                                           msg.Add(Testo(m2))
+                                                                                           msg.Add(TestoMsg(m2))
                                                                                            m2.Close()
                                                                                        End Sub)
                                                          m.DialogResult = DialogResult.Yes
