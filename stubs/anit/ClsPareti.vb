@@ -284,19 +284,6 @@ Namespace Global.it.anit.base
             Rse = 0.04
         End Sub
         ''' <summary>
-        ''' The wall's data copied into par, its layers and parts as copies of their own.
-        ''' </summary>
-        Protected Function CopiaIn(Of T As ClsPareteTermica)(ByVal par As T) As T
-            For Each p In GetType(ClsPareteTermica).GetProperties.Where(Function(x) x.CanWrite AndAlso x.GetIndexParameters.Length = 0)
-                p.SetValue(par, p.GetValue(Me))
-            Next
-            par.materiali = materiali.Select(Function(m) m.Clone).ToList
-            par.AreeOrient = DirectCast(AreeOrient.Clone, Double())
-            par.SupEst = SupEst.Clone
-            par.Ombre = Ombre.Clone
-            Return par
-        End Function
-        ''' <summary>
         ''' EN ISO 6946 from the layers: R = Rsi + Σ s/λ + Rse, U = 1/R; also thickness and Chi. The
         ''' layers' own resistance (surface to surface) stays in mRes. Without layers U is kept, and
         ''' mRes follows from U; Chi, the layers' sum, is then 0 (CloneDiv strips layers to halve it).
