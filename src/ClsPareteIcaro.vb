@@ -46,6 +46,7 @@ Partial Public Class ClsPareteIcaro
         MyBase.New(cli)
         ReDim ombreOra(8)
         InitOmbreOra(cli)
+        CalcNd()
     End Sub
 
     ''' <summary>
@@ -71,14 +72,15 @@ Partial Public Class ClsPareteIcaro
 
     ''' <summary>
     ''' Binv=1 builds the mirrored wall: layer order reversed, inner and outer Rs and Chi swapped,
-    ''' and ClassMassa values below 3 become 3 minus the value, so 1 and 2 swap.
+    ''' ClassMassa values below 3 become 3 minus the value, so 1 and 2 swap, and a floor becomes a
+    ''' ceiling (Orient 0 and -1 swap, -2 becomes 1), as FrmStrutt mirrors it.
     ''' </summary>
     Public Shadows Function Clone(Optional ByVal Binv As Byte = 0) As ClsPareteIcaro
 
         ' The copy takes its climate from ombreOra(1), so ombreOra must already be set up.
         Dim par As New ClsPareteIcaro(ombreOra(1).Clima)
         par.Descr = Me.Descr
-        par.Orient = Me.Orient
+        par.Orient = If(Binv = 1 AndAlso Orient <= 0, -1 - Orient, Orient)
         For Each mat In materiali
             Dim mat1 As it.anit.base.ClsMateriale = mat.Clone
             If Binv = 1 Then

@@ -122,11 +122,11 @@ Public Class FrmArchProfili
             Case 5 ' Potenza dell'impianto attivo
                 fattMol = 0.001
                 colore = Color.Red
-                decim = "W"
+                decim = "kW"
             Case 6 ' Potenza dell'impianto passivo
                 fattMol = -0.001
                 colore = Color.Blue
-                decim = "W"
+                decim = "kW"
         End Select
 
         ' With the negative type 6 factor, Min * fattMol is the larger bound and Max * fattMol the

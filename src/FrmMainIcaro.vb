@@ -341,6 +341,7 @@ Public Class FrmMainIcaro
         sFile = Command().Replace("""", "")
         ' A name ending in ".icaro" gives 0 (False, ICARO); any other name is opened as LETO.
         Await ApriProgIcaro(CType(If(sFile.EndsWith(".icaro"), 0, 1), Boolean))
+        PulisciForm()
         CaricaProg()
 
     End Sub

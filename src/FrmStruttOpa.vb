@@ -214,6 +214,8 @@ Public Class FrmStruttOpa
         ScriviPar()
         If pnlArea.Visible Then
             parete.Area = Val(ZenvozoUtil.VirgPunto(txtArea.Text))
+            ' The divider's kind already chosen on the radio buttons goes into the clone too.
+            If grpDiv.Visible Then parete.bDivInt = If(rbtDivInt.Checked, 1, 0)
         ElseIf grpAree.Visible Then
             ' The cloned construction replaces parete, so the per-direction areas already typed in
             ' the grid are copied back into it.

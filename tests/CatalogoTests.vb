@@ -115,6 +115,7 @@ Public Class CatalogoTests
                        Dim uModOpa As String = ""
                        AllaProssimaFinestra(Of FrmModOpa)(
                            Sub(f)
+                               Evento(f, "OnActivated", EventArgs.Empty)
                                f.txtDescrOpa.Text = "Muro"
                                f.rbtOrientVert.Checked = True
                                AllaProssimaFinestra(Of FrmParete)(

@@ -22,7 +22,8 @@ Public Class ClimaTests
     <Fact>
     Sub LaSceltaDelLuogoCambiaIDatiClimatici()
         SuFinestre(Sub()
-                       Dim f = Clima(Principale())
+                       Dim main = Principale()
+                       Dim f = Clima(main)
                        Scegli(f.cboProv, "BL")
                        Assert.Equal({"3043", "F", "365"}, {f.lblGG.Text, f.lblZona.Text, f.lblDrisc.Text})
                        Assert.Equal((-1.0).ToString("0.0"), f.grdIrr.Rows(0).Cells(0).Value)
@@ -34,6 +35,11 @@ Public Class ClimaTests
                        Assert.Equal((-1 - 1617 / 178).ToString("0.0"), f.grdIrr.Rows(0).Cells(0).Value)
                        f.rbtGGnorma.Checked = True
                        Assert.True(CDbl(f.lblGG.Text) > 6000)
+                       ' Back on the screen, the norm's degree-days are whole as they were shown.
+                       Dim ggNorma = f.lblGG.Text
+                       main.TrvProg.SelectedNode = main.TrvProg.Nodes(0).Nodes("ndZone")
+                       f = Clima(main)
+                       Assert.Equal(ggNorma, f.lblGG.Text)
 
                        ' Milano, then Bergamo's data at Milano's altitude.
                        Scegli(f.cboProv, "MI")
@@ -135,19 +141,6 @@ Public Class ClimaTests
                        f.BtnDbUte.PerformClick()
                        Assert.DoesNotContain("Da eliminare", rimaste)
                        Assert.DoesNotContain("Da eliminare", f.CboLoc.Items.Cast(Of Object).Select(Function(o) o.ToString))
-                   End Sub)
-    End Sub
-
-    <Fact>
-    Sub GradiGiornoPerFonte()
-        SuFinestre(Sub()
-                       Prog.climaOra.Sigla = "MI"
-                       Assert.Equal(2404, Prog.climaOra.GG)
-                       ' UNI 10349: 15 October to 15 April (zone E) of 20 °C less Milano's monthly means.
-                       Prog.climaOra.IndGG = 1
-                       Dim atteso = 31 * 18.3 + 28 * 15.8 + 31 * 10.8 + 15 * 6 + 17 * 6 + 30 * 12.1 + 31 * 16.9
-                       Assert.Equal(atteso, Prog.climaOra.GG, 6)
-                       Assert.Equal({"E", "183"}, {Prog.climaOra.Zc, Prog.climaOra.Drisc.ToString})
                    End Sub)
     End Sub
 

@@ -117,7 +117,11 @@ Public Class InvolucroTests
         SuFinestre(Sub()
                        Apri(Catalogo(), "ndDivInt", 0)
                        Dim f = Forms.FrmDiv
-                       ScegliParete(True, "12", , Sub(d) d.rbtDivInt.Checked = True)
+                       ' "Interno alla zona" ticked before the wall is picked.
+                       ScegliParete(True, "12", -1, Sub(d)
+                                                        d.rbtDivInt.Checked = True
+                                                        Clicca(d.GrdPareti, 3, 0)
+                                                    End Sub)
                        f.btnAggOpa.PerformClick()
                        ' Each face holds half of κ = 464.12 kJ/m²K: 0.1009 m of concrete on one side,
                        ' the wool and 0.0991 m of concrete on the other.

@@ -62,6 +62,9 @@ Public Class ProfiliTests
                        ' Mondays of March, 8 to 17: 18 °C.
                        Regola({1}, #3/1/2015#, #3/31/2015#, 8, 17, "18")
                        f.BtnAgg.PerformClick()
+                       ' The grid as rebuilt when the window is activated again.
+                       Evento(f, "OnActivated", EventArgs.Empty)
+                       Assert.Equal(18.0, CDbl(f.GrdThetaSet.Rows(0).Cells(6).Value))
                        Dim zo = Prog.edif.zone(0)
                        Assert.Equal(1, zo.BTipoAmbH)
                        Assert.Equal(2500.0, zo.PhiPnH.ValDef)
@@ -119,6 +122,7 @@ Public Class ProfiliTests
                        ' Weekdays of July, 8 to 18: 2 kW.
                        Regola({1, 2, 3, 4, 5}, #7/1/2015#, #7/31/2015#, 8, 18, "2")
                        f.BtnAggPhi.PerformClick()
+                       Assert.Equal(2.0, CDbl(f.GrdPhi.Rows(0).Cells(6).Value))
                        Dim zo = Prog.edif.zone(0)
                        Dim giorno = AnitUtil.DataToOra(#7/8/2015#) - 24
                        Assert.Equal({-3000.0, -2000}, {zo.PhiPnC(giorno + 7), zo.PhiPnC(giorno + 12)})
@@ -153,6 +157,7 @@ Public Class ProfiliTests
                        Evento(f.GrdProfili, "OnCellClick", New DataGridViewCellEventArgs(9, 0))
                        Assert.Equal({"Elimina"}, titoli)
                        Assert.Equal(1, f.GrdProfili.Rows.Count)
+                       Assert.Equal(400.0, CDbl(f.GrdProfili.Rows(0).Cells(6).Value))
                        ' Sunday 4 January, noon, and Monday 5 January, noon.
                        Dim dom = AnitUtil.DataToOra(#1/4/2015#) - 12
                        Assert.Equal({400.0, 150}, {zo.AppInt(dom), zo.AppInt(dom + 24)})
@@ -173,6 +178,7 @@ Public Class ProfiliTests
                                                                       If prov = 0 Then
                                                                           Regola({1}, #1/1/2015#, #12/31/2015#, 0, 24, "180")
                                                                           v.BtnAgg.PerformClick()
+                                                                          Assert.Equal(180.0, CDbl(v.GrdProfili.Rows(0).Cells(6).Value), 6)
                                                                       End If
                                                                       v.BtnOK.PerformClick()
                                                                   End Sub)
@@ -219,7 +225,7 @@ Public Class ProfiliTests
                                                                    a.BtnApri.PerformClick()
                                                                End Sub)
                        f.BtnApriPhi.PerformClick()
-                       Assert.Equal("[W]", titoloAsse)
+                       Assert.Equal("[kW]", titoloAsse)
                        Assert.Equal(3.0, massimo)
                        Assert.Equal(3000.0, Prog.edif.zone(0).PhiPnH.ValDef)
                        Assert.Equal(1, f.GrdPhi.Rows.Count)

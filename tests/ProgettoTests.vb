@@ -78,7 +78,7 @@ Public Class ProgettoTests
             est.AreeOrient(1) = 10
             est.AreeOrient(3) = 5
             a.struttEst.pareti.Add(est)
-            Dim verso = .ParProg(0).Clone
+            Dim verso = .ParProg(1).Clone
             verso.Area = 8
             a.struttInt(1).pareti.Add(verso)
             b.struttInt(0).pareti.Add(verso.Clone(1))
@@ -122,7 +122,7 @@ Public Class ProgettoTests
         Dim r As New List(Of String)
         Dim muri = Sub(nome As String, ps As IEnumerable(Of ClsPareteIcaro))
                        For Each x In ps
-                           r.Add($"{nome} {x.Descr} U {x.U:0.0000} cl {x.ClassMassa} bDiv {x.bDivInt} A {String.Join("/", x.AreeOrient)} " &
+                           r.Add($"{nome} {x.Descr} o {x.Orient} U {x.U:0.0000} cl {x.ClassMassa} bDiv {x.bDivInt} A {String.Join("/", x.AreeOrient)} " &
                                  String.Join("/", x.materiali.Select(Function(m) $"{m.Descr}:{m.Spess}")))
                        Next
                    End Sub
@@ -169,6 +169,8 @@ Public Class ProgettoTests
                        AddHandler main.lblStep.TextChanged, Sub() barra.Add(main.prgSalva.Value)
                        Apri(f, False)
                        Assert.Equal(prima, Firma(Prog))
+                       ' The floor of A toward B is B's ceiling, as FrmStrutt mirrors it.
+                       Assert.Equal({-1, 0}, {Prog.edif.zone(0).struttInt(1).pareti(0).Orient, Prog.edif.zone(1).struttInt(0).pareti(0).Orient})
                        Assert.Equal({0, 50, 100, 202, 407, 502, 803, 900}, barra)
                        ' The same file through the OleDb overload, which ApriProgIcaro takes for files
                        ' that do not start "SQLite" (Access files; the stand-in reads the same file).
@@ -287,6 +289,7 @@ Public Class ProgettoTests
                        Assert.Equal({"Lana minerale", "Calcestruzzo"}, pa.materiali.Select(Function(m) m.Descr))
                        Assert.Equal({"Calcestruzzo", "Lana minerale"}, pb.materiali.Select(Function(m) m.Descr))
                        Assert.Equal({1, 2}, {pa.ClassMassa, pb.ClassMassa})
+                       Assert.Equal({-1, 0}, {pa.Orient, pb.Orient})
                        Assert.Equal(2, b.divInt.pareti.Count)
                    End Sub)
     End Sub
@@ -302,13 +305,15 @@ Public Class ProgettoTests
         Try
             SuFinestre(Sub()
                            IO.File.Copy(IO.Path.Combine(it.zenvozo.base.ZenvozoIO.percorsoAppl, "PROG", "progIcaro.mdb"), f, True)
-                           Esegui(f, "ALTER TABLE zoneHU ADD tipo INTEGER", "INSERT INTO zoneHU (ID, descr, destUso, areaN, tipo) VALUES (1, 'Giorno', 1, 80, 1), (2, 'Notte', 1, 60, 1)")
+                           Esegui(f, "ALTER TABLE zoneHU ADD tipo INTEGER", "INSERT INTO zoneHU (ID, descr, destUso, areaN, tipo) VALUES (1, 'Giorno', 1, 80, 1), (2, 'Notte', 1, 60, 1)",
+                                  "UPDATE edificio SET descr='Palazzina'")
                            Dim main = Forms.FrmMainIcaro
                            main.Show()
                            Dim nodi = main.TrvProg.Nodes(0).Nodes("ndInvolucro").Nodes("ndZoneH").Nodes
                            Attendi(Function() nodi.Count = 2)
                            Assert.Equal({"Giorno", "Notte"}, nodi.Cast(Of TreeNode).Select(Function(n) n.Text))
                            Assert.Equal({80.0, 60.0}, Prog.edif.zone.Select(Function(z) z.AreaN))
+                           Assert.Equal("Palazzina", Application.OpenForms.OfType(Of FrmProg).Single.txtDescr.Text)
                        End Sub)
         Finally
             IO.File.Delete(f)

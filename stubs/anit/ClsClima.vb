@@ -571,9 +571,9 @@ Namespace Global.it.anit.base
             mTeRm(0) = mTeRm(8760)
 
             ' Degree-days over the heating period of a zone: the positive differences between 20 °C
-            ' and the daily mean (UNI 10349-3). The user data have no DPR value: their zone comes
-            ' from the degree-days of the whole year.
-            Dim ggPer = Function(zc As String) Enumerable.Range(1, 365).Where(Function(g) InPeriodo(g, zc)).Sum(Function(g) Max(0, 20 - td(g)))
+            ' and the daily mean (UNI 10349-3), to the whole degree-day. The user data have no DPR
+            ' value: their zone comes from the degree-days of the whole year.
+            Dim ggPer = Function(zc As String) Round(Enumerable.Range(1, 365).Where(Function(g) InPeriodo(g, zc)).Sum(Function(g) Max(0, 20 - td(g))))
             If Bute = 1 Then
                 mGG = ggPer(Zona(ggPer("F")))
             Else

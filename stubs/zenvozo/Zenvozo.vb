@@ -9,9 +9,9 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Namespace Global.it.zenvozo.base
 
     Public Enum eTipoProf As Byte
-        Potenza
-        PrezzoCSV
-        PrezzoCSV_MWh
+        Potenza = 2
+        PrezzoCSV = 5
+        PrezzoCSV_MWh = 6
     End Enum
 
     Public Class Graph
