@@ -166,21 +166,8 @@ Public Class ClsGruppo
     End Sub
 
     Public Sub Apri(cnn As OleDbConnection, ID As Integer)
-        Dim cmd As New OleDbCommand("SELECT * FROM gruppi WHERE IDgr=@IDgr", cnn)
-        cmd.Parameters.AddWithValue("@IDgr", ID)
-        Dim rsGruppo As OleDbDataReader = cmd.ExecuteReader
-        If rsGruppo.HasRows Then
-            rsGruppo.Read()
-            Descr = rsGruppo("descr").ToString
-            rsGruppo.Close()
-            cmd.CommandText = "SELECT * FROM gruppiZone WHERE IDgr=@IDgr"
-            rsGruppo = cmd.ExecuteReader
-            Do While rsGruppo.Read
-                ' Zones are appended to the list, which is not cleared first.
-                Me.zone.Add(CInt(rsGruppo("IDzo")))
-            Loop
-            rsGruppo.Close()
-        End If
+        ' Read as the SQLite file behind the stand-in connection is.
+        Apri(cnn.cn, ID)
     End Sub
 
     Public Sub Apri(cnn As SQLite.SQLiteConnection, ID As Integer)

@@ -328,24 +328,7 @@ Public Class ClsProgIcaro
             Next
         Next
         'gruppi
-        Try
-            ' Groups are read only when bLeto is False. A file without a gruppi table, or a
-            ' failing group, ends this loop silently and keeps the groups read so far.
-            If bLeto = False Then
-                cmd.CommandText = "SELECT * FROM gruppi ORDER BY IDgr"
-                rec = cmd.ExecuteReader
-                Do While rec.Read
-                    Dim iGr As Integer = rec("IDgr")
-                    Dim gr As New ClsGruppo
-                    gr.Apri(cnn, iGr)
-                    edif.gruppi.Add(gr)
-
-                Loop
-                rec.Close()
-            End If
-        Catch
-            'Niente da fare
-        End Try
+        ApriGruppi(cnn.cn, bLeto)
         ' iZh starts at 0 and is handed to every z.Apri. Its value after the loop is what the
         ' structure readers receive as nZh.
         Return iZh
@@ -383,10 +366,20 @@ Public Class ClsProgIcaro
         Next
         ' Project files saved through the OleDb stand-in are SQLite files and come this way, so
         ' their groups are read here too.
+        ApriGruppi(cnn, bLeto)
+        Return iZh
+
+
+    End Function
+    ''' <summary>
+    ''' Groups are read only when bLeto is False. A file without a gruppi table, or a failing
+    ''' group, ends this loop silently and keeps the groups read so far.
+    ''' </summary>
+    Private Sub ApriGruppi(cnn As SQLite.SQLiteConnection, bLeto As Boolean)
         Try
             If bLeto = False Then
-                cmd.CommandText = "SELECT * FROM gruppi ORDER BY IDgr"
-                rec = cmd.ExecuteReader
+                Dim cmd As New SQLite.SQLiteCommand("SELECT * FROM gruppi ORDER BY IDgr", cnn)
+                Dim rec As SQLite.SQLiteDataReader = cmd.ExecuteReader
                 Do While rec.Read
                     Dim gr As New ClsGruppo
                     gr.Apri(cnn, CInt(rec("IDgr")))
@@ -397,10 +390,7 @@ Public Class ClsProgIcaro
         Catch
             'Niente da fare
         End Try
-        Return iZh
-
-
-    End Function
+    End Sub
 
     Private Sub ApriPareti(cnn As OleDb.OleDbConnection, nZh As Integer)
         Dim par As ClsPareteIcaro, iPar As Integer

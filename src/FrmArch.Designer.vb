@@ -220,6 +220,7 @@ Partial Class FrmArch
         Me.btnDuplOpa.TabIndex = 24
         Me.btnDuplOpa.Text = "Duplica"
         Me.btnDuplOpa.UseVisualStyleBackColor = True
+        Me.btnDuplOpa.Visible = False
         '
         'PictureBox2
         '
@@ -357,6 +358,7 @@ Partial Class FrmArch
         Me.btnDuplTrasp.TabIndex = 31
         Me.btnDuplTrasp.Text = "Duplica"
         Me.btnDuplTrasp.UseVisualStyleBackColor = True
+        Me.btnDuplTrasp.Visible = False
         '
         'PictureBox3
         '

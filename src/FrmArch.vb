@@ -193,11 +193,7 @@ Public Class FrmArch
 
         varPar = Prog.edif.parProg(indPar - 1).Clone()
         descr = InputBox("Modificare la descrizione", , varPar.descr)
-        ' An empty answer is the InputBox cancelled.
-        If descr = "" Then Return
         varPar.descr = descr
-        Prog.edif.parProg.Add(varPar)
-        AggOpa()
 
     End Sub
 

@@ -107,7 +107,7 @@ Public Class FrmTerreno
             LblDelta.Text = .Delta.ToString("0.000")
             LblHpe.Text = .Hpe.ToString("0.0")
             LblHpi.Text = .Hpi.ToString("0.0")
-            ' Months 1 to 12 of Qf and ThetaV fill grid rows 0 to 11.
+            ' Months 1 to 12 of Phi and ThetaV fill grid rows 0 to 11.
             For i = 1 To 12
                 GrdThetaV.Rows(i - 1).Cells(0).Value = .Phi(i)
                 GrdThetaV.Rows(i - 1).Cells(1).Value = .ThetaV(i)

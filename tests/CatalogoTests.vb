@@ -176,22 +176,15 @@ Public Class CatalogoTests
     End Sub
 
     <Fact>
-    Sub SiDuplicaUnMuroESiEliminaSoloSeNonUsato()
+    Sub UnMuroSiEliminaSoloSeNonUsato()
         SuFinestre(Sub()
                        Dim arch = ApriArch()
                        Zone("A")
                        Prog.edif.ParProg.Add(Muro("Muro"))
+                       Prog.edif.ParProg.Add(Muro("Muro nord"))
                        Prog.edif.zone(0).struttEst.pareti.Add(Prog.edif.ParProg(0).Clone)
                        arch.AggOpa()
-                       Clicca(arch.GrdOpa, 0)
-                       AllaProssimaFinestra(Of Form)(Sub(f)
-                                                         f.Controls.OfType(Of TextBox).First.Text = "Muro nord"
-                                                         f.AcceptButton.PerformClick()
-                                                     End Sub)
-                       arch.btnDuplOpa.PerformClick()
-                       Assert.Equal({"Muro", "Muro nord"}, Prog.edif.ParProg.Select(Function(p) p.Descr))
-                       Assert.Equal(Prog.edif.ParProg(0).U, Prog.edif.ParProg(1).U)
-                       ' The wall used in zone A is refused; the copy goes after both confirmations.
+                       ' The wall used in zone A is refused; the other goes after both confirmations.
                        Clicca(arch.GrdOpa, 0)
                        Rispondi(DialogResult.OK)
                        arch.btnElimOpa.PerformClick()

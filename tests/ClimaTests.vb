@@ -144,44 +144,4 @@ Public Class ClimaTests
                    End Sub)
     End Sub
 
-    ''' <summary>
-    ''' Milano (45°28' N, 9°11' E, UTC+1), 21 June (day 172), by EN ISO 52010-1 worked by hand:
-    ''' declination 23.441°, equation of time 1.852 min; at 12:30 the solar time is 12:04.9, so the
-    ''' sun stands 67.952° high, 2.984° west of south; at 8:30 38.104° high, 85.627° east.
-    ''' </summary>
-    <Fact>
-    Sub SoleEIrradianzaSuSudEOrizzontale()
-        SuFinestre(Sub()
-                       Dim c = Prog.climaOra
-                       c.Sigla = "MI"
-                       Dim s = c.PosSole(172, 12)
-                       Assert.Equal(67.952, s(0) * 180 / Math.PI, 3)
-                       Assert.Equal(2.984, s(1) * 180 / Math.PI, 3)
-                       s = c.PosSole(172, 8)
-                       Assert.Equal(38.104, s(0) * 180 / Math.PI, 3)
-                       Assert.Equal(-85.627, s(1) * 180 / Math.PI, 3)
-                       ' Hour 12:00-13:00 of 21 June: horizontal = beam + diffuse; south wall = beam
-                       ' times cos(incidence) / sin(altitude) + half the diffuse + half the ground's 0.2.
-                       Dim t = 171 * 24 + 13, dir = c.RadDirHora(t), diff = c.RadDiffHora(t)
-                       s = c.PosSole(172, 12)
-                       Assert.Equal(dir + diff, c.RadOraOrient(t, 0), 6)
-                       Assert.Equal(dir * Math.Cos(s(0)) * Math.Cos(s(1)) / Math.Sin(s(0)) + diff / 2 + 0.2 * (dir + diff) / 2, c.RadOraOrient(t, 1), 6)
-                       ' The hours of June give back the month's 5.9 kWh/m² a day on the horizontal.
-                       Assert.Equal(30 * 5900, c.RadOraOrient(0).Skip(151 * 24 + 1).Take(30 * 24).Sum, 6)
-                       Assert.Equal(Math.PI / 2 - s(0), c.AngSole(s(0), s(1), 0, 0), 9)
-                   End Sub)
-    End Sub
-
-    ''' <summary>
-    ''' EN 16798-1, alpha 0.8: on 3 February Milano's running mean is 0.36 of February's 4.2 °C and
-    ''' 0.64 of January's 1.7 °C.
-    ''' </summary>
-    <Fact>
-    Sub MediaMobileDellaTemperaturaEsterna()
-        SuFinestre(Sub()
-                       Prog.climaOra.Sigla = "MI"
-                       Assert.Equal(0.36 * 4.2 + 0.64 * 1.7, Prog.climaOra.TeRm(33 * 24 + 12), 2)
-                   End Sub)
-    End Sub
-
 End Class

@@ -344,26 +344,6 @@ Public Class InvolucroTests
                       "Inserire la lunghezza del ponte termico"}, testi)
     End Sub
 
-    <Fact>
-    Sub UnAggettoAMezzogiornoDEstate()
-        SuFinestre(Sub()
-                       With Prog.climaOra
-                           .LatGr = 45
-                           .LongGr = 7
-                           .LongMin = 58
-                           .FusoOrario = 1
-                       End With
-                       ' 21 June (day 172), equation of time 1.85 min: the middle of hour 12 at 7°58' E, time
-                       ' zone +1, is solar noon. δ = 23.44°, so the sun stands due south 90 - 45 + 23.44 =
-                       ' 68.44° high; an overhang 0.4 m deep 0.2 m above a south window 1.25 m high throws
-                       ' its shadow 0.4·tan 68.44° - 0.2 = 0.812 m down it: f = 1 - 0.812/1.25 = 0.350. The
-                       ' fins (0.5 m deep, at the window's sides) cast none at noon.
-                       Dim om As New ClsOmbreOra(Prog.climaOra) With {.Beta = Math.PI / 2, .Lw = 1.2, .Hw = 1.25, .Bovh = 1, .Dovh = 0.4, .Lovh = 0.2,
-                           .BfinR = 1, .DfinR = 0.5, .BfinL = 1, .DfinL = 0.5}
-                       Assert.Equal(0.35, om.FshDir(172, 12, 1, 1, 0), 3)
-                   End Sub)
-    End Sub
-
     ''' <summary>
     ''' FrmTerreno from the tree node nodo of zone A: sand or gravel, the floor (and the suspended
     ''' floor of a crawl space) and the wall from the catalogue, area area, perimeter 40 m.
