@@ -55,9 +55,6 @@ Namespace Global.it.anit.base
         Public Shared Function UmidAss(ByVal Pv As Double) As Double
             Return 0.622 * Pv / (101325 - Pv)
         End Function
-        Public Shared Function GiornoSett(ByVal i As Integer) As String
-            Return ZenvozoUtil.GiornoSett(i)
-        End Function
         Public Shared Function Mese(ByVal i As Integer) As String
             Return ZenvozoUtil.Mese(i)
         End Function

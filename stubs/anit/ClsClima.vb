@@ -327,12 +327,6 @@ Namespace Global.it.anit.base
         End Property
 
         ''' <summary>
-        ''' Mean daily irradiation per month (1 to 12) on a plane of tilt beta and azimuth gamma
-        ''' [kWh/m²].
-        ''' </summary>
-        Public MustOverride Function IrradiazioneGiorno(ByVal beta As Double, ByVal gamma As Double) As Double()
-
-        ''' <summary>
         ''' The standard data of the reference province brought to the altitude (all 0 without a
         ''' province): monthly temperature, vapour pressure, irradiation and swing, design
         ''' temperature, wind and the town's DPR degree-days.
@@ -460,7 +454,11 @@ Namespace Global.it.anit.base
             Return dirPiano + mDiff(t) * (1 + Cos(beta)) / 2 + Albedo * (mDir(t) + mDiff(t)) * (1 - Cos(beta)) / 2
         End Function
 
-        Public Overrides Function IrradiazioneGiorno(ByVal beta As Double, ByVal gamma As Double) As Double()
+        ''' <summary>
+        ''' Mean daily irradiation per month (1 to 12) on a plane of tilt beta and azimuth gamma
+        ''' [kWh/m²].
+        ''' </summary>
+        Public Function IrradiazioneGiorno(ByVal beta As Double, ByVal gamma As Double) As Double()
             Aggiorna()
             Dim v(12) As Double
             For t As Integer = 1 To 8760

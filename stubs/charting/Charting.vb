@@ -9,12 +9,11 @@ Imports System.Drawing.Drawing2D
 Namespace Global.System.Windows.Forms.DataVisualization.Charting
 
     Public Enum ChartDashStyle
-        NotSet
-        Dash
-        DashDot
-        DashDotDot
-        Dot
-        Solid
+        Dash = 1
+        DashDot = 2
+        DashDotDot = 3
+        Dot = 4
+        Solid = 5
     End Enum
     Public Enum SeriesChartType
         Point = 0
@@ -23,14 +22,11 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         StackedColumn = 11
     End Enum
     Public Enum MarkerStyle
-        None
-        Square
-        Circle
+        Circle = 2
     End Enum
     Public Enum ChartValueType
-        Auto
-        [Double]
-        DateTime
+        Auto = 0
+        DateTime = 2
     End Enum
     Public Enum Docking
         Top
@@ -48,24 +44,18 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         DataPoint
     End Enum
     Public Enum DateTimeIntervalType
-        Auto
-        Number
-        Days
+        Number = 1
+        Days = 2
     End Enum
     Public Enum TextOrientation
         Auto
-        Horizontal
-        Rotated90
-        Rotated270
     End Enum
     Public Enum LegendCellType
         Text
-        SeriesSymbol
     End Enum
 
     Public Class ChartNamedElement
         Public Property Name As String = ""
-        Public Property Tag As Object
     End Class
 
     ''' <summary>
@@ -74,11 +64,6 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
     Public Class ChartNamedElementCollection(Of T As {ChartNamedElement, New})
         Inherits Collection(Of T)
         Friend Grafico As Chart
-        Public Overloads Function Add(ByVal nome As String) As T
-            Dim el As New T With {.Name = nome}
-            Add(el)
-            Return el
-        End Function
         Default Public Overloads ReadOnly Property Item(ByVal nome As String) As T
             Get
                 Dim el = FindByName(nome)
@@ -88,9 +73,6 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         End Property
         Public Function FindByName(ByVal nome As String) As T
             Return Me.FirstOrDefault(Function(x) x.Name = nome)
-        End Function
-        Public Overloads Function IndexOf(ByVal nome As String) As Integer
-            Return IndexOf(FindByName(nome))
         End Function
         Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As T)
             If item.Name = "" Then item.Name = GetType(T).Name & (Count + 1)
@@ -116,9 +98,6 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         Public Property Tag As Object
         Public Property Label As String = ""
         Public Property LabelForeColor As Color = Color.Black
-        Public Property ToolTip As String = ""
-        Public Sub New()
-        End Sub
         Public Sub New(ByVal x As Double, ByVal y As Double)
             XValue = x
             YValues = {y}
@@ -141,9 +120,6 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
             End If
             Add(New DataPoint(CDbl(x), CDbl(y)))
             Return Count - 1
-        End Function
-        Public Function AddY(ByVal y As Object) As Integer
-            Return AddXY(Count + 1, y)
         End Function
         Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As DataPoint)
             MyBase.InsertItem(index, item)
@@ -172,7 +148,6 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         Public Property MarkerColor As Color = Color.Empty
         Public Property MarkerBorderColor As Color = Color.Empty
         Public Property IsValueShownAsLabel As Boolean
-        Public Property LabelForeColor As Color = Color.Black
         Public Property ToolTip As String = ""
         ''' <summary>
         ''' "Name=value" pairs, comma separated; PointWidth is the column width (0.8 of the step
@@ -250,7 +225,6 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         Inherits ChartNamedElement
         Public ReadOnly Property AxisX As New Axis
         Public ReadOnly Property AxisY As New Axis
-        Public ReadOnly Property CursorX As New Cursor
         Public ReadOnly Property CursorY As New Cursor
         Public Property BackColor As Color = Color.White
         Friend Piano As Rectangle

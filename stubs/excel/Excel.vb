@@ -1,7 +1,7 @@
 ' Stand-in for Microsoft.Office.Interop.Excel (Excel driven through COM), which can't be had here:
 ' the workbooks, sheets and ranges the program uses, written to and read from real .xlsx files
 ' through ClosedXML. Only the members the program calls: Workbooks.Add/Open, Worksheets (Item,
-' Count, Add, Delete), Name, Cells, Range, Resize, Value, SaveAs and Close. As in Excel, rows and
+' Count, Add, Delete), Name, Range, Resize, Value, SaveAs and Close. As in Excel, rows and
 ' columns count from 1 and the Value of a range of several cells is a 2-D array from index 1.
 Imports System.Runtime.InteropServices
 Imports ClosedXML.Excel
@@ -49,11 +49,9 @@ Namespace Global.Microsoft.Office.Interop.Excel
     End Interface
     Public Interface Worksheet
         Property Name As String
-        ReadOnly Property Cells As Range
         ReadOnly Property Range(ByVal Cell1 As Object, Optional ByVal Cell2 As Object = Nothing) As Range
     End Interface
     Public Interface Range
-        Default Property Item(ByVal RowIndex As Object, Optional ByVal ColumnIndex As Object = Nothing) As Object
         Property Value As Object
         ReadOnly Property Resize(Optional ByVal RowSize As Object = Nothing, Optional ByVal ColumnSize As Object = Nothing) As Range
     End Interface
@@ -117,11 +115,6 @@ Namespace Global.Microsoft.Office.Interop.Excel
                 ws.Name = value
             End Set
         End Property
-        Public ReadOnly Property Cells As Range Implements Worksheet.Cells
-            Get
-                Return New RangeClass(ws, 1, 1, 1, 1)
-            End Get
-        End Property
         Public ReadOnly Property Range(ByVal Cell1 As Object, Optional ByVal Cell2 As Object = Nothing) As Range Implements Worksheet.Range
             Get
                 Dim r As IXLRange = ws.Range(CStr(Cell1) & If(Cell2 Is Nothing, "", ":" & CStr(Cell2)))
@@ -143,18 +136,6 @@ Namespace Global.Microsoft.Office.Interop.Excel
         Friend Sub New(ByVal ws As IXLWorksheet, ByVal riga As Integer, ByVal col As Integer, ByVal righe As Integer, ByVal colonne As Integer)
             Me.ws = ws : Me.riga = riga : Me.col = col : Me.righe = righe : Me.colonne = colonne
         End Sub
-        ''' <summary>
-        ''' The cell at (RowIndex, ColumnIndex) counted from this range's first cell; setting it
-        ''' writes the value there.
-        ''' </summary>
-        Default Public Property Item(ByVal RowIndex As Object, Optional ByVal ColumnIndex As Object = Nothing) As Object Implements Range.Item
-            Get
-                Return New RangeClass(ws, riga + CInt(RowIndex) - 1, col + CInt(If(ColumnIndex, 1)) - 1, 1, 1)
-            End Get
-            Set(value As Object)
-                Scrivi(ws.Cell(riga + CInt(RowIndex) - 1, col + CInt(If(ColumnIndex, 1)) - 1), value)
-            End Set
-        End Property
         Public Property Value As Object Implements Range.Value
             Get
                 If righe = 1 AndAlso colonne = 1 Then Return Leggi(ws.Cell(riga, col))
