@@ -6,14 +6,10 @@ Imports it.zenvozo.base
 ''' bridges) and adds the ticked ones to the project's catalogue.
 ''' </summary>
 Public Class FrmImporta
-    Inherits Form
 
     Public tipoImp As Byte
     Public sFile As String
 
-    Friend grdImp As New DataGridView With {.Dock = DockStyle.Fill, .AllowUserToAddRows = False, .RowHeadersWidth = 50}
-    Friend prgImporta As New ProgressBar With {.Dock = DockStyle.Bottom}
-    Friend WithEvents btnImporta As New Button With {.Text = "Importa", .Dock = DockStyle.Bottom}
     Private cnn As SQLiteConnection
     Private cmd As IDbCommand
     ''' <summary>
@@ -22,19 +18,7 @@ Public Class FrmImporta
     Private elem As ClsInvolucro
 
     Public Sub New()
-        Text = "Importa"
-        ClientSize = New Size(640, 400)
-        StartPosition = FormStartPosition.CenterParent
-        grdImp.Columns.Add(New DataGridViewCheckBoxColumn With {.HeaderText = ""})
-        Dim tipo As New DataGridViewComboBoxColumn With {.HeaderText = "Tipo"}
-        ' Indices as ClsPareteIcaro.LoadGrdImp maps a wall's orient: 0, 1 (vertical), -1, -2.
-        tipo.Items.AddRange("Soffitto", "Parete", "Pavimento", "Copertura")
-        grdImp.Columns.Add(tipo)
-        grdImp.Columns.Add("descr", "Descrizione")
-        grdImp.Columns.Add("val", "")
-        grdImp.Columns.Add("val2", "")
-        grdImp.Columns(2).Width = 260
-        Controls.AddRange({grdImp, prgImporta, btnImporta})
+        InitializeComponent()
         ZenvozoForm.ColForm(Me, My.Resources.icaro, modCom.applCol)
     End Sub
 

@@ -7,20 +7,10 @@ Imports Microsoft.Office.Interop
 ''' column A outdoor temperature [°C], B beam and C diffuse irradiance on the horizontal [W/m²].
 ''' </summary>
 Public Class FrmImportaExcel
-    Inherits Form
     Public sFileEx As String
-    Friend WithEvents TxtNome As New TextBox With {.Location = New Point(12, 32), .Width = 300}
-    Friend WithEvents BtnOK As New Button With {.Text = "OK", .Location = New Point(156, 70)}
-    Friend WithEvents BtnAnnulla As New Button With {.Text = "Annulla", .Location = New Point(237, 70), .DialogResult = DialogResult.Cancel}
 
     Public Sub New()
-        Text = "Importa dati climatici"
-        FormBorderStyle = FormBorderStyle.FixedDialog
-        StartPosition = FormStartPosition.CenterParent
-        ClientSize = New Size(324, 105)
-        Controls.AddRange({New Label With {.Text = "Nome della località", .Location = New Point(12, 12), .AutoSize = True}, TxtNome, BtnOK, BtnAnnulla})
-        AcceptButton = BtnOK
-        CancelButton = BtnAnnulla
+        InitializeComponent()
         AnitForm.ColForm(Me, My.Resources.icaro, applCol)
     End Sub
 

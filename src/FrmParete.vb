@@ -6,20 +6,9 @@ Imports it.zenvozo.base
 ''' Annulla (or closing the window) leaves parete Nothing.
 ''' </summary>
 Public Class FrmParete
-    Inherits Form
 
     Public parete As ClsPareteIcaro
 
-    Friend WithEvents grdStrati As New DataGridView With {.Dock = DockStyle.Fill, .AllowUserToAddRows = False,
-        .SelectionMode = DataGridViewSelectionMode.CellSelect, .RowHeadersWidth = 50}
-    Friend cboMat As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 260}
-    Friend WithEvents btnAgg As New Button With {.Text = "Aggiungi", .AutoSize = True}
-    Friend WithEvents btnElim As New Button With {.Text = "Elimina", .AutoSize = True}
-    Friend WithEvents btnSu As New Button With {.Text = "Su", .AutoSize = True}
-    Friend WithEvents btnGiu As New Button With {.Text = "Giù", .AutoSize = True}
-    Friend WithEvents btnOK As New Button With {.Text = "OK", .DialogResult = DialogResult.OK}
-    Friend WithEvents btnAnnulla As New Button With {.Text = "Annulla", .DialogResult = DialogResult.Cancel}
-    Friend lblTot As New Label With {.AutoSize = True}
     ''' <summary>
     ''' Archive IDs of the materials in cboMat, in the same order.
     ''' </summary>
@@ -27,20 +16,7 @@ Public Class FrmParete
     Private bCarica As Boolean
 
     Public Sub New()
-        Text = "Stratigrafia (dall'esterno all'interno)"
-        ClientSize = New Size(760, 380)
-        StartPosition = FormStartPosition.CenterParent
-        For Each c In {"Materiale", "Spessore [m]", "λ [W/mK]", "ρ [kg/m³]", "c [J/kgK]", "R [m²K/W]"}
-            grdStrati.Columns.Add(c, c)
-        Next
-        grdStrati.Columns(0).Width = 220
-        grdStrati.Columns(5).ReadOnly = True
-        Dim barra As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .AutoSize = True}
-        barra.Controls.AddRange({cboMat, btnAgg, btnElim, btnSu, btnGiu, lblTot, btnOK, btnAnnulla})
-        Controls.Add(grdStrati)
-        Controls.Add(barra)
-        AcceptButton = btnOK
-        CancelButton = btnAnnulla
+        InitializeComponent()
         ZenvozoForm.ColForm(Me, My.Resources.icaro, modCom.applCol)
 
         Dim cmd As New OleDb.OleDbCommand("SELECT ID, descr FROM materiali WHERE cat<>? ORDER BY ID", ZenvozoIO.conn)

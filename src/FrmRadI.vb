@@ -6,33 +6,9 @@ Imports it.zenvozo.base
 ''' mean, and the irradiance on a chosen orientation with the diffuse on the horizontal.
 ''' </summary>
 Public Class FrmRadI
-    Inherits Form
-    Friend WithEvents DtpIni As New DateTimePicker With {.Location = New Point(40, 8), .Width = 110, .Format = DateTimePickerFormat.Short,
-        .MinDate = New Date(2015, 1, 1), .MaxDate = New Date(2015, 12, 31), .Value = New Date(2015, 1, 1)}
-    Friend WithEvents DtpFin As New DateTimePicker With {.Location = New Point(180, 8), .Width = 110, .Format = DateTimePickerFormat.Short,
-        .MinDate = New Date(2015, 1, 1), .MaxDate = New Date(2015, 12, 31), .Value = New Date(2015, 12, 31)}
-    Friend WithEvents CboOrient As New ComboBox With {.Location = New Point(400, 8), .Width = 120, .DropDownStyle = ComboBoxStyle.DropDownList}
-    Friend ChrTe As New Chart With {.Dock = DockStyle.Fill}
-    Friend ChrRad As New Chart With {.Dock = DockStyle.Fill}
 
     Public Sub New()
-        Text = "Dati climatici orari"
-        Dim tbl As New TableLayoutPanel With {.Dock = DockStyle.Fill, .RowCount = 3}
-        tbl.RowStyles.Add(New RowStyle(SizeType.Absolute, 36))
-        tbl.RowStyles.Add(New RowStyle(SizeType.Percent, 50))
-        tbl.RowStyles.Add(New RowStyle(SizeType.Percent, 50))
-        Dim pnl As New Panel With {.Dock = DockStyle.Fill}
-        pnl.Controls.AddRange({New Label With {.Text = "Dal", .Location = New Point(8, 12), .AutoSize = True}, DtpIni,
-                               New Label With {.Text = "al", .Location = New Point(158, 12), .AutoSize = True}, DtpFin,
-                               New Label With {.Text = "Orientamento", .Location = New Point(310, 12), .AutoSize = True}, CboOrient})
-        tbl.Controls.Add(pnl, 0, 0)
-        tbl.Controls.Add(ChrTe, 0, 1)
-        tbl.Controls.Add(ChrRad, 0, 2)
-        Controls.Add(tbl)
-        For Each c In {ChrTe, ChrRad}
-            c.ChartAreas.Add(New ChartArea)
-            c.Legends.Add(New Legend With {.Docking = Docking.Top, .LegendStyle = LegendStyle.Row})
-        Next
+        InitializeComponent()
         modCom.Inizializza(Me)
         ZenvozoGraf.AddSerie(ChrTe, "serieTeOra", Color.Green, 1, ChartDashStyle.Solid, True)
         ZenvozoGraf.AddSerie(ChrTe, "serieTeRm", Color.Black, 1, ChartDashStyle.Dash, True)
