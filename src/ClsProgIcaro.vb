@@ -503,7 +503,7 @@ Public Class ClsProgIcaro
                     s.pareti.Add(par)
                     If nZh > 0 And iStrutt > 0 Then
                         ' The neighbour's slot that points back to this zone gets the mirrored
-                        ' wall (layers reversed, ClassMassa 1 and 2 swapped).
+                        ' wall (layers reversed, ClassMassa 1 and 2 swapped, floor and ceiling).
                         p = edif.zone(nZh + iStrutt - 1).struttInt(CInt(rec("IDzona")) - 1)
                         p.pareti.Add(par.Clone(1))
                     End If

@@ -149,8 +149,6 @@ Public Class FrmStrutt
                         ' Classes 1 and 2 swap on the mirror side, since 3 - 1 = 2. Other values
                         ' keep what the clone copied.
                         If strutt.pareti(ind).ClassMassa < 3 Then struttSim.pareti(ind).ClassMassa = 3 - strutt.pareti(ind).ClassMassa
-                        ' A floor is a ceiling on the other side, as on Add.
-                        If strutt.pareti(ind).Orient <= 0 Then struttSim.pareti(ind).Orient = -1 - strutt.pareti(ind).Orient
                     End If
                     ScriviRigaPar(strutt.pareti(ind), e.RowIndex)
                     Aggiorna()
