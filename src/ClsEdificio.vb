@@ -42,6 +42,7 @@ Public Class ClsEdificio
             ' Par_PropertyChanged finds zone elements under the old name and updates them from the
             ' new item.
             e.NewItems(0).SetPreviousValue("Descr", e.OldItems(0).Descr)
+            AddHandler DirectCast(e.NewItems(0), ClsPareteIcaro).PropertyChanged, AddressOf Par_PropertyChanged
             Par_PropertyChanged(e.NewItems(0), New PropertyChangedEventArgs("Descr"))
         ElseIf e.Action = NotifyCollectionChangedAction.Remove Then
             ' By the time this runs, the item has already been removed from ParProg.
@@ -116,6 +117,7 @@ Public Class ClsEdificio
             AddHandler DirectCast(e.NewItems(0), ClsFinestra).PropertyChanged, AddressOf Fin_PropertyChanged
         ElseIf e.Action = NotifyCollectionChangedAction.Replace Then
             e.NewItems(0).SetPreviousValue("Descr", e.OldItems(0).Descr)
+            AddHandler DirectCast(e.NewItems(0), ClsFinestra).PropertyChanged, AddressOf Fin_PropertyChanged
             Fin_PropertyChanged(e.NewItems(0), New PropertyChangedEventArgs("Descr"))
         ElseIf e.Action = NotifyCollectionChangedAction.Remove Then
             Dim fin As ClsFinestra = e.OldItems(0)
@@ -180,6 +182,7 @@ Public Class ClsEdificio
             AddHandler DirectCast(e.NewItems(0), ClsGiunto).PropertyChanged, AddressOf Pon_PropertyChanged
         ElseIf e.Action = NotifyCollectionChangedAction.Replace Then
             e.NewItems(0).SetPreviousValue("Descr", e.OldItems(0).Descr)
+            AddHandler DirectCast(e.NewItems(0), ClsGiunto).PropertyChanged, AddressOf Pon_PropertyChanged
             Pon_PropertyChanged(e.NewItems(0), New PropertyChangedEventArgs("Descr"))
         ElseIf e.Action = NotifyCollectionChangedAction.Remove Then
             Dim pon As ClsGiunto = e.OldItems(0)
@@ -349,18 +352,20 @@ Public Class ClsEdificio
     ''' </summary>
     Public Sub Apri(ByVal cnn As OleDbConnection)
         Dim cmd As New OleDbCommand("SELECT * FROM edificio", cnn)
-        Dim DR As OleDbDataReader = cmd.ExecuteReader
-        DR.Read()
-        Apri(DR)
-        DR.Close()
+        Using DR As OleDbDataReader = cmd.ExecuteReader
+            DR.Read()
+            Apri(DR)
+            DR.Close()
+        End Using
     End Sub
     Public Sub Apri(ByVal cnn As SQLiteConnection)
         Dim cmd As New SQLiteCommand("SELECT * FROM edificio", cnn)
-        Dim DR As SQLiteDataReader = cmd.ExecuteReader
+        Using DR As SQLiteDataReader = cmd.ExecuteReader
 
-        DR.Read()
-        Apri(DR)
-        DR.Close()
+            DR.Read()
+            Apri(DR)
+            DR.Close()
+        End Using
     End Sub
     ''' <summary>
     ''' descr, Buni and BfWuni are optional: if a read fails, the field keeps its current value. If
