@@ -112,7 +112,7 @@ Partial Public Class ClsPareteIcaro
         i = i - 1
         If i >= 0 Then
             ds = chin - d.Chi
-            dm = materiali(i).Clone
+            dm = If(Binv = 1, materiali(materiali.Count - 1 - i), materiali(i)).Clone
             ' The partial layer's thickness is sized so its heat capacity fills the gap up to half
             ' the wall's Chi. For example, ds = 20, Rho = 2000 and C = 1 give Spess = 1000 * 20 /
             ' 2000 = 10.
@@ -306,7 +306,7 @@ Partial Public Class ClsPareteIcaro
                     ' sign.
                     If mRc * mRg > 0 Then
                         mHpl(0) = 2 / mRg
-                        mHpl(1) = 1 / (4 / mRc + 2 / mRg)
+                        mHpl(1) = 1 / (mRc / 4 + mRg / 2)
                         mHpl(2) = 2 / mRc
                         mHpl(3) = 4 / mRc
                     End If
@@ -403,6 +403,8 @@ Partial Public Class ClsPareteIcaro
             cmd.ExecuteNonQuery()
             cmd.CommandText = "UPDATE " & tabella & " SET classMassa=" & mClassMassa.ToString & " WHERE ID=" & ID & " AND IDpar=" & IDpar
             cmd.ExecuteNonQuery()
+        Finally
+            cmd.Dispose()
         End Try
 
     End Sub

@@ -319,7 +319,7 @@ Partial Public Class ClsPareteIcaro
                 If mBint > 1 Then
                     If mRc * mRg > 0 Then
                         mHpl(0) = 2 / mRg
-                        mHpl(1) = 1 / (4 / mRc + 2 / mRg)
+                        mHpl(1) = 1 / (mRc / 4 + mRg / 2)
                         mHpl(2) = 2 / mRc
                         mHpl(3) = 4 / mRc
                     End If
@@ -600,6 +600,8 @@ Partial Public Class ClsPareteIcaro
             cmd.CommandText = "UPDATE " & tabella & " SET classMassa=" & mClassMassa.ToString() &
                 " WHERE ID=" & ID & " AND IDpar=" & IDpar
             cmd.ExecuteNonQuery()
+        Finally
+            cmd.Dispose()
         End Try
 
     End Sub

@@ -128,12 +128,18 @@ Public Class CalcoloTests
                        Calcolato("Giorno")
                        Dim zo = Prog.edif.zone(0)
                        Dim senza = zo.QHnd
+                       zo.terr.Terra = New ClsMateriale With {.Lambda = 2, .Rho = 2000, .C = 1000}
                        zo.terr.Pavimento.FromPar(Parete("Pavimento", 0))
                        zo.terr.Pavimento.Area = 50
                        zo.terr.P = 30
                        zo.terr.CalcLs()
                        Prog.edif.Calcola(0, 8760)
                        Assert.True(zo.QHnd > senza)
+                       ' Split under STARIA3D, the floor's four links in series make up the ground's
+                       ' and the floor's resistances.
+                       Prog.edif.Buni = 0
+                       Dim pav As New ClsPareteIcaro(Prog.climaOra, zo.terr.Pavimento)
+                       Assert.Equal(zo.terr.Pavimento.Rg + zo.terr.Pavimento.Rc, Enumerable.Range(0, 4).Sum(Function(i) 1 / pav(i)), 9)
                    End Sub)
     End Sub
 
