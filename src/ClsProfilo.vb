@@ -147,7 +147,7 @@ Public Class ClsProfilo
         Try
             dr = comSQL.ExecuteReader
             If dr.HasRows Then
-                If MessageBox.Show(String.Format("Profilo '{0}' già presente, sovrascrivere?", Descr), "Salva", MessageBoxButtons.YesNo) = DialogResult.No Then Exit Sub
+                If MessageBox.Show(String.Format("Profilo '{0}' già presente, sovrascrivere?", Descr), "Salva", MessageBoxButtons.YesNo) = DialogResult.No Then dr.Close() : Exit Sub
                 dr.Read()
                 IDprof = CInt(dr("ID"))
                 dr.Close()
