@@ -196,7 +196,7 @@ Public Class ClsTerraDina
     End Get
   End Property
   Overloads Sub Salva(ByRef cnn As SQLiteConnection, ByVal ID As Integer)
-    Dim cmd As New SQLiteCommand(cnn)
+    Using cmd As New SQLiteCommand(cnn)
     Dim e As it.anit.base.ClsElemTerra
 
     ' Old rows are deleted first so saving again does not duplicate them. A missing table is
@@ -208,6 +208,8 @@ Public Class ClsTerraDina
       If ex.Message Like "*no such table*" Then
         MyBase.CreaTabella(cnn)
         cmd.ExecuteNonQuery()
+      Else
+        Throw
       End If
 
     End Try
@@ -239,6 +241,7 @@ Public Class ClsTerraDina
       cmd.Parameters.AddWithValue("@descr", e.Descr)
       cmd.ExecuteNonQuery()
     End If
+    End Using
   End Sub
 
 
