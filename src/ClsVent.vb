@@ -80,6 +80,7 @@ Public Class ClsVent
             prof.Apri(cnn, IDzo, IDimp, DR("ID"), ClsProfiloOrario.byTIPOPROFILO.TEMPERATURA)
             Profili.Add(prof)
         Loop
+        DR.Close()
 
     End Sub
 
@@ -107,6 +108,7 @@ Public Class ClsVent
             prof.Apri(cnn, IDzo, IDimp, DR("ID"), ClsProfiloOrario.byTIPOPROFILO.TEMPERATURA)
             Profili.Add(prof)
         Loop
+        DR.Close()
 
     End Sub
 
