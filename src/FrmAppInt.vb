@@ -192,10 +192,10 @@ Public Class FrmAppInt
         End If
     End Sub
     Private Sub BtnSalva_Click(sender As Object, e As EventArgs) Handles BtnSalva.Click
-        Dim desc As String = zona.AppInt.Descr
-        zona.AppInt.Descr = InputBox("Descrizione", desc)
+        Dim desc As String = InputBox("Descrizione", DefaultResponse:=zona.AppInt.Descr)
         ' An empty description ends the save without writing anything.
-        If String.IsNullOrEmpty(zona.AppInt.Descr) Then Return
+        If String.IsNullOrEmpty(desc) Then Return
+        zona.AppInt.Descr = desc
         zona.AppInt.Salva()
     End Sub
     '--------------------------
@@ -218,6 +218,7 @@ Public Class FrmAppInt
 
     Private Sub GrdElementi_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles GrdProfili.CellFormatting
         ' Row headers show 1-based numbers, e.g. row index 0 is shown as "1".
+        If e.RowIndex < 0 Then Return
         CType(sender, DataGridView).Rows(e.RowIndex).HeaderCell.Value = (e.RowIndex + 1).ToString
     End Sub
 
@@ -257,8 +258,10 @@ Public Class FrmAppInt
         ' tooltipText is the same string passed to Show, so it matches the text measured above.
         e.Graphics.DrawString(tooltipText, e.Font, Brushes.Black, x, y)
         'Bordo
-        e.Graphics.DrawRectangle(New Pen(Color.Red) With {.Width = 5},
+        Using bordo As New Pen(Color.Red) With {.Width = 5}
+            e.Graphics.DrawRectangle(bordo,
                          New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        End Using
         e.DrawBorder()
     End Sub
 

@@ -370,8 +370,9 @@ Public Class FrmCooling
         End If
 
         ' InputBox returns an empty string on Cancel, and then nothing is saved.
-        prof.Descr = InputBox("Descrizione", prof.Descr)
-        If Not String.IsNullOrEmpty(prof.Descr) Then
+        Dim descr = InputBox("Descrizione", , prof.Descr)
+        If Not String.IsNullOrEmpty(descr) Then
+            prof.Descr = descr
             prof.Salva()
         End If
 
@@ -382,6 +383,7 @@ Public Class FrmCooling
 
         ' Row numbers are set during formatting, so they stay 1-based and sequential after
         ' deletions.
+        If e.RowIndex < 0 Then Return
         grd.Rows(e.RowIndex).HeaderCell.Value = (e.RowIndex + 1).ToString
     End Sub
 
@@ -452,7 +454,9 @@ Public Class FrmCooling
         Dim y As Single = rect.Top + (rect.Height - size.Height) / 2
         e.Graphics.DrawString(tooltipText, e.Font, Brushes.Black, x, y)
         ' A 5 px border in the series colour links the tooltip to its curve.
-        e.Graphics.DrawRectangle(New Pen(tooltipColor) With {.Width = 5.0F}, New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        Using bordo As New Pen(tooltipColor) With {.Width = 5.0F}
+            e.Graphics.DrawRectangle(bordo, New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        End Using
         e.DrawBorder()
 
     End Sub

@@ -270,6 +270,7 @@ Public Class FrmFlussoVent
     Private Sub GrdElementi_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles GrdProfili.CellFormatting
         Dim grid As DataGridView = CType(sender, DataGridView)
         ' Row headers show 1-based row numbers.
+        If e.RowIndex < 0 Then Return
         grid.Rows(e.RowIndex).HeaderCell.Value = (e.RowIndex + 1).ToString
     End Sub
 

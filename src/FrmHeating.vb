@@ -347,16 +347,17 @@ Public Class FrmHeating
             profilo = zona.PhiPnH
         End If
 
-        Dim descr = profilo.Descr
-        profilo.Descr = InputBox("Descrizione", descr)
+        Dim descr = InputBox("Descrizione", , profilo.Descr)
         ' InputBox returns an empty string on Cancel or blank input, which stops the save.
-        If String.IsNullOrEmpty(profilo.Descr) Then Exit Sub
+        If String.IsNullOrEmpty(descr) Then Exit Sub
+        profilo.Descr = descr
 
         profilo.Salva()
     End Sub
 
     Private Sub GrdElementi_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles GrdThetaSet.CellFormatting, GrdPhi.CellFormatting
         ' Row headers show 1-based numbers, rewritten on every cell format.
+        If e.RowIndex < 0 Then Return
         CType(sender, DataGridView).Rows(e.RowIndex).HeaderCell.Value = (e.RowIndex + 1).ToString
     End Sub
 
@@ -434,7 +435,9 @@ Public Class FrmHeating
         e.Graphics.DrawString(tooltipText, e.Font, Brushes.Black, posX, posY)
 
         ' Disegna il bordo con il colore della serie
-        e.Graphics.DrawRectangle(New Pen(tooltipColor) With {.Width = 5}, New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        Using bordo As New Pen(tooltipColor) With {.Width = 5}
+            e.Graphics.DrawRectangle(bordo, New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        End Using
 
         ' Disegna il bordo standard
         e.DrawBorder()

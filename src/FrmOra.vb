@@ -663,7 +663,9 @@ Public Class FrmOra
         Dim coorY As Single = rt.Top + (rt.Height - stringSize.Height) / 2
 
         e.Graphics.DrawString(tooltipText, e.Font, Brushes.Black, coorX, coorY)
-        e.Graphics.DrawRectangle(New Pen(tooltipColor) With {.Width = 5}, New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        Using bordo As New Pen(tooltipColor) With {.Width = 5}
+            e.Graphics.DrawRectangle(bordo, New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        End Using
         e.DrawBorder()
     End Sub
     Private Sub TtpGrafico_Popup(sender As Object, e As PopupEventArgs) Handles TtpGrafico.Popup

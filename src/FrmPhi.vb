@@ -207,7 +207,9 @@ Public Class FrmPhi
         Dim x As Single = rect.Left + (rect.Width - size.Width) / 2
         Dim y As Single = rect.Top + (rect.Height - size.Height) / 2
         e.Graphics.DrawString(tooltipText, e.Font, Brushes.Black, x, y)
-        e.Graphics.DrawRectangle(New Pen(tooltipColor) With {.Width = 5}, New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        Using bordo As New Pen(tooltipColor) With {.Width = 5}
+            e.Graphics.DrawRectangle(bordo, New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        End Using
         e.DrawBorder()
     End Sub
 
