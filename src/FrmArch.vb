@@ -183,7 +183,7 @@ Public Class FrmArch
     End Sub
 
     Private Sub BtnDuplOpa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDuplOpa.Click
-        Dim varPar As ClsPareteLeto
+        Dim varPar As ClsPareteIcaro
         Dim descr As String
 
         If indPar = 0 Then
@@ -191,9 +191,12 @@ Public Class FrmArch
             Return
         End If
 
-        varPar = Prog.edif.parProg(indPar - 1).Clone()
+        varPar = Prog.edif.parProg(indPar - 1).Clone(0)
         descr = InputBox("Modificare la descrizione", , varPar.descr)
         varPar.descr = descr
+        If descr <> "" Then
+            VarParete(1, varPar)
+        End If
 
     End Sub
 
