@@ -24,7 +24,7 @@ Public Class FrmArchProfili
 
     Private Sub Carica()
 
-        Dim comm As New SQLiteCommand(connUte)
+        Using comm As New SQLiteCommand(connUte)
         Select Case tipo
             Case 0
                 comm.CommandText = "SELECT * FROM profili ORDER BY tipo, descr"
@@ -44,6 +44,7 @@ Public Class FrmArchProfili
             ' If the query fails, the grid and buttons keep their previous state.
             Return
         End Try
+        Try
         With GrdProfili
             .Rows.Clear()
             BtnApri.Enabled = False
@@ -74,7 +75,10 @@ Public Class FrmArchProfili
             .CurrentCell = Nothing
             .ClearSelection()
         End With
-        reader.Close()
+        Finally
+            reader.Close()
+        End Try
+        End Using
     End Sub
 
     Private Sub CboTipo_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles CboTipo.SelectedIndexChanged
@@ -266,7 +270,9 @@ Public Class FrmArchProfili
         ' tooltipText is the string passed to Show, so it matches the e.ToolTipText measured
         ' above.
         e.Graphics.DrawString(tooltipText, e.Font, Brushes.Black, x, y)
-        e.Graphics.DrawRectangle(New Pen(tooltipColor) With {.Width = 5}, New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        Using bordo As New Pen(tooltipColor) With {.Width = 5}
+            e.Graphics.DrawRectangle(bordo, New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        End Using
         e.DrawBorder()
     End Sub
 
