@@ -177,7 +177,9 @@ Public Class FrmCalc
         e.Graphics.DrawString(tooltipText, e.Font, Brushes.Black, x, y)
 
         ' bordo
-        e.Graphics.DrawRectangle(New Pen(tooltipColor) With {.Width = 5}, New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        Using penna As New Pen(tooltipColor) With {.Width = 5}
+            e.Graphics.DrawRectangle(penna, New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        End Using
         e.DrawBorder()
     End Sub
     ''' <summary>
