@@ -126,10 +126,14 @@ Public Class FrmComfort
                 c.Calcola(DtpIni.Value, DtpFin.Value, Prog.edif.zone(i).ThetaOp, CboCat.SelectedIndex)
                 With GrdComfort.Rows(i)
                     Dim ore As Double
-                    ' With no hours in the period, this skips the percentages. Cells 3 to 6 keep
-                    ' their earlier values.
+                    ' With no hours in the period, this skips the percentages. Cells 3 to 6 are
+                    ' reset without percentages.
                     If c.OreTot = 0 Then
                         .Cells(2).Value = "0/0"
+                        .Cells(3).Value = "0/0"
+                        .Cells(4).Value = c.DTfreddo
+                        .Cells(5).Value = "0/0"
+                        .Cells(6).Value = c.DTcaldo
                     Else
                         ' For example, 1500 comfortable hours out of 2000 gives 75.0%.
                         ore = 100 * c.OreCom / c.OreTot
@@ -211,7 +215,9 @@ Public Class FrmComfort
         Dim x As Single = rect.Left + (rect.Width - mis.Width) / 2
         Dim y As Single = rect.Top + (rect.Height - mis.Height) / 2
         e.Graphics.DrawString(Me.tooltipText, e.Font, Brushes.Black, x, y)
-        e.Graphics.DrawRectangle(New Pen(Me.tooltipColor) With {.Width = 5}, New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        Using p As New Pen(Me.tooltipColor) With {.Width = 5}
+            e.Graphics.DrawRectangle(p, New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        End Using
         'Altra buona pratica è disegnare il bordo del tooltip
         e.DrawBorder()
     End Sub
