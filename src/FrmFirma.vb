@@ -170,6 +170,7 @@ Public Class FrmFirma
         Dim bPen As New Pen(tooltipColor) With {.Width = 5}
         e.Graphics.DrawRectangle(bPen,
                                   New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        bPen.Dispose()
 
         e.DrawBorder()
 
