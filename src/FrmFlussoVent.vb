@@ -286,8 +286,10 @@ Public Class FrmFlussoVent
 
         e.Graphics.DrawString(tooltipText, e.Font, Brushes.Black, ptX, ptY)
 
-        e.Graphics.DrawRectangle(New Pen(Color.Blue) With {.Width = 5},
-                                 New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        Using pn As New Pen(Color.Blue) With {.Width = 5}
+            e.Graphics.DrawRectangle(pn,
+                                     New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        End Using
 
         e.DrawBorder()
 
