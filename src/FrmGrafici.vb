@@ -30,9 +30,11 @@ Public Class FrmGrafici
         TmaxCom = Prog.clima.TeMax
         TxtTminCom.Text = TminCom.ToString("0.0")
         TxtTmaxCom.Text = TmaxCom.ToString("0.0")
-        ' This needs at least one zone. The limits are stored in W and shown in kW.
-        PhiMin = Prog.edif.zone(0).PhiPnC.ValDef
-        PhiMax = Prog.edif.zone(0).PhiPnH.ValDef
+        ' The limits are read from the first zone, when there is one. They are stored in W and shown in kW.
+        If Prog.edif.zone.Count > 0 Then
+            PhiMin = Prog.edif.zone(0).PhiPnC.ValDef
+            PhiMax = Prog.edif.zone(0).PhiPnH.ValDef
+        End If
         TxtPhiMin.Text = (PhiMin / 1000).ToString
         TxtPhiMax.Text = (PhiMax / 1000).ToString
 
@@ -99,10 +101,14 @@ Public Class FrmGrafici
             Dim zon = Prog.edif.zone(i).Comfort
             zon.Calcola(DataIni, DataFin, Prog.edif.zone(i).ThetaOp, CatComfort)
             With GrdComfort.Rows(i)
-                ' An empty range gives OreTot = 0. This branch avoids dividing by it and leaves
-                ' the distance cells unchanged.
+                ' An empty range gives OreTot = 0. This branch avoids dividing by it and clears
+                ' the distance cells.
                 If zon.OreTot = 0 Then
                     .Cells(0).Value = "0/0"
+                    .Cells(1).Value = "0/0"
+                    .Cells(2).Value = ""
+                    .Cells(3).Value = "0/0"
+                    .Cells(4).Value = ""
                 Else
                     ' For example, 1800 comfort hours out of 2400 shows "1800/2400 (75.0%)".
                     Dim perc As Double = 100 * zon.OreCom / zon.OreTot
