@@ -46,6 +46,7 @@ Public Class FrmLocUte
                 cmmd.ExecuteNonQuery()
                 cmmd.CommandText = String.Format("DELETE FROM datiOrari WHERE IDloc={0}", ID)
                 cmmd.ExecuteNonQuery()
+                cmmd.Dispose()
                 Carica()
             End If
         End If
