@@ -137,7 +137,7 @@ Public Class FrmMainIcaro
     Private Sub SaveAsMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsMenuItem.Click
         Dim sFD As New SaveFileDialog
         sFD.Filter = "File ICARO (*.icaro)|*.icaro"
-        sFD.ShowDialog(Me)
+        If sFD.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
         sFile = sFD.FileName
         ' A cancelled dialog leaves FileName empty, so nothing is saved.
         If sFile <> "" Then SalvaProgIcaro()

@@ -204,15 +204,18 @@ Public Class ProgettoTests
                        Zone("A")
                        Dim f = File("salva.icaro")
                        Dim titolo = main.Text
-                       ' Both file dialogs cancelled: no name, nothing saved.
-                       For Each voce In {main.SaveAsMenuItem, main.SaveMenuItem}
-                           AllaProssimaFinestra(Of Form)(Sub(d) d.DialogResult = DialogResult.Cancel)
-                           voce.PerformClick()
-                       Next
+                       ' The file dialog cancelled: no name, nothing saved.
+                       sFile = ""
+                       AllaProssimaFinestra(Of Form)(Sub(d) d.DialogResult = DialogResult.Cancel)
+                       main.SaveMenuItem.PerformClick()
                        Assert.Equal("", sFile)
                        Assert.Equal(titolo, main.Text)
                        Assert.Equal("Salvataggio effettuato", Salva(f))
                        Assert.Equal("ICARO 1 - " & f, main.Text)
+                       ' Save As cancelled keeps the project's file.
+                       AllaProssimaFinestra(Of Form)(Sub(d) d.DialogResult = DialogResult.Cancel)
+                       main.SaveAsMenuItem.PerformClick()
+                       Assert.Equal(f, sFile)
                        Prog = New ClsProgIcaro
                        Apri(f, False)
                        Assert.Equal("A", Prog.edif.zone.Single.Descr)
