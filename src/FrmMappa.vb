@@ -143,6 +143,7 @@ Public Class FrmMappa
         If DtpIni.Value > DtpFin.Value Then Exit Sub
 
         Dim zo = CboZona.SelectedIndex
+        If zo = Prog.edif.zone.Count AndAlso TipoMappa < 10 Then Exit Sub
 
         ' These are lambdas so only the selected array is read. With the climate entry selected,
         ' zo equals the zone count and must not reach the zone lambdas.
@@ -240,7 +241,9 @@ Public Class FrmMappa
             Dim x As Single = CSng(chartArea.AxisX.ValueToPixelPosition(x_s))
             Dim y As Single = CSng(chartArea.AxisY.ValueToPixelPosition(y_s))
 
-            e.Graphics.FillRectangle(New SolidBrush(dp.Color), x, y, cellWidth, cellHeight)
+            Using pennello As New SolidBrush(dp.Color)
+                e.Graphics.FillRectangle(pennello, x, y, cellWidth, cellHeight)
+            End Using
         Next
 
     End Sub
@@ -281,8 +284,10 @@ Public Class FrmMappa
         System.Drawing.Brushes.Black, x, y)
 
         'And the border with full color
-        e.Graphics.DrawRectangle(New Pen(tooltipColor) With {.Width = 5}, New Rectangle(0, 0,
-        e.Bounds.Width - 1, e.Bounds.Height - 1))
+        Using bordo As New Pen(tooltipColor) With {.Width = 5}
+            e.Graphics.DrawRectangle(bordo, New Rectangle(0, 0,
+            e.Bounds.Width - 1, e.Bounds.Height - 1))
+        End Using
 
         e.DrawBorder()
 

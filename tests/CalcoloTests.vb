@@ -328,8 +328,11 @@ Public Class CalcoloTests
                        Dim colore = Function(v As Double) punti.First(Function(p) CDbl(p.Tag) = v).Color
                        Assert.Equal({Color.FromArgb(127, 0, 127), Color.FromArgb(255, 0, 0)}, {colore(zo.TopMin), colore(zo.TopMax)})
                        Assert.Equal(25, f.ChrMappa.Legends(0).CustomItems.Count)
-                       ' The climate: the irradiance on the south.
+                       ' The climate: the irradiance on the south. Until a climate series is
+                       ' chosen, a change of dates draws nothing.
                        f.CboZona.SelectedIndex = 1
+                       f.DtpIni.Value = f.DtpIni.Value.AddDays(1)
+                       f.DtpIni.Value = f.DtpIni.Value.AddDays(-1)
                        f.CboClima.SelectedIndex = 2
                        Assert.Equal(Prog.climaOra.RadOraOrient(1).Skip(1).Take(8760), f.ChrMappa.Series(0).Points.Select(Function(p) CDbl(p.Tag)))
                    End Sub)
