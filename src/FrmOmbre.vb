@@ -265,9 +265,13 @@ Public Class FrmOmbre
         ' Limits the text to the -180..180 range shown in the hint label.
         If Val(AnitUtil.VirgPunto(TxtGamma.Text)) < -180 Then
             TxtGamma.Text = "-180"
+            om.Gamma = -Math.PI
+            AggiornaDecl()
         End If
         If Val(AnitUtil.VirgPunto(TxtGamma.Text)) > 180 Then
             TxtGamma.Text = "180"
+            om.Gamma = Math.PI
+            AggiornaDecl()
         End If
     End Sub
 
