@@ -105,7 +105,7 @@ Public Class FrmOpache
             Next i
             Me.rbtOrientVert.Checked = True
         Else
-            If parete.Bint = 1 Then
+            If parete.bDivInt = 1 Then
                 Me.rbtDivInt.Checked = True
             Else
                 Me.rbtDivEst.Checked = True
@@ -362,9 +362,9 @@ Public Class FrmOpache
         End If
         If grpAree.Visible Then
             For i = 1 To 8
-                parete.AreeOrient(i) = Val(AnitUtil.VirgPunto(GrdAree.Rows(i - 1).Cells(0).Value.ToString))
+                parete.AreeOrient(i) = Val(AnitUtil.VirgPunto(Convert.ToString(GrdAree.Rows(i - 1).Cells(0).Value)))
                 For j = 0 To 2
-                    parete.Ombre.Ang(j, i) = Val(AnitUtil.VirgPunto(GrdAree.Rows(i - 1).Cells(j + 1).Value.ToString))
+                    parete.Ombre.Ang(j, i) = Val(AnitUtil.VirgPunto(Convert.ToString(GrdAree.Rows(i - 1).Cells(j + 1).Value)))
                 Next j
             Next i
         End If
