@@ -82,7 +82,7 @@ Public Class FrmPhiPn
     Private Sub DisegnaC()
         ' The axis runs from 0 to the positive value -ValDef. The -1 passed to DisegnaVett then
         ' draws the negative cooling values above zero.
-        graf.InitDisegnoXtempo(PicProfiliC.Width, PicProfiliH.Height, DataIniC, DataFinC, 0, -zona.PhiPnC.ValDef, "W")
+        graf.InitDisegnoXtempo(PicProfiliC.Width, PicProfiliC.Height, DataIniC, DataFinC, 0, -zona.PhiPnC.ValDef, "W")
         graf.DisegnaVett(AnitUtil.DataToOra(DataIniC) - 24, AnitUtil.DataToOra(DataFinC), zona.PhiPnC.Valori, -1, Color.Blue, Drawing2D.DashStyle.Solid)
         PicProfiliC.Image = graf.img
     End Sub
@@ -132,6 +132,7 @@ Public Class FrmPhiPn
 
         ' Columns 7, 8 and 9 are the Modifica, Duplica and Elimina button columns that
         ' AggiornaRiga fills.
+        If e.RowIndex < 0 Then Exit Sub
         Select Case e.ColumnIndex
             Case 7
                 'modifica
