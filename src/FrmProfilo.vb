@@ -112,10 +112,11 @@ Public Class FrmProfilo
                 chk.Checked = profilo.BgiornoSett(tl) = 1
             End Sub)
         Next
+        RemoveHandler TxtValore.TextChanged, AddressOf TxtAppInt_TextChanged
         Select Case Tipo
             Case Graph.TipoGrafico.PortAria
-                ' Inverse of the conversions in TxtAppInt_TextChanged. Setting the text here runs
-                ' them again and rewrites Valore.
+                ' Inverse of the conversions in TxtAppInt_TextChanged. The handler is detached here
+                ' so that the displayed text does not rewrite Valore.
                 TxtValore.Text = (profilo.Valore * 3600).ToString
                 Exit Select
             Case Graph.TipoGrafico.PotElett
@@ -128,5 +129,6 @@ Public Class FrmProfilo
                 TxtValore.Text = profilo.Valore.ToString("0.0")
                 Exit Select
         End Select
+        AddHandler TxtValore.TextChanged, AddressOf TxtAppInt_TextChanged
     End Sub
 End Class
