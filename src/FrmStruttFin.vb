@@ -61,9 +61,9 @@ Public Class FrmStruttFin
             If e.ColumnIndex > 0 Then
                 With finestra.Ombre
                     For i = 1 To 12
-                        GrdAree.Rows(e.RowIndex).Cells(i + 4).Value = .FshGl(e.RowIndex, i)
+                        GrdAree.Rows(e.RowIndex).Cells(i + 6).Value = .FshGl(e.RowIndex, i)
                     Next
-                    GrdAree.Rows(e.RowIndex).Cells(17).Value = .FshD(e.RowIndex)
+                    GrdAree.Rows(e.RowIndex).Cells(19).Value = .FshD(e.RowIndex)
                 End With
             End If
 
@@ -230,6 +230,11 @@ Public Class FrmStruttFin
                     GrdAree.Rows(i).Cells(1).Value = finestra.Nr(i) * finestra.Area
 
                 Next
+                For i = 1 To 8
+                    ScriviOmbra(i)
+                Next
+                GrdAree.Rows(9).Cells(0).Value = finestra.NrTot
+                GrdAree.Rows(9).Cells(1).Value = finestra.AreaTot
 
             Else
                 ' An empty box counts as zero windows.
