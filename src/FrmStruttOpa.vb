@@ -211,7 +211,6 @@ Public Class FrmStruttOpa
         ' The filtered grid rows do not match list positions, so the row index cannot be used.
         Dim mIndex As Integer = CInt(GrdPareti.Rows(e.RowIndex).HeaderCell.Value) - 1
         parete = Prog.edif.ParProg(mIndex).Clone(0)
-        ScriviPar()
         If pnlArea.Visible Then
             parete.Area = Val(ZenvozoUtil.VirgPunto(txtArea.Text))
             ' The divider's kind already chosen on the radio buttons goes into the clone too.
@@ -223,6 +222,7 @@ Public Class FrmStruttOpa
                 parete.AreeOrient(i) = Val(ZenvozoUtil.VirgPunto(Convert.ToString(GrdAree.Rows(i - 1).Cells(0).Value)))
             Next
         End If
+        ScriviPar()
     End Sub
 
 

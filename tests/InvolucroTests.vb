@@ -256,7 +256,11 @@ Public Class InvolucroTests
                        Apri(main, "ndZonaHU", 0)
                        Dim f = Forms.FrmStrutt
                        Dim a = Prog.edif.zone(0).struttInt(1), b = Prog.edif.zone(1).struttInt(0)
-                       ScegliParete(False, "15")
+                       ' The area typed before the wall is picked is kept.
+                       ScegliParete(False, , -1, Sub(d)
+                                                     Scrivi(d, d.txtArea, "15", "TxtArea_KeyUp")
+                                                     Clicca(d.GrdPareti, 3, 0)
+                                                 End Sub)
                        ClasseMassa(2)
                        ' B's copy: the layers the other way round, the same mass split, a ceiling.
                        Dim copia = Sub(p As ClsPareteIcaro, area As Double)
