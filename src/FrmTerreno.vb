@@ -50,6 +50,8 @@ Public Class FrmTerreno
             TxtLambda.Text = .Terra.Lambda.ToString
             TxtRho.Text = .Terra.Rho.ToString
             TxtCp.Text = .Terra.C.ToString("0")
+            LblRes.Text = .Terra.Res.ToString("0.00")
+            LblChi.Text = .Terra.Chi.ToString("0.0")
 
             ' A stored wind speed of zero falls back to the climate's VventM.
             txtV.Text = If(.Vvent = 0, Prog.climaOra.VventM, .Vvent).ToString
@@ -318,6 +320,7 @@ Public Class FrmTerreno
     Private Sub TxtRho_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtRho.KeyUp
         terreno.Terra.Rho = Val(ZenvozoUtil.VirgPunto(TxtRho.Text.ToString))
         LblChi.Text = terreno.Terra.Chi.ToString("0.0")
+        CalcLs()
     End Sub
     Private Sub TxtLambda_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtLambda.KeyUp
         terreno.Terra.Lambda = Val(ZenvozoUtil.VirgPunto(TxtLambda.Text))
@@ -330,5 +333,6 @@ Public Class FrmTerreno
     Private Sub TxtCp_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtCp.KeyUp
         terreno.Terra.C = Val(ZenvozoUtil.VirgPunto(TxtCp.Text.ToString))
         LblChi.Text = terreno.Terra.Chi.ToString("0.0")
+        CalcLs()
     End Sub
 End Class

@@ -386,6 +386,9 @@ Public Class InvolucroTests
                        ' 2(1-e^(-z/δ))ln(1+δ/dw)) = 18.41 W/K; January in Milano: Ls·((20+26)/2 - θme) + Hpe·(θme - θe,Dec).
                        Assert.Equal({"0.189", "0.285", "54.88", "66.88"}, {f.lblUbf, f.lblUbw, f.lblLs, f.lblHg}.Select(Function(l) l.Text.Replace(",", ".")))
                        Assert.Equal(54.878 * (23 - Prog.climaOra.Tme) + 18.41 * (Prog.climaOra.Tme - Prog.climaOra.Te(12)), CDbl(f.GrdThetaV.Rows(0).Cells(0).Value), 0)
+                       ' Half the density: δ = √(8760·3600 s·2.0/(π·1000·1000)) = 4.481 m.
+                       Scrivi(f, f.TxtRho, "1000", "TxtRho_KeyUp")
+                       Assert.Equal("4.481", f.LblDelta.Text.Replace(",", "."))
                        ' A duplicate of the zone keeps its ground.
                        Apri(Forms.FrmMainIcaro, "ndZone")
                        Clicca(Forms.FrmZone.GrdZone, 4, 0)
