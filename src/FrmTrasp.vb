@@ -90,10 +90,10 @@ Public Class FrmTrasp
             If e.ColumnIndex > 0 Then
                 With finestra.ombre
                     For j = 1 To 12
-                        GrdAree.Rows(e.RowIndex).Cells(j + 4).Value = .FshGl(e.RowIndex, j).ToString("0.00")
+                        GrdAree.Rows(e.RowIndex).Cells(j + 6).Value = .FshGl(e.RowIndex, j).ToString("0.00")
                     Next
 
-                    GrdAree.Rows(e.RowIndex).Cells(17).Value = .FshD(e.RowIndex).ToString("0.00")
+                    GrdAree.Rows(e.RowIndex).Cells(19).Value = .FshD(e.RowIndex).ToString("0.00")
                 End With
             End If
         End With
