@@ -64,6 +64,7 @@ Public Class FrmVent
                         .indZona = indZona
                         .flu = zona.Ventilazione(e.RowIndex)
                         If .ShowDialog = DialogResult.OK Then
+                            .flu.CalcVal()
                             zona.Ventilazione(e.RowIndex) = .flu
                             zona.Ventilazione.Item(e.RowIndex).ScriviRiga(GrdVent, e.RowIndex)
                         End If
@@ -87,6 +88,8 @@ Public Class FrmVent
     Private Sub GrdElementi_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles GrdVent.CellFormatting
         ' Header numbers are 1-based and recomputed on each format, so they close up after a
         ' delete.
-        CType(sender, DataGridView).Rows(e.RowIndex).HeaderCell.Value = (e.RowIndex + 1).ToString
+        If e.RowIndex >= 0 Then
+            CType(sender, DataGridView).Rows(e.RowIndex).HeaderCell.Value = (e.RowIndex + 1).ToString
+        End If
     End Sub
 End Class
