@@ -69,7 +69,9 @@ Public Class FrmVisual
         pe.DashStyle = Drawing2D.DashStyle.Dash
         gLT.DrawLine(pe, 0, 55, 100, 55)
         gLT.DrawString("Temperatura media radiante", f, Brushes.Black, 115, 45)
+        If PicLegTemp.Image IsNot Nothing Then PicLegTemp.Image.Dispose()
         PicLegTemp.Image = bmLT
+        gLT.Dispose()
         Dim bmLC As New Bitmap(PicLegCar.Width, PicLegCar.Height)
         Dim gLC As Drawing.Graphics = Drawing.Graphics.FromImage(bmLC)
         pe.DashStyle = Drawing2D.DashStyle.Solid
@@ -88,7 +90,9 @@ Public Class FrmVisual
         pe.Width = 2
         gLC.DrawLine(pe, 220, 55, 320, 55)
         gLC.DrawString("Potenza fornita", f, Brushes.Black, 220, 35)
+        If PicLegCar.Image IsNot Nothing Then PicLegCar.Image.Dispose()
         PicLegCar.Image = bmLC
+        gLC.Dispose() : pe.Dispose() : f.Dispose()
     End Sub
 
     Private Sub BtnAnnulla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAnnulla.Click
@@ -362,6 +366,7 @@ Public Class FrmVisual
         ' with a zone index past the end of the zone list.
         If IndZo = Prog.edif.zone.Count Then
             CboClima.Visible = True
+            If TipoMappa < 10 Then TipoMappa = 0
             Exit Sub
         End If
         CboDato.Visible = True
@@ -748,7 +753,7 @@ Public Class FrmVisual
         If bTa Then ln &= "ThetaA; "
         If bTmr Then ln &= "ThetaMr; "
         For n As Integer = 0 To TrvEsporta.Nodes.Item(indZona + 1).Nodes(9).Nodes.Count - 1
-            ln &= TrvEsporta.Nodes.Item(indZona + 1).Nodes(9).Nodes(n).Text & ";"
+            If bTsup(n) Then ln &= TrvEsporta.Nodes.Item(indZona + 1).Nodes(9).Nodes(n).Text & ";"
         Next
         fi.WriteLine(ln)
         Bannulla = False
