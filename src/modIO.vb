@@ -58,9 +58,19 @@ Module modIO
         End Try
 
 
-        Using cn As New OleDb.OleDbConnection(StringaConn(TipoConn.Oledb, s, ""))
-            Await Prog.Salva(cn)
-        End Using
+        Try
+            Using cn As New OleDb.OleDbConnection(StringaConn(TipoConn.Oledb, s, ""))
+                Await Prog.Salva(cn)
+            End Using
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Salva", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Application.UseWaitCursor = False
+            Try
+                My.Computer.FileSystem.DeleteFile(s)
+            Catch
+            End Try
+            Exit Function
+        End Try
 
         Try
             ' The target is replaced only after the whole project is written to the temp copy.
@@ -69,8 +79,18 @@ Module modIO
             MessageBox.Show(sFile & " " & ex.Message, "Salva", MessageBoxButtons.OK, MessageBoxIcon.Error)
             'tenta salvataggio alternativo
             sFile = $"{sFile.Substring(0, sFile.Length - 6)}_{Now().ToBinary}.icaro"
-            My.Computer.FileSystem.CopyFile(s, sFile)
-            MessageBox.Show("Problema di salvataggio: progetto recuperato nel file: " & sFile)
+            Try
+                My.Computer.FileSystem.CopyFile(s, sFile)
+                MessageBox.Show("Problema di salvataggio: progetto recuperato nel file: " & sFile)
+            Catch ex2 As Exception
+                MessageBox.Show(sFile & " " & ex2.Message, "Salva", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Application.UseWaitCursor = False
+                Try
+                    My.Computer.FileSystem.DeleteFile(s)
+                Catch
+                End Try
+                Exit Function
+            End Try
         End Try
 
         Try
