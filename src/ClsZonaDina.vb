@@ -2249,7 +2249,7 @@ Public Class ClsZonaDina
     ''' 12, element 0 is unused, and hours run from 1 to 8760 with day counts from GiorniMese.
     ''' </summary>
     Public Sub CalcBilancioMese()
-        Dim dum As Integer, i, j As Integer
+        Dim ora As Integer, i, j As Integer
         For i = 1 To 12
             mQtr(i) = 0 : mQtrNeg(i) = 0 : mQve(i) = 0 : mQveNeg(i) = 0 : mQsolOp(i) = 0 : mQsolW(i) = 0 : mQint(i) = 0
             mQtrH(i) = 0 : mQtrNegH(i) = 0 : mQveH(i) = 0 : mQveNegH(i) = 0 : mQsolOpH(i) = 0 : mQsolWH(i) = 0 : mQintH(i) = 0
@@ -2257,39 +2257,39 @@ Public Class ClsZonaDina
             mQndH(i) = 0 : mQdelH(i) = 0 : mQndC(i) = 0 : mQdelC(i) = 0
             For k = 1 To AnitUtil.GiorniMese(i)
                 For j = 1 To 24
-                    dum += 1
-                    mQtr(i) += If(mPhiTr(dum) >= 0, mPhiTr(dum), 0)
-                    mQtrNeg(i) += If(mPhiTr(dum) < 0, -mPhiTr(dum), 0)
-                    mQve(i) += If(mPhiVe(dum) >= 0, mPhiVe(dum), 0)
-                    mQveNeg(i) += If(mPhiVe(dum) < 0, -mPhiVe(dum), 0)
-                    mQsolOp(i) += mPhiSolOp(dum)
-                    mQsolW(i) += mPhiSolW(dum)
-                    mQint(i) += AppInt(dum)
+                    ora += 1
+                    mQtr(i) += If(mPhiTr(ora) >= 0, mPhiTr(ora), 0)
+                    mQtrNeg(i) += If(mPhiTr(ora) < 0, -mPhiTr(ora), 0)
+                    mQve(i) += If(mPhiVe(ora) >= 0, mPhiVe(ora), 0)
+                    mQveNeg(i) += If(mPhiVe(ora) < 0, -mPhiVe(ora), 0)
+                    mQsolOp(i) += mPhiSolOp(ora)
+                    mQsolW(i) += mPhiSolW(ora)
+                    mQint(i) += AppInt(ora)
 
                     ' An hour enters the heating balance when the zone is at or below the heating
                     ' set point or needs heating. The cooling test below is separate, so one hour
                     ' can enter both balances or neither.
-                    If ThetaOp(dum) <= ThetaSetH(dum) Or mPhiNd(dum) > 0 Then
-                        mQtrH(i) += If(mPhiTr(dum) >= 0, mPhiTr(dum), 0)
-                        mQtrNegH(i) += If(mPhiTr(dum) < 0, -mPhiTr(dum), 0)
-                        mQveH(i) += If(mPhiVe(dum) >= 0, mPhiVe(dum), 0)
-                        mQveNegH(i) += If(mPhiVe(dum) < 0, -mPhiVe(dum), 0)
-                        mQsolOpH(i) += mPhiSolOp(dum)
-                        mQsolWH(i) += mPhiSolW(dum)
-                        mQintH(i) += AppInt(dum)
-                        mQndH(i) += mPhiNd(dum)
-                        mQdelH(i) += mPhiDel(dum)
+                    If ThetaOp(ora) <= ThetaSetH(ora) Or mPhiNd(ora) > 0 Then
+                        mQtrH(i) += If(mPhiTr(ora) >= 0, mPhiTr(ora), 0)
+                        mQtrNegH(i) += If(mPhiTr(ora) < 0, -mPhiTr(ora), 0)
+                        mQveH(i) += If(mPhiVe(ora) >= 0, mPhiVe(ora), 0)
+                        mQveNegH(i) += If(mPhiVe(ora) < 0, -mPhiVe(ora), 0)
+                        mQsolOpH(i) += mPhiSolOp(ora)
+                        mQsolWH(i) += mPhiSolW(ora)
+                        mQintH(i) += AppInt(ora)
+                        mQndH(i) += mPhiNd(ora)
+                        mQdelH(i) += mPhiDel(ora)
                     End If
-                    If ThetaOp(dum) >= ThetaSetC(dum) Or mPhiNd(dum) < 0 Then
-                        mQtrC(i) += If(mPhiTr(dum) >= 0, mPhiTr(dum), 0)
-                        mQtrNegC(i) += If(mPhiTr(dum) < 0, -mPhiTr(dum), 0)
-                        mQveC(i) += If(mPhiVe(dum) >= 0, mPhiVe(dum), 0)
-                        mQveNegC(i) += If(mPhiVe(dum) < 0, -mPhiVe(dum), 0)
-                        mQsolOpC(i) += mPhiSolOp(dum)
-                        mQsolWC(i) += mPhiSolW(dum)
-                        mQintC(i) += AppInt(dum)
-                        mQndC(i) += mPhiNd(dum)
-                        mQdelC(i) += mPhiDel(dum)
+                    If ThetaOp(ora) >= ThetaSetC(ora) Or mPhiNd(ora) < 0 Then
+                        mQtrC(i) += If(mPhiTr(ora) >= 0, mPhiTr(ora), 0)
+                        mQtrNegC(i) += If(mPhiTr(ora) < 0, -mPhiTr(ora), 0)
+                        mQveC(i) += If(mPhiVe(ora) >= 0, mPhiVe(ora), 0)
+                        mQveNegC(i) += If(mPhiVe(ora) < 0, -mPhiVe(ora), 0)
+                        mQsolOpC(i) += mPhiSolOp(ora)
+                        mQsolWC(i) += mPhiSolW(ora)
+                        mQintC(i) += AppInt(ora)
+                        mQndC(i) += mPhiNd(ora)
+                        mQdelC(i) += mPhiDel(ora)
                     End If
                 Next
             Next
