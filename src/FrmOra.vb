@@ -360,7 +360,7 @@ Public Class FrmOra
                     ' zone, so the Tsup action recomputes c from the grandparent.
                     Dim c = .Parent.Index - 1
                     ' The lambdas capture c itself, not a copy. The reassignment in the Tsup
-                    ' branch therefore also changes the zone index that qq and bZo use below.
+                    ' branch therefore also changes the zone index that nodi and bZo use below.
                     Dim actionsDictionary As New Dictionary(Of String, Action) From
                         {
                             {"Top", Sub() bTop(c) = .Checked},
@@ -386,8 +386,8 @@ Public Class FrmOra
                     ' The zone root counts as shown when it, any direct child or any surface node
                     ' is checked. Item(3) is the surface group, the fourth child added in
                     ' AggiungiNodoZonaTemp.
-                    Dim qq = TrvRisTemp.Nodes.Item(c + 1).Nodes.OfType(Of TreeNode).Union(TrvRisTemp.Nodes.Item(c + 1).Nodes.Item(3).Nodes.OfType(Of TreeNode))
-                    Dim b As Boolean = If(.Checked, True, qq.Any(Function(node) node.Checked))
+                    Dim nodi = TrvRisTemp.Nodes.Item(c + 1).Nodes.OfType(Of TreeNode).Union(TrvRisTemp.Nodes.Item(c + 1).Nodes.Item(3).Nodes.OfType(Of TreeNode))
+                    Dim b As Boolean = If(.Checked, True, nodi.Any(Function(node) node.Checked))
                     bZo(c) = b
                     TrvRisTemp.Nodes.Item(c + 1).ForeColor = If(b = True, ModIcaro.ColZona(c), Color.Black)
 
@@ -425,8 +425,8 @@ Public Class FrmOra
                 If actionsDictionary.ContainsKey(.Tag.ToString) Then
                     actionsDictionary.Item(.Tag.ToString)(c) = .Checked
                 End If
-                Dim qq = TrvRisPhi.Nodes.Item(c).Nodes.OfType(Of TreeNode)
-                Dim b As Boolean = If(.Checked, True, qq.Any(Function(node) node.Checked))
+                Dim nodi = TrvRisPhi.Nodes.Item(c).Nodes.OfType(Of TreeNode)
+                Dim b As Boolean = If(.Checked, True, nodi.Any(Function(node) node.Checked))
                 bZo(c) = b
                 TrvRisPhi.Nodes.Item(c).ForeColor = If(b = True, ModIcaro.ColZona(c), Color.Black)
             End If
@@ -772,22 +772,22 @@ Public Class FrmOra
 
         'Scrivo intestazione
         Dim fine As Integer = Math.Max((DtpFinTemp.Value - DtpIniTemp.Value).TotalDays, (DtpFinRad.Value - DtpIniRad.Value).TotalDays) * 24 + 24
-        Dim xxx(fine, 14) As Object
-        xxx(0, 0) = "Mese"
-        xxx(0, 1) = "Giorno"
-        xxx(0, 2) = "Ora"
-        xxx(0, 3) = "Temperatura [°C]"
-        xxx(0, 4) = "Temperatura esterna continua [°C]"
-        xxx(0, 5) = "Radiazione H [W/m²]"
-        xxx(0, 6) = "Radiazione S [W/m²]"
-        xxx(0, 7) = "Radiazione S-E [W/m²]"
-        xxx(0, 8) = "Radiazione E [W/m²]"
-        xxx(0, 9) = "Radiazione N-E [W/m²]"
-        xxx(0, 10) = "Radiazione N [W/m²]"
-        xxx(0, 11) = "Radiazione N-O [W/m²]"
-        xxx(0, 12) = "Radiazione O [W/m²]"
-        xxx(0, 13) = "Radiazione S-O [W/m²]"
-        xxx(0, 14) = "Radiazione diffusa [W/m²]"
+        Dim valori(fine, 14) As Object
+        valori(0, 0) = "Mese"
+        valori(0, 1) = "Giorno"
+        valori(0, 2) = "Ora"
+        valori(0, 3) = "Temperatura [°C]"
+        valori(0, 4) = "Temperatura esterna continua [°C]"
+        valori(0, 5) = "Radiazione H [W/m²]"
+        valori(0, 6) = "Radiazione S [W/m²]"
+        valori(0, 7) = "Radiazione S-E [W/m²]"
+        valori(0, 8) = "Radiazione E [W/m²]"
+        valori(0, 9) = "Radiazione N-E [W/m²]"
+        valori(0, 10) = "Radiazione N [W/m²]"
+        valori(0, 11) = "Radiazione N-O [W/m²]"
+        valori(0, 12) = "Radiazione O [W/m²]"
+        valori(0, 13) = "Radiazione S-O [W/m²]"
+        valori(0, 14) = "Radiazione diffusa [W/m²]"
 
         'Mi salvo gli estremi dell'anno in esame
         Dim IniAnno As Date = If(DtpIniTemp.Value < DtpIniRad.Value, DtpIniTemp.Value, DtpIniRad.Value)
@@ -804,25 +804,25 @@ Public Class FrmOra
         While d <= FinAnno
             For o = 1 To 24
                 Dim i As Integer = c Mod 8760 + 1
-                xxx(r, 0) = d.Month
-                xxx(r, 1) = d.Day
-                xxx(r, 2) = o
+                valori(r, 0) = d.Month
+                valori(r, 1) = d.Day
+                valori(r, 2) = o
                 If bTe(0) Then
-                    xxx(r, 3) = ModIcaro.Prog.climaOra.TeOra(i)
+                    valori(r, 3) = ModIcaro.Prog.climaOra.TeOra(i)
                 End If
                 If bTe(1) Then
-                    xxx(r, 4) = ModIcaro.Prog.climaOra.TeRm(i)
+                    valori(r, 4) = ModIcaro.Prog.climaOra.TeRm(i)
                 End If
                 If bRad(0) Then
-                    xxx(r, 5) = ModIcaro.Prog.climaOra.RadDirHora(i)
+                    valori(r, 5) = ModIcaro.Prog.climaOra.RadDirHora(i)
                 End If
                 For s = 1 To 8
                     If bRad(s) Then
-                        xxx(r, 5 + s) = ModIcaro.Prog.climaOra.RadOraOrient(i, s)
+                        valori(r, 5 + s) = ModIcaro.Prog.climaOra.RadOraOrient(i, s)
                     End If
                 Next
                 If bRad(9) Then
-                    xxx(r, 14) = ModIcaro.Prog.climaOra.RadDiffHora(i)
+                    valori(r, 14) = ModIcaro.Prog.climaOra.RadDiffHora(i)
                 End If
                 c = c + 1
                 r = r + 1
@@ -832,7 +832,7 @@ Public Class FrmOra
 
         Dim a1 As Excel.Range = fo.Range("A1")
         ' Resize matches the array: fine + 1 rows and 15 columns, both counted from index 0.
-        a1.Resize(fine + 1, 15).Value = xxx
+        a1.Resize(fine + 1, 15).Value = valori
 
     End Sub
     Private Sub ScriviZona(ByRef fo As Excel.Worksheet, indZo As Integer)
@@ -844,21 +844,21 @@ Public Class FrmOra
         ' Columns 0 to 11 are fixed, and one follows per surface node; with 5 surfaces col = 16,
         ' that is 17 columns. Item(indZo + 1) skips the climate root.
         Dim col As Integer = 11 + TrvRisTemp.Nodes.Item(indZo + 1).Nodes.Item(3).Nodes.Count
-        Dim xxx(fine, col) As Object
-        xxx(0, 0) = "Mese"
-        xxx(0, 1) = "Giorno"
-        xxx(0, 2) = "Ora"
-        xxx(0, 3) = "Carichi per trasmissione [W]"
-        xxx(0, 4) = "Carichi per ventilazione [W]"
-        xxx(0, 5) = "Carichi solari su opaco [W]"
-        xxx(0, 6) = "Carichi solari su trasparente [W]"
-        xxx(0, 7) = "Carichi interni [W]"
-        xxx(0, 8) = "Potenza fornita [W]"
-        xxx(0, 9) = "Temperatura operante [°C]"
-        xxx(0, 10) = "Temperatura dell'aria interna [°C]"
-        xxx(0, 11) = "Temperatura media radiante [°C]"
+        Dim valori(fine, col) As Object
+        valori(0, 0) = "Mese"
+        valori(0, 1) = "Giorno"
+        valori(0, 2) = "Ora"
+        valori(0, 3) = "Carichi per trasmissione [W]"
+        valori(0, 4) = "Carichi per ventilazione [W]"
+        valori(0, 5) = "Carichi solari su opaco [W]"
+        valori(0, 6) = "Carichi solari su trasparente [W]"
+        valori(0, 7) = "Carichi interni [W]"
+        valori(0, 8) = "Potenza fornita [W]"
+        valori(0, 9) = "Temperatura operante [°C]"
+        valori(0, 10) = "Temperatura dell'aria interna [°C]"
+        valori(0, 11) = "Temperatura media radiante [°C]"
         For n As Integer = 0 To TrvRisTemp.Nodes.Item(indZo + 1).Nodes.Item(3).Nodes.Count - 1
-            xxx(0, 12 + n) = TrvRisTemp.Nodes.Item(indZo + 1).Nodes.Item(3).Nodes.Item(n).Text
+            valori(0, 12 + n) = TrvRisTemp.Nodes.Item(indZo + 1).Nodes.Item(3).Nodes.Item(n).Text
         Next
 
         'Mi salvo gli estremi dell'anno in esame
@@ -871,41 +871,41 @@ Public Class FrmOra
         While d <= FinAnno
             For o = 1 To 24
                 Dim i As Integer = c Mod 8760 + 1
-                xxx(r, 0) = d.Month
-                xxx(r, 1) = d.Day
-                xxx(r, 2) = o
+                valori(r, 0) = d.Month
+                valori(r, 1) = d.Day
+                valori(r, 2) = o
                 If bTr(indZo) Then
-                    xxx(r, 3) = zo.PhiTr(i)
+                    valori(r, 3) = zo.PhiTr(i)
                 End If
                 If bVe(indZo) Then
-                    xxx(r, 4) = zo.PhiVe(i)
+                    valori(r, 4) = zo.PhiVe(i)
                 End If
                 If bSolOp(indZo) Then
-                    xxx(r, 5) = zo.PhiSolOp(i)
+                    valori(r, 5) = zo.PhiSolOp(i)
                 End If
                 If bSolW(indZo) Then
-                    xxx(r, 6) = zo.PhiSolW(i)
+                    valori(r, 6) = zo.PhiSolW(i)
                 End If
                 If bInt(indZo) Then
-                    xxx(r, 7) = zo.AppInt(i)
+                    valori(r, 7) = zo.AppInt(i)
                 End If
                 If bHC(indZo) Then
-                    xxx(r, 8) = zo.PhiDel(i)
+                    valori(r, 8) = zo.PhiDel(i)
                 End If
                 If bTop(indZo) Then
-                    xxx(r, 9) = zo(i)
+                    valori(r, 9) = zo(i)
                 End If
                 If bTa(indZo) Then
-                    xxx(r, 10) = zo.ThetaA(i)
+                    valori(r, 10) = zo.ThetaA(i)
                 End If
                 If bTmr(indZo) Then
-                    xxx(r, 11) = zo.ThetaMr(i)
+                    valori(r, 11) = zo.ThetaMr(i)
                 End If
                 ' Only columns set by AfterCheck are True, and those stay below this zone's
                 ' surface count, so 12 + s never passes col.
                 For s = 0 To UBound(bTsup, 2)
                     If bTsup(indZo, s) Then
-                        xxx(r, 12 + s) = zo.ThetaSupI(s, i)
+                        valori(r, 12 + s) = zo.ThetaSupI(s, i)
                     End If
                 Next
                 c = c + 1
@@ -915,7 +915,7 @@ Public Class FrmOra
         End While
 
         Dim a1 As Excel.Range = fo.Range("A1")
-        a1.Resize(fine + 1, col + 1).Value = xxx
+        a1.Resize(fine + 1, col + 1).Value = valori
 
     End Sub
     Private Sub EsportaTxt(fileName As String)
