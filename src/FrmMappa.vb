@@ -175,9 +175,9 @@ Public Class FrmMappa
                 End If
 
                 ' 1 for TipoMappa 1–6 and 11–20, 0 for 7–10.
-                Dim uno_se_radiazione As Byte = If(TipoMappa <= 6 OrElse TipoMappa >= 11 AndAlso TipoMappa <= 20, 1, 0)
+                Dim Bzero As Byte = If(TipoMappa <= 6 OrElse TipoMappa >= 11 AndAlso TipoMappa <= 20, 1, 0)
                 ' 1 only for TipoMappa 1 and 2.
-                Dim temperatura_a_999 As Byte = If(TipoMappa <= 2, 1, 0)
+                Dim Binv As Byte = If(TipoMappa <= 2, 1, 0)
 
                 'Test utilizzando valori min e max del periodo
                 If ChkMinMax.Checked Then
@@ -203,7 +203,7 @@ Public Class FrmMappa
                 End If
 
                 'Test utilizzando i valori di immissione dell'utente
-                DisegnaMappa(ChrMappa, DtpIni.Value, DtpFin.Value, Vmin, Vmax, val, uno_se_radiazione, temperatura_a_999)
+                DisegnaMappa(ChrMappa, DtpIni.Value, DtpFin.Value, Vmin, Vmax, val, Bzero, Binv)
         End Select
     End Sub
 
