@@ -47,10 +47,10 @@ Public Class FrmTrasp
 
             ' U is saved before Lw and Hw are assigned and restored afterwards, so it
             ' keeps the value it had before the new dimensions were set.
-            Dim dummyNum = finestra.U
+            Dim u = finestra.U
             finestra.Lw = .Lw
             finestra.Hw = .Hw
-            finestra.U = dummyNum
+            finestra.U = u
             .Close()
         End With
         Return True
