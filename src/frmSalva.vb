@@ -1,7 +1,7 @@
 Public Class frmSalva
     Public descr As String
 
-    Private Sub FrmSalva_Activated(sender As Object, e As EventArgs) Handles MyBase.VisibleChanged
+    Private Sub FrmSalva_VisibleChanged(sender As Object, e As EventArgs) Handles MyBase.VisibleChanged
         If Me.Visible Then txtDescr.Text = descr
     End Sub
     Private Sub BtnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
