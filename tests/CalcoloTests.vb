@@ -137,7 +137,7 @@ Public Class CalcoloTests
                        Assert.True(zo.QHnd > senza)
                        ' Split under STARIA3D, the floor's four links in series make up the ground's
                        ' and the floor's resistances.
-                       Prog.edif.Buni = 0
+                       Prog.edif.Buni = byMODODISCRBETA.STARIA3D
                        Dim pav As New ClsPareteIcaro(Prog.climaOra, zo.terr.Pavimento)
                        Assert.Equal(zo.terr.Pavimento.Rg + zo.terr.Pavimento.Rc, Enumerable.Range(0, 4).Sum(Function(i) 1 / pav(i)), 9)
                    End Sub)
