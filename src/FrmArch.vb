@@ -350,8 +350,7 @@ Public Class FrmArch
         End If
 
         varTrasp = Prog.edif.finProg(indFin - 1).Clone()
-        ' The copy keeps the same description, so the list then holds two elements with the same
-        ' key.
+        ' The catalogue's Add handler gives the copy a description of its own.
         Prog.edif.finProg.Add(varTrasp)
 
         AggFin()
