@@ -139,7 +139,6 @@ Public Class FrmMainIcaro
         sFD.Filter = "File ICARO (*.icaro)|*.icaro"
         If sFD.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
         sFile = sFD.FileName
-        ' A cancelled dialog leaves FileName empty, so nothing is saved.
         If sFile <> "" Then SalvaProgIcaro()
     End Sub
 
