@@ -58,17 +58,23 @@ Module modIO
         End Try
 
 
+        ' A step that fails after the temp copy exists shows its error and leaves neither the
+        ' copy nor the wait cursor behind.
+        Dim interrompi = Sub(messaggio As String)
+                             MessageBox.Show(messaggio, "Salva", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                             Application.UseWaitCursor = False
+                             Try
+                                 My.Computer.FileSystem.DeleteFile(s)
+                             Catch
+                             End Try
+                         End Sub
+
         Try
             Using cn As New OleDb.OleDbConnection(StringaConn(TipoConn.Oledb, s, ""))
                 Await Prog.Salva(cn)
             End Using
         Catch ex As Exception
-            MessageBox.Show(ex.Message, "Salva", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Application.UseWaitCursor = False
-            Try
-                My.Computer.FileSystem.DeleteFile(s)
-            Catch
-            End Try
+            interrompi(ex.Message)
             Exit Function
         End Try
 
@@ -83,12 +89,7 @@ Module modIO
                 My.Computer.FileSystem.CopyFile(s, sFile)
                 MessageBox.Show("Problema di salvataggio: progetto recuperato nel file: " & sFile)
             Catch ex2 As Exception
-                MessageBox.Show(sFile & " " & ex2.Message, "Salva", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Application.UseWaitCursor = False
-                Try
-                    My.Computer.FileSystem.DeleteFile(s)
-                Catch
-                End Try
+                interrompi(sFile & " " & ex2.Message)
                 Exit Function
             End Try
         End Try
