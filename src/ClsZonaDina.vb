@@ -1327,11 +1327,11 @@ Public Class ClsZonaDina
                 If f1.Nr(n) > 0 Then mNmat += 2 : mNsup += 1
             Next
         Next
+        ' A window of an inner structure is one pair of nodes whatever its counts, as ScriviMatAi
+        ' and the other routines write it.
         For Each stru As ClsStrutt In struttInt
             For Each f1 In stru.finestre
-                For n = 0 To 8
-                    If f1.Nr(n) > 0 Then mNmat += 2 : mNsup += 1
-                Next
+                mNmat += 2 : mNsup += 1
             Next
         Next
     End Sub
@@ -1471,7 +1471,7 @@ Public Class ClsZonaDina
         'pavimento terra
         If terr.Ls > 0 Then
             Dim pavT = terr.PavTerra
-            If pavT.Area * pavT.MassaSup > 0 Then
+            If pavT.Area * pavT.U > 0 Then
                 i += pavT.Nd
                 mMAt(0, i) = -0.7 * pavT.Area
             End If
