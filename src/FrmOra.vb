@@ -385,10 +385,10 @@ Public Class FrmOra
 
                     ' The zone root counts as shown when it, any direct child or any surface node
                     ' is checked. Item(3) is the surface group, the fourth child added in
-                    ' AggiungiNodoZonaTemp.
+                    ' AggiungiNodoZonaTemp. bZo also stays set while a load curve of the zone is.
                     Dim nodi = TrvRisTemp.Nodes.Item(c + 1).Nodes.OfType(Of TreeNode).Union(TrvRisTemp.Nodes.Item(c + 1).Nodes.Item(3).Nodes.OfType(Of TreeNode))
                     Dim b As Boolean = If(.Checked, True, nodi.Any(Function(node) node.Checked))
-                    bZo(c) = b
+                    bZo(c) = b OrElse {bTr, bVe, bSolOp, bSolW, bInt, bHC}.Any(Function(f) f(c))
                     TrvRisTemp.Nodes.Item(c + 1).ForeColor = If(b = True, ModIcaro.ColZona(c), Color.Black)
 
                 End If
@@ -427,7 +427,8 @@ Public Class FrmOra
                 End If
                 Dim nodi = TrvRisPhi.Nodes.Item(c).Nodes.OfType(Of TreeNode)
                 Dim b As Boolean = If(.Checked, True, nodi.Any(Function(node) node.Checked))
-                bZo(c) = b
+                ' bZo also stays set while a temperature curve of the zone is.
+                bZo(c) = b OrElse bTop(c) OrElse bTa(c) OrElse bTmr(c) OrElse Enumerable.Range(0, bTsup.GetLength(1)).Any(Function(s) bTsup(c, s))
                 TrvRisPhi.Nodes.Item(c).ForeColor = If(b = True, ModIcaro.ColZona(c), Color.Black)
             End If
         End With
@@ -704,14 +705,17 @@ Public Class FrmOra
             Dim fileName As String = SaveFileDialog.FileName
             ' FilterIndex counts from 1, so 2 is the text filter. Any result other than Cancel
             ' goes on.
-            If SaveFileDialog.FilterIndex = 2 Then
-                EsportaTxt(fileName)
-            Else
-                EsportaXls(fileName)
-            End If
-            Application.UseWaitCursor = False
-            Application.DoEvents()
-            Me.Enabled = True
+            Try
+                If SaveFileDialog.FilterIndex = 2 Then
+                    EsportaTxt(fileName)
+                Else
+                    EsportaXls(fileName)
+                End If
+            Finally
+                Application.UseWaitCursor = False
+                Application.DoEvents()
+                Me.Enabled = True
+            End Try
         End If
 
     End Sub
