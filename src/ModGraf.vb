@@ -290,7 +290,7 @@ Module ModGraf
       Step1 = (maxV - minV) / 24
       For i = 0 To 24
         v = minV + i * Step1
-        AggiungiVoceLegenda(lg, v, minV, maxV, Bzero, 0)
+        AggiungiVoceLegenda(lg, v, minV, maxV, Bzero, Binv)
       Next
     End If
 
@@ -692,13 +692,16 @@ Module ModGraf
     ' Series named like "0_25_H" and "0_25_C" must exist for each class.
     Dim classi() As String = {"0_25", "25_50", "50_75", "75_100"}
 
-    Dim dt As Date = dtIni
+    ' From the first of dtIni's month, so the last month is reached whatever the days. A month of
+    ' the next year sits 12 further on, as the axis places it.
+    Dim dt As Date = New Date(dtIni.Year, dtIni.Month, 1)
     While dt <= dtFin
+      Dim x As Integer = dt.Month + 12 * (dt.Year - dtIni.Year)
       For nphi = 0 To 3
-        chart.Series($"{classi(nphi)}_H").Points.AddXY(dt.Month, freqH(dt.Month - 1, nphi))
+        chart.Series($"{classi(nphi)}_H").Points.AddXY(x, freqH(dt.Month - 1, nphi))
         ' Cooling hours are negated so they sit below the axis, with heating above. Rows are month
         ' - 1 and columns are the four classes.
-        chart.Series($"{classi(nphi)}_C").Points.AddXY(dt.Month, 0 - freqC(dt.Month - 1, nphi))
+        chart.Series($"{classi(nphi)}_C").Points.AddXY(x, 0 - freqC(dt.Month - 1, nphi))
       Next
       dt = dt.AddMonths(1)
     End While
@@ -737,15 +740,17 @@ Module ModGraf
       .Title = "[Mesi]"
       .TitleAlignment = StringAlignment.Far
       .Interval = 1
-      ' One empty month slot is left at each end so the first and last bars are not cut.
+      ' One empty month slot is left at each end so the first and last bars are not cut. A month
+      ' of the next year sits 12 further on, so a period across the year end runs on.
       .Minimum = dtIni.Month - 1
-      .Maximum = dtFin.Month + 1
+      .Maximum = dtFin.Month + 12 * (dtFin.Year - dtIni.Year) + 1
       .MajorGrid.LineWidth = 0
       .LabelStyle.IsEndLabelVisible = True
       'Aggiunge label personalizzate 
       Dim dt As Date = New Date(dtIni.Year, dtIni.Month, 1)
       While dt <= dtFin
-        .CustomLabels.Add(dt.Month - 0.5, dt.Month + 0.5, StrConv(dt.ToString("MMMM"), vbProperCase))
+        Dim x As Integer = dt.Month + 12 * (dt.Year - dtIni.Year)
+        .CustomLabels.Add(x - 0.5, x + 0.5, StrConv(dt.ToString("MMMM"), vbProperCase))
         dt = dt.AddMonths(1)
       End While
     End With
