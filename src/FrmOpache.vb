@@ -363,9 +363,8 @@ Public Class FrmOpache
         If grpAree.Visible Then
             For i = 1 To 8
                 parete.AreeOrient(i) = Val(AnitUtil.VirgPunto(Convert.ToString(GrdAree.Rows(i - 1).Cells(0).Value)))
-                For j = 0 To 2
-                    parete.Ombre.Ang(j, i) = Val(AnitUtil.VirgPunto(Convert.ToString(GrdAree.Rows(i - 1).Cells(j + 1).Value)))
-                Next j
+                ' Column 2 is the only angle the grid holds, the obstruction's, as ScriviOmbra writes it.
+                parete.Ombre.Ang(0, i) = Val(AnitUtil.VirgPunto(Convert.ToString(GrdAree.Rows(i - 1).Cells(2).Value)))
             Next i
         End If
 

@@ -177,6 +177,9 @@ Public Class FrmZone
     End Sub
 
     Private Sub GrdZone_DataError(sender As Object, e As DataGridViewDataErrorEventArgs) Handles grdZone.DataError
+        ' Only the area and volume take numbers. A use not in the combo's list is left blank, as 0
+        ' would not be in the list either.
+        If e.ColumnIndex < 2 Then Exit Sub
         MessageBox.Show("Inserire un valore numerico")
         GrdZone.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = 0
     End Sub
