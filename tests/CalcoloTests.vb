@@ -237,6 +237,10 @@ Public Class CalcoloTests
                        ' Loads: the power delivered; radiation: on the south.
                        f.TrvRisPhi.Nodes(0).Nodes(5).Checked = True
                        Assert.Equal(zo.PhiDel.Skip(1), Valori(f.ChrPhi.Series("seriePhipn0")))
+                       ' A load unchecked again leaves the zone's temperatures drawn.
+                       f.TrvRisPhi.Nodes(0).Nodes(5).Checked = False
+                       f.TrvRisTemp.Nodes(0).Nodes(0).Checked = True
+                       Assert.Equal(zo.ThetaOp.Skip(1), Valori(f.ChrTemp.Series("serieTop0")))
                        f.TrvRisRad.Nodes(0).Nodes(1).Checked = True
                        Assert.Equal(Prog.climaOra.RadOraOrient(1).Skip(1).Take(8760), Valori(f.ChrRad.Series("serieRadTot1")))
                    End Sub)
@@ -414,6 +418,17 @@ Public Class CalcoloTests
                        Assert.InRange(Enumerable.Range(0, 12).Min(Function(i) quarti.Sum(Function(q) mese(q & "_C")(i))), asse.Minimum, -1)
                        ' Each hour's power as a share of the largest.
                        Assert.Equal(zo.PhiDel.Skip(1).Select(Function(p) p / 500 * 100), Valori(f.ChrPercPhi.Series(0)))
+                       ' Across the year end the months run on, October to April; days that end
+                       ' before they start still hold their last month.
+                       Dim mesi = Function() f.ChrOrexMeseFreqPhi.Series("0_25_H").Points.Select(Function(p) p.XValue)
+                       f.DtpIni.Value = #10/15/2014#
+                       f.DtpFin.Value = #4/15/2015#
+                       Dim asseX = f.ChrOrexMeseFreqPhi.ChartAreas(0).AxisX
+                       Assert.Equal({9.0, 17.0}, {asseX.Minimum, asseX.Maximum})
+                       Assert.Equal(Enumerable.Range(10, 7).Select(Function(m) CDbl(m)), mesi())
+                       f.DtpIni.Value = #1/20/2015#
+                       f.DtpFin.Value = #2/5/2015#
+                       Assert.Equal({1.0, 2.0}, mesi())
                    End Sub)
     End Sub
 
